@@ -1,0 +1,4 @@
+Partial Class frmLancamentoCusto
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmMovtoVeiculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tsp_Barra_Opcao As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tsp_Barra_Opcao_Tsb_Novo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcao_Tsb_Fechar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Gbx_Lancto As System.Windows.Forms.GroupBox
+    Friend WithEvents Txt_Km_Chegada As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Km_Saida As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Hora_Chegada As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Txt_Hora_Saida As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Cmb_Motivo_Saida As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_Motivo_Saida As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Km_Chegada As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Km_Saida As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Hora_Chegada As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Hora_Saida As System.Windows.Forms.Label
+    Friend WithEvents Dtp_Data_Saida As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Lbl_Data_Saida As System.Windows.Forms.Label
+    Friend WithEvents Txt_Codigo_Ordem As System.Windows.Forms.TextBox
+    Friend WithEvents Btn_Localiza_Ordem_Sub_Ordem As System.Windows.Forms.Button
+    Friend WithEvents Txt_Sub_Ordem As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Ordem As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Codigo_Ordem As System.Windows.Forms.Label
+    Friend WithEvents Txt_Descricao_Ordem As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Descricao_Ordem As System.Windows.Forms.Label
+    Friend WithEvents Gbx_Colaborador As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_Atualiza_Motivo_Saida As System.Windows.Forms.Button
+    Friend WithEvents Lst_Colaboradores As System.Windows.Forms.ListView
+    Friend WithEvents Lst_Colaboradores_Chr_Codigo As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Lst_Colaboradores_Chr_Nome As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Btn_Del_Colaborador As System.Windows.Forms.Button
+    Friend WithEvents Btn_Add_Colaborador As System.Windows.Forms.Button
+    Friend WithEvents Txt_Nome_Colaborador As System.Windows.Forms.TextBox
+    Friend WithEvents Btn_Limpa_Colaborador As System.Windows.Forms.Button
+    Friend WithEvents Btn_Localiza_Colaborador As System.Windows.Forms.Button
+    Friend WithEvents Txt_Codigo_Colaborador As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Codigo_Colaborador As System.Windows.Forms.Label
+    Friend WithEvents Txt_Codigo_Principal As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Tipo_Ordem As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Tipo_Ordem As System.Windows.Forms.Label
+    Friend WithEvents Tsp_Barra_Opcao_Tsb_Pesquisar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Txt_Codigo_Principal_Colaborador As System.Windows.Forms.TextBox
+    Friend WithEvents Tsp_Barra_Opcao_Tsb_Salvar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Txt_Codigo As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Codigo As System.Windows.Forms.Label
+    Friend WithEvents Txt_Placa As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Descricao_Veiculo As System.Windows.Forms.TextBox
+    Friend WithEvents Btn_Limpa_Veiculo As System.Windows.Forms.Button
+    Friend WithEvents Btn_Localiza_Veiculo As System.Windows.Forms.Button
+    Friend WithEvents Txt_Codigo_Veiculo As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Codigo_Veiculo As System.Windows.Forms.Label
+End Class
