@@ -1,4 +1,4 @@
-Imports System.Data.Common
+﻿Imports System.Data.Common
 Imports ADODB
 Imports Apoio
 Imports Modulos
@@ -26,16 +26,5 @@ Partial Public Class frmMovtoVeiculo
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
 
-    ''' <summary>
-    ''' Dim at class level makes these fields Private. One As clause types every name in the list,
-    ''' so both are String and start as Nothing.
-    ''' </summary>
-    Dim istr_mes_ano As String
-    ''' <summary>
-    ''' Both fields are Date, because the single As clause covers the whole list. Until they are
-    ''' assigned, each holds Date.MinValue, not Nothing, so an unset value does not show up as a
-    ''' null check.
-    ''' </summary>
-    Dim idte_fim As Date
 
 End Class

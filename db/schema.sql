@@ -1,0 +1,4 @@
+DROP DATABASE IF EXISTS veiculos;
+CREATE DATABASE veiculos;
+USE veiculos;
+CREATE TABLE configuracoes (nome VARCHAR(100) PRIMARY KEY, valor VARCHAR(255));

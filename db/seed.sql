@@ -1,0 +1,1 @@
+INSERT INTO configuracoes (nome, valor) VALUES ('ano_mes', '202612');
