@@ -70,10 +70,17 @@ Namespace Modulos
             dbConnection.Errors.Add(New ADODB.Error With {.Number = If(TypeOf ex Is MySqlException, CType(ex, MySqlException).Number, 0), .Description = ex.Message})
         End Sub
 
-        Private Shared Function Comando(strSQL As String) As MySqlCommand
+        ''' <summary>The command on the open connection; valores fill @p0, @p1, ... in order.</summary>
+        Private Shared Function Comando(strSQL As String, Optional valores As Object() = Nothing) As MySqlCommand
             dbConnection.Errors.Clear()
             If Not Conectar() Then Return Nothing
-            Return New MySqlCommand(strSQL, dbConnection.Inner)
+            Dim cmd As New MySqlCommand(strSQL, dbConnection.Inner)
+            If valores IsNot Nothing Then
+                For i = 0 To valores.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, valores(i))
+                Next
+            End If
+            Return cmd
         End Function
 
         ''' <summary>
@@ -81,7 +88,15 @@ Namespace Modulos
         ''' dbConnection.Errors.
         ''' </summary>
         Public Shared Function Consultar(ByVal strSQL As String, ByRef rs As ADODB.Recordset, ByVal bolFecharSeAberto As Boolean, Optional ByVal bolExibirErro As Boolean = True) As Boolean
-            Dim cmd = Comando(strSQL)
+            Return Consultar(Comando(strSQL), rs)
+        End Function
+
+        ''' <summary>Consultar with the values of the parameters @p0, @p1, ... of strSQL.</summary>
+        Public Shared Function Consultar(ByVal strSQL As String, ByRef rs As ADODB.Recordset, ByVal valores As Object()) As Boolean
+            Return Consultar(Comando(strSQL, valores), rs)
+        End Function
+
+        Private Shared Function Consultar(cmd As MySqlCommand, ByRef rs As ADODB.Recordset) As Boolean
             If cmd Is Nothing Then Return False
             Try
                 If rs Is Nothing Then rs = New ADODB.Recordset
@@ -95,7 +110,15 @@ Namespace Modulos
 
         ''' <summary>Runs a statement; intRows gets the rows it touched. False with the error kept in dbConnection.Errors.</summary>
         Public Shared Function Executar(ByVal strSQL As String, Optional ByVal bolCommit As Boolean = True, Optional ByVal bolExibirErro As Boolean = True, Optional ByRef intRows As Integer = 0) As Boolean
-            Dim cmd = Comando(strSQL)
+            Return Executar(Comando(strSQL), intRows)
+        End Function
+
+        ''' <summary>Executar with the values of the parameters @p0, @p1, ... of strSQL.</summary>
+        Public Shared Function Executar(ByVal strSQL As String, ByVal valores As Object()) As Boolean
+            Return Executar(Comando(strSQL, valores), 0)
+        End Function
+
+        Private Shared Function Executar(cmd As MySqlCommand, ByRef intRows As Integer) As Boolean
             If cmd Is Nothing Then Return False
             Try
                 intRows = cmd.ExecuteNonQuery()
