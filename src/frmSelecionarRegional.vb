@@ -3,8 +3,8 @@ Imports Modulos.classPrincipal
 Imports Modulos.classMySQL
 
 ''' <summary>
-''' Lists the companies/branches; the chosen one becomes intIdEmpresa (and Apoio's copy), its logo
-''' file logoEmpresa, and its name the owner window's status bar label.
+''' Lists the companies/branches; the chosen one becomes intIdEmpresa (and Apoio's copy) and
+''' nomeEmpresa, its logo file logoEmpresa, and its name the owner window's status bar label.
 ''' </summary>
 Public Class frmSelecionarRegional
 
@@ -33,13 +33,14 @@ Public Class frmSelecionarRegional
         Dim item = lvEmpresas.SelectedItems(0)
         intIdEmpresa = CInt(item.Text)
         Apoio.UI.modLocal.intIdEmpresa = intIdEmpresa
+        nomeEmpresa = item.SubItems(1).Text
 
         ' The logo is a file name, relative to the program's folder or absolute.
         Dim arquivo = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, item.Tag)
-        logoEmpresa = If(item.Tag <> "" AndAlso File.Exists(arquivo), Image.FromFile(arquivo), Nothing)
+        Apoio.UI.modLocal.logoEmpresa = If(item.Tag <> "" AndAlso File.Exists(arquivo), Image.FromFile(arquivo), Nothing)
 
         If TypeOf Me.Owner Is frmPrincipal Then
-            CType(Me.Owner, frmPrincipal).labelNomeEmpresa.Text = item.SubItems(1).Text
+            CType(Me.Owner, frmPrincipal).labelNomeEmpresa.Text = nomeEmpresa
             Me.Owner.Invalidate()
         End If
         Me.Close()

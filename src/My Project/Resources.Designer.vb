@@ -75,9 +75,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property consulta_movimenta() As Global.System.Drawing.Bitmap
+        Friend ReadOnly Property consulta_movimentação() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("consulta_movimenta"), Global.System.Drawing.Bitmap)
+                Return CType(ResourceManager.GetObject("consulta_movimentação"), Global.System.Drawing.Bitmap)
             End Get
         End Property
 

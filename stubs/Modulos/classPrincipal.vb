@@ -23,6 +23,8 @@ Namespace Modulos
         Public Shared strTituloMensagem As String = nomeSistema
         ''' <summary>The name of the company chosen at login (frmSelecionarRegional), for report headers.</summary>
         Public Shared nomeEmpresa As String = ""
+        ''' <summary>The id of that company (empresa.id); Apoio.UI.modLocal keeps its own copy.</summary>
+        Public Shared intIdEmpresa As Integer
 
         ''' <summary>The administrator's password, from the settings file's senha_admin key.</summary>
         Public Shared ReadOnly Property senha_admin As String
