@@ -7,7 +7,7 @@ Imports Apoio.Variaveis
 Partial Public Class frmLancamentoCusto
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmLancamentoCusto_Load(sender As Object, e As EventArgs)
+    Private Sub FrmLancamentoCusto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Owner IsNot Nothing Then Icon = Owner.Icon
         ' The internal id fields are shown only to the "admin" login. Other users see just the
         ' display fields.
@@ -39,13 +39,13 @@ Partial Public Class frmLancamentoCusto
         Dtp_Data_Proxima_Instalacao_MP.CustomFormat = "          "
     End Sub
 
-    Private Sub FrmLancamentoCusto_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub FrmLancamentoCusto_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' The owner is brought forward before this form is disposed.
         If Me.Owner IsNot Nothing Then Me.Owner.BringToFront()
         Me.Dispose()
     End Sub
 
-    Private Sub FrmLancamentoCusto_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub FrmLancamentoCusto_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.Control Then
             Select Case e.KeyCode
                 ' Shortcuts go through PerformClick so they run the same handlers as the toolbar

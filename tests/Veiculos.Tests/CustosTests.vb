@@ -1,0 +1,300 @@
+Imports System.IO
+Imports System.Reflection
+Imports Veiculos
+
+''' <summary>
+''' Custos, requisições de combustível, movimentação de colaboradores, salários e o encerramento
+''' mensal, pelas telas que o menu abre.
+''' </summary>
+Public Class CustosTests
+    Implements IClassFixture(Of Banco)
+
+    Private Shared ReadOnly MesAtual As String = Format(Now, "yyyyMM")
+
+    Public Sub New()
+        Banco.Executar("UPDATE configuracoes SET valor = @p0 WHERE nome = 'ano_mes'", MesAtual)
+        For Each tabela In {"veiculo", "colaborador", "tipo_custo", "almox.fornecedor", "produto", "custo_outros", "custo_outros_det", "manutencao_periodica",
+                            "custo_combustivel", "requisicao", "movto_colaborador", "colaborador_salario", "mensal_colaborador", "mensal"}
+            Banco.Executar("TRUNCATE TABLE " & tabela)
+        Next
+        Banco.Executar("INSERT INTO veiculo (id, descricao, placa, indicativo, km, ativo) VALUES (1, 'Caminhão Munck', 'ABC1234', 'V01', 1000, 1), (2, 'Picape', 'XYZ9876', 'V02', 5800, 1)")
+        Banco.Executar("INSERT INTO colaborador (id, nome, ativo) VALUES (1, 'Ana', 1), (2, 'Bruno', 1)")
+        Banco.Executar("INSERT INTO tipo_custo (id, descricao) VALUES (1, 'Troca de óleo'), (2, 'Pneus')")
+        Banco.Executar("INSERT INTO almox.fornecedor (id, nome, ativo) VALUES (1, 'Posto Azul', 1)")
+        Banco.Executar("INSERT INTO produto (id, descricao, unidade) VALUES (1, 'Óleo', 'L')")
+        Modulos.classPrincipal.usuario.id = 1
+        Modulos.classPrincipal.usuario.login = "admin"
+        Modulos.classPrincipal.usuario.nome = "Administrador"
+    End Sub
+
+    ''' <summary>A control or member of a form, by its name.</summary>
+    Private Shared Function C(f As Object, nome As String) As Object
+        Return f.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
+    End Function
+
+    ''' <summary>Opens a form of the program over an owner, as the main window does.</summary>
+    Private Shared Function Abrir(Of T As {Form, New})() As T
+        Dim dono As New Form
+        dono.Show()
+        Dim f As New T
+        f.Show(dono)
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Shared Function N(sql As String, ParamArray valores() As Object) As Double
+        Return CDbl(If(Banco.Valor(sql, valores), 0))
+    End Function
+
+    <Fact>
+    Public Sub LancamentoCusto_SalvaLocalizaEExclui()
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmLancamentoCusto)()
+                   f.LocalizarVeiculo(1)
+                   C(f, "Cmb_Tipo_Custo").SelectedIndex = 0
+                   C(f, "Txt_Valor_Custo").Text = "150"
+                   f.LocalizarFornecedor(1)
+                   C(f, "Dtp_Data_Instalacao_MP").Value = Today
+                   C(f, "Dtp_Data_Instalacao_MP").Checked = True
+                   C(f, "Dtp_Data_Proxima_Instalacao_MP").Value = Today.AddDays(90)
+                   C(f, "Dtp_Data_Proxima_Instalacao_MP").Checked = True
+                   C(f, "Txt_Km_Instalacao_MP").Text = "1000"
+                   C(f, "Txt_Km_Proxima_Instalacao_MP").Text = "6000"
+                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   f.LocalizarProduto(1)
+                   C(f, "Txt_Quantidade_Produto").Text = "2"
+                   C(f, "Txt_Valor_Total_Produto").Text = "100"
+                   C(f, "Btn_Adicionar_Produto").PerformClick()
+
+                   C(f, "Tsp_Barra_Opcao_Tsb_Novo").PerformClick()
+                   f.LocalizarVeiculo(2)
+                   C(f, "Cmb_Tipo_Custo").SelectedIndex = 1
+                   C(f, "Txt_Valor_Custo").Text = "80"
+                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+               End Sub)
+        Assert.Equal({"Custo gravado com sucesso!" & vbNewLine & "Manutenção Periódica gravada com sucesso!", "Custo gravado com sucesso!"}, Ui.Mensagens)
+        Dim id = N("SELECT MIN(id) FROM custo_outros")
+        Assert.Equal(2.0, N("SELECT COUNT(*) FROM custo_outros"))
+        Assert.Equal("Posto Azul", Banco.Valor("SELECT descricao_fornecedor FROM custo_outros WHERE id = @p0", id))
+        Assert.Equal(6000.0, N("SELECT km_proxima_manutencao_periodica FROM manutencao_periodica WHERE id_custo_outros = @p0 AND id_veiculo = 1", id))
+        Assert.Equal(50.0, N("SELECT valor_unitario_produto FROM custo_outros_det WHERE id_custo = @p0 AND id_produto = 1", id))
+
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmLancamentoCusto)()
+                   f.LocalizarCusto(id)
+                   Assert.Equal(Format(150, "Standard"), C(f, "Txt_Valor_Custo").Text)
+                   Assert.Equal("6000", C(f, "Txt_Km_Proxima_Instalacao_MP").Text)
+                   Assert.Equal(1, C(f, "Lst_Produtos").Items.Count)
+                   C(f, "Tsp_Barra_Opcao_Tsb_Excluir").PerformClick()
+               End Sub)
+        Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_outros"))
+        Assert.Contains("Custo excluído com sucesso!", Ui.Mensagens)
+    End Sub
+
+    <Fact>
+    Public Sub MesFechado_RecusaLancamentos()
+        Dim anterior As Date = Today.AddMonths(-1)
+        Dim recusa As String = "O mês " & Format(anterior, "MM/yyyy") & " está fechado e não pode receber novos lançamentos!"
+        Banco.Executar("INSERT INTO custo_outros (id, data, id_tipo_custo, valor, id_veiculo) VALUES (90, @p0, 1, 10, 1)", anterior)
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmLancamentoCusto)()
+                   f.LocalizarCusto(90)
+                   Assert.False(C(f, "Tsp_Barra_Opcao_Tsb_Salvar").Enabled)
+                   C(f, "Tsp_Barra_Opcao_Tsb_Novo").PerformClick()
+                   f.LocalizarVeiculo(1)
+                   C(f, "Txt_Valor_Custo").Text = "10"
+                   C(f, "Dtp_Data_Lancamento").Value = anterior
+                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+
+                   Dim g = Abrir(Of frmCustoCombustivel)()
+                   g.LocalizarVeiculo(1)
+                   C(g, "Txt_Data").Value = anterior
+                   C(g, "Btn_Add_Lancto").PerformClick()
+
+                   Dim h = Abrir(Of frmMovtoColaborador)()
+                   C(h, "dtpDataLancamento").Value = anterior
+                   C(h, "btSalvar").PerformClick()
+               End Sub)
+        Assert.Equal({"Este custo não pode sofrer alterações, pois o mês " & Format(anterior, "MM/yyyy") & " está fechado!", recusa, recusa, recusa}, Ui.Mensagens)
+        Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_outros"))
+        Assert.Equal(0.0, N("SELECT COUNT(*) FROM custo_combustivel") + N("SELECT COUNT(*) FROM movto_colaborador"))
+    End Sub
+
+    <Fact>
+    Public Sub CustoCombustivel_DaRequisicaoEDoVeiculo()
+        Banco.Executar("INSERT INTO requisicao (id, data, id_veiculo, descricao_veiculo, descricao_requisitante, descricao_motorista) VALUES (7, CURRENT_DATE(), 1, 'Caminhão Munck', 'Ana', 'Bruno')")
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmCustoCombustivel)()
+                   f.LocalizarRequisicao(7)
+                   Assert.Equal("1000", C(f, "Txt_KmAtual").Text)
+                   Lancar(f, "1300", "40", "5")
+                   Assert.Equal("", C(f, "Txt_Codigo_Requisicao").Text)
+                   Lancar(f, "1500", "20", "5")
+                   Assert.Equal(2, C(f, "Lst_Lancto").Items.Count)
+               End Sub)
+        Assert.Equal(7.5, N("SELECT media_km_litro FROM custo_combustivel WHERE id_requisicao = 7 AND km_rodado = 300 AND valor_total = 200"))
+        Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_combustivel WHERE id_requisicao IS NULL AND km_rodado = 200"))
+        Assert.NotNull(Banco.Valor("SELECT data_baixa FROM requisicao WHERE id = 7"))
+    End Sub
+
+    ''' <summary>Types an odometer reading, litres and unit price, leaving each box, and adds the entry.</summary>
+    Private Shared Sub Lancar(f As Form, km As String, litros As String, preco As String)
+        Dim valores = {km, litros, preco}
+        Dim caixas = {"Txt_KmOdometro", "Txt_Quantidade", "Txt_Valor_Unitario"}
+        For i = 0 To 2
+            C(f, caixas(i)).Focus()
+            C(f, caixas(i)).Text = valores(i)
+            C(f, "Txt_Codigo_Veiculo").Focus()
+        Next
+        C(f, "Btn_Add_Lancto").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub RequisicaoCombustivel_SalvaECancela()
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmRequisicaoCombustivel)()
+                   For Each veiculo In {1, 2}
+                       C(f, "btNovo").PerformClick()
+                       f.LocalizarVeiculo(veiculo)
+                       C(f, "cmbRequisitante").Text = "Ana"
+                       C(f, "cmbMotorista").Text = "Bruno"
+                       C(f, "btSalvar").PerformClick()
+                   Next
+                   C(f, "btCancelar").PerformClick()
+                   Assert.StartsWith("Cancelada em", C(f, "lblSituacao").Text)
+                   Assert.False(C(f, "btSalvar").Enabled)
+               End Sub)
+        Assert.Equal(2.0, N("SELECT COUNT(*) FROM requisicao WHERE descricao_motorista = 'Bruno'"))
+        Assert.Equal("XYZ9876", Banco.Valor("SELECT placa FROM requisicao WHERE data_cancelamento IS NOT NULL"))
+    End Sub
+
+    <Fact>
+    Public Sub PesquisaCusto_AbreOCustoEscolhido()
+        Banco.Executar("INSERT INTO custo_outros (id, data, id_tipo_custo, descricao_tipo_custo, valor, id_veiculo, descricao_veiculo) VALUES " &
+                       "(31, CURRENT_DATE(), 1, 'Troca de óleo', 10, 1, 'Caminhão Munck'), (32, CURRENT_DATE(), 2, 'Pneus', 20, 2, 'Picape')")
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmPesquisaCusto)()
+                   C(f, "btPesquisar").PerformClick()
+                   Assert.Equal(2, C(f, "lvCustos").Items.Count)
+                   C(f, "txtVeiculo").Text = "Picape"
+                   C(f, "btPesquisar").PerformClick()
+                   C(f, "lvCustos").Items(0).Selected = True
+                   C(f, "btAbrir").PerformClick()
+                   Dim custo = Application.OpenForms.OfType(Of frmLancamentoCusto)().Last()
+                   Assert.Equal("00032", C(custo, "Txt_Codigo_Custo").Text)
+                   Assert.Equal("Picape", C(custo, "Txt_Descricao_Veiculo").Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ManutencaoPeriodica_ListaVencidasEConclui()
+        Banco.Executar("INSERT INTO manutencao_periodica (id, id_veiculo, descricao_veiculo, id_tipo_custo, data_proxima_manutencao_periodica, km_proxima_manutencao_periodica) VALUES " &
+                       "(1, 1, 'Caminhão Munck', 1, CURRENT_DATE() + INTERVAL 10 DAY, 20000), (2, 2, 'Picape', 2, CURRENT_DATE() + INTERVAL 100 DAY, 6000), " &
+                       "(3, 1, 'Caminhão Munck', 2, CURRENT_DATE() + INTERVAL 100 DAY, 20000)")
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmManutencaoPeriodica)()
+                   Assert.Equal({"00001", "00002"}, C(f, "lvManutencao").Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(s) s).ToArray())
+                   f.Localizar(2)
+                   C(f, "btConcluir").PerformClick()
+                   Assert.Equal(1, C(f, "lvManutencao").Items.Count)
+               End Sub)
+        Assert.NotNull(Banco.Valor("SELECT data_manutencao_concluida FROM manutencao_periodica WHERE id = 2"))
+    End Sub
+
+    <Fact>
+    Public Sub MovtoColaborador_SalvaLocalizaExcluiEChecaACOC()
+        Banco.Executar("DELETE FROM vida.cad_ordem; DELETE FROM tipo_movto")
+        Banco.Executar("INSERT INTO tipo_movto (id, descricao) VALUES (1, 'Hora normal')")
+        Banco.Executar("INSERT INTO vida.cad_ordem (id_ordem, cod_ordem, sub_ordem, descricao, modelo_ordem, acoc_dt_emissao) VALUES " &
+                       "(1, 'O1', 'S1', 'Rede nova', 'ODI', NULL), (2, 'O2', 'S2', 'Poste', 'ODI', '2000-01-01')")
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmMovtoColaborador)()
+                   For Each colaborador In {1, 2}
+                       C(f, "btNovo").PerformClick()
+                       C(f, "cmbTipoOrdem").SelectedItem = "ODI"
+                       C(f, "cmbTipoMovto").SelectedIndex = 0
+                       f.LocalizarOrdem(1)
+                       f.LocalizarColaborador(colaborador)
+                       C(f, "txtQuantidadeHoras").Text = "8"
+                       C(f, "btSalvar").PerformClick()
+                   Next
+                   f.LocalizarMovimento(N("SELECT MIN(id) FROM movto_colaborador"))
+                   Assert.Equal("Ana", C(f, "txtDescricaoColaborador").Text)
+                   C(f, "btExcluir").PerformClick()
+                   f.LocalizarOrdem(2)
+                   Assert.Equal("", C(f, "txtCodigoOrdemPrincipal").Text)
+               End Sub)
+        Assert.Equal(1.0, N("SELECT COUNT(*) FROM movto_colaborador WHERE quantidade_horas = 8 AND ordem = 'O1'"))
+        Assert.Equal("Bruno", Banco.Valor("SELECT nome_colaborador FROM movto_colaborador"))
+        Assert.Contains("Esta ordem não pode ser utilizada pois o ACOC já foi emitido!", Ui.Mensagens)
+    End Sub
+
+    <Fact>
+    Public Sub MovimentoSalario_SalvaLocalizaEExclui()
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmMovimentoSalario)()
+                   For Each colaborador In {1, 2}
+                       C(f, "btNovo").PerformClick()
+                       f.LocalizarColaborador(colaborador)
+                       C(f, "txtSalarioVantagens").Text = "2000"
+                       C(f, "txtInss").Text = "200"
+                       C(f, "txtHorasMes").Text = "220"
+                       C(f, "btSalvar").PerformClick()
+                   Next
+                   f.Localizar(N("SELECT id FROM colaborador_salario WHERE id_colaborador = 1"))
+                   Assert.Equal("Ana", C(f, "txtNomeColaborador").Text)
+                   C(f, "btExcluir").PerformClick()
+               End Sub)
+        Assert.Equal(10.0, N("SELECT custo_hora FROM colaborador_salario WHERE id_colaborador = 2 AND ano_mes = @p0 AND importado = 0", MesAtual))
+        Assert.Equal(1.0, N("SELECT COUNT(*) FROM colaborador_salario"))
+    End Sub
+
+    <Fact>
+    Public Sub EncerramentoMensal_FechaOMesEPreencheOsRelatorios()
+        Banco.Executar("UPDATE configuracoes SET valor = '202611' WHERE nome = 'ano_mes'")
+        Banco.Executar("INSERT INTO colaborador_salario (ano_mes, id_colaborador, custo_hora) VALUES (202611, 1, 25)")
+        Banco.Executar("INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, tipo_ordem, ordem, quantidade_horas) VALUES " &
+                       "(1, 'Ana', '2026-11-03', 1, 'ODI', 'O1', 8), (1, 'Ana', '2026-11-04', 1, 'ODI', 'O1', 4), (2, 'Bruno', '2026-11-05', 1, 'ODI', 'O1', 6), " &
+                       "(2, 'Bruno', '2026-12-01', 1, 'ODI', 'O1', 6)")
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmEncerramentoMensal)()
+                   Assert.Equal("11/2026", C(f, "lblMes").Text)
+                   C(f, "btEncerrar").PerformClick()
+                   Assert.Equal("12/2026", C(f, "lblMes").Text)
+                   Dim r = Abrir(Of frmRelatorioMemoriaCalculoHH)()
+                   Assert.Contains("11/2026", C(r, "cmbMesAno").Items.Cast(Of Object)().Select(Function(i) i.ToString()))
+               End Sub)
+        Assert.Equal("202612", Banco.Valor("SELECT valor FROM configuracoes WHERE nome = 'ano_mes'"))
+        Assert.Equal(300.0, N("SELECT valor_total FROM mensal_colaborador WHERE ano_mes = 202611 AND id_colaborador = 1 AND quantidade_horas = 12"))
+        Assert.Equal(6.0, N("SELECT SUM(quantidade_horas) FROM mensal_colaborador WHERE ano_mes = 202611 AND id_colaborador = 2"))
+        Assert.Equal(300.0, N("SELECT valor_total FROM mensal WHERE ano_mes = 202611 AND tipo = 'HOMEMHORA' AND modelo_ordem = 'ODI'"))
+    End Sub
+
+    <Fact>
+    Public Sub PlanilhaDeSalarios_GeraEImporta()
+        Dim arquivo = Path.Combine(Path.GetTempPath(), "salarios_teste.csv")
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmGeracaoPlanilhaSalarios)()
+                   C(f, "txtArquivo").Text = arquivo
+                   C(f, "btGerar").PerformClick()
+               End Sub)
+        Dim linhas = File.ReadAllLines(arquivo)
+        Assert.Equal(3, linhas.Length)
+        ' The sheet filled in: salário 2000, INSS 200 and 220 hours for each collaborator.
+        For i = 1 To 2
+            Dim campos = linhas(i).Split(";"c)
+            campos(3) = "2000" : campos(7) = "200" : campos(13) = "220"
+            linhas(i) = String.Join(";", campos)
+        Next
+        File.WriteAllLines(arquivo, linhas)
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmImportacaoSalario)()
+                   C(f, "txtArquivo").Text = arquivo
+                   C(f, "btImportar").PerformClick()
+                   Assert.Equal(2, C(f, "lvSalarios").Items.Count)
+               End Sub)
+        Assert.Equal({"2 salários importados."}, Ui.Mensagens)
+        Assert.Equal(2.0, N("SELECT COUNT(*) FROM colaborador_salario WHERE ano_mes = @p0 AND importado = 1 AND custo_hora = 10", MesAtual))
+    End Sub
+
+End Class
