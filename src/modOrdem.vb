@@ -1,6 +1,6 @@
 Imports Modulos
 
-Module modOrdem
+Public Module modOrdem
 
     ''' <summary>
     ''' True when the order's ACOC emission keeps it from being used: the date lies outside the open

@@ -24,6 +24,10 @@ Public Class Banco
                 cmd.ExecuteNonQuery()
             End Using
         End Using
+        ' The tests run as the seeded admin, logged in as frmLogin does it.
+        Dim rs As New ADODB.Recordset
+        Modulos.classMySQL.Consultar("SELECT * FROM `nss`.`usuario` WHERE `login` = @p0", rs, {"admin"})
+        Modulos.classPrincipal.usuario = New Modulos.classUsuario With {.id = rs("id").Value, .nome = rs("nome").Value, .login = rs("login").Value, .senha = rs("senha").Value, .perfil_menus = rs("perfil_menus").Value}
     End Sub
 
     ''' <summary>Runs SQL on the server, outside the program's connection.</summary>
