@@ -3,7 +3,7 @@ CREATE DATABASE veiculos;
 USE veiculos;
 CREATE TABLE configuracoes (nome VARCHAR(100) PRIMARY KEY, valor VARCHAR(255));
 -- Modulos.classPrincipal: GravaRastreamento's tracking rows; frmJustificativa's justifications
-CREATE TABLE rastreamento (id INT AUTO_INCREMENT PRIMARY KEY, id_usuario INT, nome_usuario VARCHAR(100), data_hora DATETIME, computador VARCHAR(100), operacao TEXT);
+CREATE TABLE rastreamento (id INT AUTO_INCREMENT PRIMARY KEY, id_usuario INT, nome_usuario VARCHAR(100), data_hora DATETIME, maquina VARCHAR(100), descricao TEXT);
 CREATE TABLE vida_justificativa (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT, justificativa TEXT, id_usuario INT, nome_usuario VARCHAR(100), data_hora_usuario DATETIME);
 -- nss: the users (classPrincipal.usuario)
 DROP DATABASE IF EXISTS nss;

@@ -8,9 +8,9 @@ Namespace Modulos
     Partial Public Class classPrincipal
 
         ''' <summary>Writes a tracking row: the user, the server's date and time, this machine and the text.</summary>
-        Public Shared Sub GravaRastreamento(ByVal strOperacao As String)
-            classMySQL.Executar("INSERT INTO `rastreamento` (`id_usuario`, `nome_usuario`, `data_hora`, `computador`, `operacao`) VALUES (@p0, @p1, NOW(), @p2, @p3)",
-                                {usuario.id, usuario.nome, Environment.MachineName, strOperacao})
+        Public Shared Sub GravaRastreamento(ByVal strDescricao As String)
+            classMySQL.Executar("INSERT INTO `rastreamento` (`id_usuario`, `nome_usuario`, `data_hora`, `maquina`, `descricao`) VALUES (@p0, @p1, NOW(), @p2, @p3)",
+                                {usuario.id, usuario.nome, Environment.MachineName, strDescricao})
         End Sub
 
         ''' <summary>The text with its first letter in capitals and the rest in small letters.</summary>

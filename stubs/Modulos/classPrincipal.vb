@@ -107,7 +107,7 @@ Namespace Modulos
         ''' <summary>The steps that bring an older database to this build, in order; the
         ''' `configuracoes` row versao_banco counts those already run.</summary>
         Private Shared ReadOnly atualizacoes() As String = {
-            "CREATE TABLE IF NOT EXISTS `rastreamento` (`id` INT AUTO_INCREMENT PRIMARY KEY, `id_usuario` INT, `nome_usuario` VARCHAR(100), `data_hora` DATETIME, `computador` VARCHAR(100), `operacao` TEXT)",
+            "CREATE TABLE IF NOT EXISTS `rastreamento` (`id` INT AUTO_INCREMENT PRIMARY KEY, `id_usuario` INT, `nome_usuario` VARCHAR(100), `data_hora` DATETIME, `maquina` VARCHAR(100), `descricao` TEXT)",
             "CREATE TABLE IF NOT EXISTS `vida_justificativa` (`id` INT AUTO_INCREMENT PRIMARY KEY, `ano_mes` INT, `justificativa` TEXT, `id_usuario` INT, `nome_usuario` VARCHAR(100), `data_hora_usuario` DATETIME)"}
 
         ''' <summary>Runs the steps that the database has not had yet; nothing when it is current.</summary>

@@ -48,12 +48,12 @@ Public Class ModulosTests
 
     <Fact>
     Public Sub LiteraisSqlVoltamIntactos()
-        Dim sql = "INSERT INTO rastreamento SET nome_usuario = '" & classPrincipal.SetStringMySql("O'Brien \ d'Ávila", False) & "', computador = " & classPrincipal.SetStringMySql_Id(0, "x") &
+        Dim sql = "INSERT INTO rastreamento SET nome_usuario = '" & classPrincipal.SetStringMySql("O'Brien \ d'Ávila", False) & "', maquina = " & classPrincipal.SetStringMySql_Id(0, "x") &
                   ", data_hora = '" & classPrincipal.SetDateMySql(#2026-11-30 14:05:09#, True) & "', id_usuario = " & classPrincipal.SetDoubleMySql(7.0)
         Assert.True(classMySQL.Executar(sql))
         Dim id = classPrincipal.GetLastInsertID("rastreamento")
         Assert.Equal("O'Brien \ d'Ávila", Banco.Valor("SELECT nome_usuario FROM rastreamento WHERE id = @p0", id))
-        Assert.Null(Banco.Valor("SELECT computador FROM rastreamento WHERE id = @p0", id))
+        Assert.Null(Banco.Valor("SELECT maquina FROM rastreamento WHERE id = @p0", id))
         Assert.Equal(#2026-11-30 14:05:09#, Banco.Valor("SELECT data_hora FROM rastreamento WHERE id = @p0", id))
         Assert.Equal("2026-11-30", classPrincipal.SetDateMySql(#2026-11-30 14:05:09#))
         Assert.Equal("1234.5", classPrincipal.SetDoubleMySql("1234.5"))
@@ -73,6 +73,6 @@ Public Class ModulosTests
     <Fact>
     Public Sub RastreamentoGravaUsuarioEMaquina()
         classPrincipal.GravaRastreamento("Entrou no sistema.")
-        Assert.Equal(Environment.MachineName, Banco.Valor("SELECT computador FROM rastreamento WHERE operacao = 'Entrou no sistema.' AND nome_usuario = 'Administrador' AND data_hora > NOW() - INTERVAL 1 MINUTE"))
+        Assert.Equal(Environment.MachineName, Banco.Valor("SELECT maquina FROM rastreamento WHERE descricao = 'Entrou no sistema.' AND nome_usuario = 'Administrador' AND data_hora > NOW() - INTERVAL 1 MINUTE"))
     End Sub
 End Class
