@@ -14,7 +14,7 @@ CREATE TABLE empresa (id INT AUTO_INCREMENT PRIMARY KEY, nome VARCHAR(255), logo
 
 -- GravaRastreamento writes, frmRastreamento lists
 CREATE TABLE rastreamento (id INT AUTO_INCREMENT PRIMARY KEY, id_usuario INT, nome_usuario VARCHAR(100),
-  data_hora DATETIME, computador VARCHAR(100), operacao TEXT);
+  data_hora DATETIME, maquina VARCHAR(100), descricao TEXT);
 
 CREATE TABLE veiculo (id INT AUTO_INCREMENT PRIMARY KEY, descricao VARCHAR(255), placa VARCHAR(20),
   indicativo VARCHAR(50), descricao_marca VARCHAR(255), ano VARCHAR(10), modelo VARCHAR(100),

@@ -6,7 +6,7 @@ INSERT INTO usuario (id, nome, login, senha, perfil_menus) VALUES (1, 'Administr
 USE veiculos;
 INSERT INTO empresa (id, nome, logo) VALUES (1, 'Empresa', '');
 
--- ano_mes: the open month (yyyymm)
+-- ano_mes: the open month (yyyymm); versao_banco: the steps of atualizaBancoDeDados this schema holds
 INSERT INTO configuracoes (nome, valor) VALUES
   ('ano_mes', '202612'),
   ('bd.integracao.vida', 'vida'),
@@ -14,4 +14,5 @@ INSERT INTO configuracoes (nome, valor) VALUES
   ('bd.integracao.imob', 'imob'),
   ('bd.integracao.linkcenter', 'linkcenter'),
   ('km_movimento', '500'),
-  ('ordem.comACOC', 'N');
+  ('ordem.comACOC', 'N'),
+  ('versao_banco', '2');
