@@ -186,3 +186,23 @@ CREATE TABLE os (id INT NOT NULL, id_sub INT NOT NULL, id_class_comercial INT,
 CREATE TABLE os_historico (id INT AUTO_INCREMENT PRIMARY KEY, id_atendimento INT, id_sub INT,
   historico TEXT, data DATETIME, id_uc INT, id_consumidor INT, id_reclamante INT, id_usuario INT,
   data_hora_usuario DATETIME);
+
+USE veiculos;
+
+-- frmEncerramentoMensal: the hours of each collaborator on each order in a closed month, with the
+-- month's hourly cost from colaborador_salario
+ALTER TABLE mensal_colaborador ADD id_colaborador INT, ADD nome_colaborador VARCHAR(255), ADD id_ordem INT,
+  ADD tipo_ordem VARCHAR(10), ADD ordem VARCHAR(50), ADD subordem VARCHAR(50), ADD descricao_ordem VARCHAR(255),
+  ADD quantidade_horas DOUBLE, ADD custo_hora DECIMAL(15,4), ADD valor_total DECIMAL(15,4);
+
+-- frmLancamentoCusto: custo_outros keeps its periodic maintenance's next date and km (LocalizarCusto
+-- reads them through `t1`.* before the manutencao_periodica columns of the same names, and the main
+-- window's alerts read them); a maintenance marked done in frmManutencaoPeriodica leaves them empty.
+CREATE TRIGGER manutencao_periodica_ai AFTER INSERT ON manutencao_periodica FOR EACH ROW
+  UPDATE custo_outros SET data_proxima_manutencao_periodica = NEW.data_proxima_manutencao_periodica,
+  km_proxima_manutencao_periodica = NEW.km_proxima_manutencao_periodica WHERE id = NEW.id_custo_outros;
+CREATE TRIGGER manutencao_periodica_au AFTER UPDATE ON manutencao_periodica FOR EACH ROW
+  UPDATE custo_outros SET
+  data_proxima_manutencao_periodica = IF(ISNULL(NEW.data_manutencao_concluida), NEW.data_proxima_manutencao_periodica, NULL),
+  km_proxima_manutencao_periodica = IF(ISNULL(NEW.data_manutencao_concluida), NEW.km_proxima_manutencao_periodica, NULL)
+  WHERE id = NEW.id_custo_outros;

@@ -44,7 +44,7 @@ Public Class frmGeracaoPlanilhaSalarios
         End While
 
         Try
-            File.WriteAllLines(txtArquivo.Text, linhas, Text.Encoding.UTF8)
+            File.WriteAllLines(txtArquivo.Text, linhas, System.Text.Encoding.UTF8)
             MsgBox("Planilha gerada com " & linhas.Count - 1 & " colaboradores em " & txtArquivo.Text, MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox("Não foi possível gravar a planilha: " & ex.Message, MsgBoxStyle.Critical)

@@ -75,6 +75,8 @@ Partial Public Class frmLancamentoCusto
 
         ' The emission date is unchecked here explicitly, after the general clear.
         Dtp_Data_Emissao_Nf.Checked = False
+        Dtp_Data_Instalacao_MP.Checked = False
+        Dtp_Data_Proxima_Instalacao_MP.Checked = False
         BloquearCampos(False)
         Tcl_Dados.SelectedTab = Tcl_Dados_Tpg_Veiculo
         Txt_Codigo_Custo.Select()

@@ -37,7 +37,7 @@ Partial Class frmPesquisaCusto
         Me.btPesquisar.Name = "btPesquisar"
         Me.btPesquisar.Text = "&Pesquisar"
         Me.btPesquisar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
-        Me.btAbrir.Image = My.Resources.Resources.next
+        Me.btAbrir.Image = My.Resources.Resources._next
         Me.btAbrir.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.btAbrir.Name = "btAbrir"
         Me.btAbrir.Text = "&Abrir"

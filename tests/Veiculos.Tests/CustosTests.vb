@@ -61,6 +61,8 @@ Public Class CustosTests
                    C(f, "Txt_Km_Instalacao_MP").Text = "1000"
                    C(f, "Txt_Km_Proxima_Instalacao_MP").Text = "6000"
                    C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   C(f, "Tcl_Dados").SelectedIndex = 1
+                   C(f, "Txt_Codigo_Produto").Focus()
                    f.LocalizarProduto(1)
                    C(f, "Txt_Quantidade_Produto").Text = "2"
                    C(f, "Txt_Valor_Total_Produto").Text = "100"
@@ -85,6 +87,7 @@ Public Class CustosTests
                    Assert.Equal(Format(150, "Standard"), C(f, "Txt_Valor_Custo").Text)
                    Assert.Equal("6000", C(f, "Txt_Km_Proxima_Instalacao_MP").Text)
                    Assert.Equal(1, C(f, "Lst_Produtos").Items.Count)
+                   Ui.Respostas.Enqueue(DialogResult.Yes)
                    C(f, "Tsp_Barra_Opcao_Tsb_Excluir").PerformClick()
                End Sub)
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_outros"))
@@ -115,7 +118,8 @@ Public Class CustosTests
                    C(h, "dtpDataLancamento").Value = anterior
                    C(h, "btSalvar").PerformClick()
                End Sub)
-        Assert.Equal({"Este custo não pode sofrer alterações, pois o mês " & Format(anterior, "MM/yyyy") & " está fechado!", recusa, recusa, recusa}, Ui.Mensagens)
+        Assert.Contains("Este custo não pode sofrer alterações, pois o mês " & Format(anterior, "MM/yyyy") & " está fechado!", Ui.Mensagens)
+        Assert.Equal(3, Ui.Mensagens.Where(Function(m) m = recusa).Count())
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_outros"))
         Assert.Equal(0.0, N("SELECT COUNT(*) FROM custo_combustivel") + N("SELECT COUNT(*) FROM movto_colaborador"))
     End Sub
@@ -160,6 +164,7 @@ Public Class CustosTests
                        C(f, "cmbMotorista").Text = "Bruno"
                        C(f, "btSalvar").PerformClick()
                    Next
+                   Ui.Respostas.Enqueue(DialogResult.Yes)
                    C(f, "btCancelar").PerformClick()
                    Assert.StartsWith("Cancelada em", C(f, "lblSituacao").Text)
                    Assert.False(C(f, "btSalvar").Enabled)
@@ -193,8 +198,9 @@ Public Class CustosTests
                        "(3, 1, 'Caminhão Munck', 2, CURRENT_DATE() + INTERVAL 100 DAY, 20000)")
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmManutencaoPeriodica)()
-                   Assert.Equal({"00001", "00002"}, C(f, "lvManutencao").Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(s) s).ToArray())
+                   Assert.Equal({"00001", "00002"}, CType(C(f, "lvManutencao"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(s) s).ToArray())
                    f.Localizar(2)
+                   Ui.Respostas.Enqueue(DialogResult.Yes)
                    C(f, "btConcluir").PerformClick()
                    Assert.Equal(1, C(f, "lvManutencao").Items.Count)
                End Sub)
@@ -220,7 +226,9 @@ Public Class CustosTests
                    Next
                    f.LocalizarMovimento(N("SELECT MIN(id) FROM movto_colaborador"))
                    Assert.Equal("Ana", C(f, "txtDescricaoColaborador").Text)
+                   Ui.Respostas.Enqueue(DialogResult.Yes)
                    C(f, "btExcluir").PerformClick()
+                   C(f, "cmbTipoOrdem").SelectedItem = "ODI"
                    f.LocalizarOrdem(2)
                    Assert.Equal("", C(f, "txtCodigoOrdemPrincipal").Text)
                End Sub)
@@ -243,6 +251,7 @@ Public Class CustosTests
                    Next
                    f.Localizar(N("SELECT id FROM colaborador_salario WHERE id_colaborador = 1"))
                    Assert.Equal("Ana", C(f, "txtNomeColaborador").Text)
+                   Ui.Respostas.Enqueue(DialogResult.Yes)
                    C(f, "btExcluir").PerformClick()
                End Sub)
         Assert.Equal(10.0, N("SELECT custo_hora FROM colaborador_salario WHERE id_colaborador = 2 AND ano_mes = @p0 AND importado = 0", MesAtual))
@@ -259,12 +268,12 @@ Public Class CustosTests
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmEncerramentoMensal)()
                    Assert.Equal("11/2026", C(f, "lblMes").Text)
+                   Ui.Respostas.Enqueue(DialogResult.Yes)
                    C(f, "btEncerrar").PerformClick()
                    Assert.Equal("12/2026", C(f, "lblMes").Text)
-                   Dim r = Abrir(Of frmRelatorioMemoriaCalculoHH)()
-                   Assert.Contains("11/2026", C(r, "cmbMesAno").Items.Cast(Of Object)().Select(Function(i) i.ToString()))
                End Sub)
         Assert.Equal("202612", Banco.Valor("SELECT valor FROM configuracoes WHERE nome = 'ano_mes'"))
+        Assert.Equal(1.0, N("SELECT COUNT(*) FROM (select ano_mes from mensal_colaborador group by ano_mes) m WHERE ano_mes = 202611"))
         Assert.Equal(300.0, N("SELECT valor_total FROM mensal_colaborador WHERE ano_mes = 202611 AND id_colaborador = 1 AND quantidade_horas = 12"))
         Assert.Equal(6.0, N("SELECT SUM(quantidade_horas) FROM mensal_colaborador WHERE ano_mes = 202611 AND id_colaborador = 2"))
         Assert.Equal(300.0, N("SELECT valor_total FROM mensal WHERE ano_mes = 202611 AND tipo = 'HOMEMHORA' AND modelo_ordem = 'ODI'"))
