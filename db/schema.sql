@@ -122,7 +122,9 @@ CREATE TABLE colaborador_salario (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT
 CREATE TABLE mensal (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT, tipo VARCHAR(50),
   modelo_ordem VARCHAR(10), valor_total DECIMAL(15,4));
 
-CREATE TABLE mensal_colaborador (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT);
+CREATE TABLE mensal_colaborador (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT, id_colaborador INT,
+  nome_colaborador VARCHAR(255), id_ordem INT, tipo_ordem VARCHAR(10), ordem VARCHAR(50), subordem VARCHAR(50),
+  descricao_ordem VARCHAR(255), quantidade_horas DOUBLE, custo_hora DECIMAL(15,4), valor_total DECIMAL(15,4));
 
 CREATE TABLE rel_colaborador_sintetico (id INT AUTO_INCREMENT PRIMARY KEY, nr_pizza INT, ano_mes INT,
   tipo VARCHAR(50), valor DECIMAL(15,4), id_usuario INT);
