@@ -113,7 +113,7 @@ Module modImpressao
     End Function
 
     ''' <summary>Runs the query and shows its rows in frmRelatorio, as frmRelVeiculo does.</summary>
-    Private Sub Imprimir(ByVal pForm As Form, ByVal sSQL As String, ByVal valores As Object(), ByVal sArquivo As String, ByVal sTitulo As String, ByVal sSubTitulo As String, ByVal pLote As Boolean)
+    Public Sub Imprimir(ByVal pForm As Form, ByVal sSQL As String, ByVal valores As Object(), ByVal sArquivo As String, ByVal sTitulo As String, ByVal sSubTitulo As String, ByVal pLote As Boolean)
         Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim rs As New ADODB.Recordset
         Dim frmAg As New frmAguarde

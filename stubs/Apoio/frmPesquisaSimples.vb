@@ -29,7 +29,6 @@ Namespace Apoio.UI
             Text = "Pesquisa"
             ClientSize = New Size(800, 450)
             StartPosition = FormStartPosition.CenterParent
-            KeyPreview = True
             Controls.Add(grdLista)
             Controls.Add(txtFiltro)
             Controls.Add(btSelecionar)
@@ -80,14 +79,17 @@ Namespace Apoio.UI
             Retornar()
         End Sub
 
-        Private Sub frmPesquisaSimples_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-            If e.KeyCode = Keys.Enter Then
-                e.Handled = True
+        ''' <summary>Enter chooses the current row and Esc closes, wherever the focus is.</summary>
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+            If keyData = Keys.Enter Then
                 Retornar()
-            ElseIf e.KeyCode = Keys.Escape Then
+            ElseIf keyData = Keys.Escape Then
                 Close()
+            Else
+                Return MyBase.ProcessCmdKey(msg, keyData)
             End If
-        End Sub
+            Return True
+        End Function
     End Class
 
 End Namespace

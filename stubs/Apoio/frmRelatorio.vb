@@ -10,7 +10,7 @@ Namespace Apoio.UI
         Inherits Form
 
         Public cryRpt As ReportDocument
-        Private ReadOnly lblTitulo As New Label With {.Dock = DockStyle.Top, .Height = 60, .Font = New Font(SystemFonts.DefaultFont, FontStyle.Bold)}
+        Private ReadOnly lblTitulo As New Label With {.Dock = DockStyle.Top, .AutoSize = True, .Font = New Font(SystemFonts.DefaultFont, FontStyle.Bold)}
         Private ReadOnly grdDados As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
 
         Public Sub New()
