@@ -1,0 +1,173 @@
+Imports System.Reflection
+
+''' <summary>Vehicle movements (issue 4): frmMovtoVeiculo and the forms around it.</summary>
+Public Class MovtoVeiculoTests
+    Implements IClassFixture(Of Banco)
+
+    Public Sub New()
+        Dim vida = Banco.Valor("SELECT valor FROM configuracoes WHERE nome = 'bd.integracao.vida'")
+        Banco.Executar("INSERT IGNORE INTO veiculo (id, descricao, indicativo, placa, ativo, munck, km) VALUES (1, 'MUNCK', 'V01', 'AAA1111', 1, 1, 1000), (2, 'PICAPE', 'V02', 'BBB2222', 1, 0, 500)")
+        Banco.Executar("INSERT IGNORE INTO motivo_saida (id, descricao, ativo) VALUES (1, 'SERVIÇO', 1)")
+        Banco.Executar("INSERT IGNORE INTO colaborador (id, nome, ativo) VALUES (1, 'ANA', 1), (2, 'BRUNO', 1)")
+        Banco.Executar("INSERT IGNORE INTO " & vida & ".cad_ordem (id_ordem, cod_ordem, sub_ordem, descricao, modelo_ordem) VALUES (10, 'O10', '01', 'REDE', 'ODI'), (12, 'O12', '02', 'POSTE', 'ODD')")
+    End Sub
+
+    ''' <summary>A control (or any member) of a form, by its name in the form's class.</summary>
+    Private Shared Function C(f As Object, nome As String) As Object
+        Return f.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
+    End Function
+
+    ''' <summary>A trip of the given date, vehicle, times (hh:mm), km and order type, with its crew.</summary>
+    Private Shared Sub Viagem(id As Integer, data As String, veiculo As Integer, saida As String, chegada As String, kmSaida As Integer, kmChegada As Integer,
+                              tipo As String, Optional odd As Integer = 0, Optional munck As String = Nothing, Optional cancelada As Boolean = False, Optional ParamArray equipe() As Integer)
+        Banco.Executar("INSERT INTO movto_veiculo (id, data, id_veiculo, descricao_veiculo, hora_saida, hora_chegada, munck_inicio, munck_fim, km_saida, km_chegada, tipo, odd, id_ordem, data_cancelamento) " &
+                       "VALUES (@p0, @p1, @p2, IF(@p2 = 1, 'MUNCK', 'PICAPE'), CONCAT(@p1, ' ', @p3), CONCAT(@p1, ' ', @p4), CONCAT(@p1, ' ', @p3), IF(@p5 IS NULL, NULL, CONCAT(@p1, ' ', @p5)), @p6, @p7, @p8, @p9, IF(@p8 IS NULL, NULL, 12), IF(@p10, NOW(), NULL))",
+                       id, data, veiculo, saida, chegada, munck, kmSaida, kmChegada, tipo, odd, cancelada)
+        If tipo IsNot Nothing Then Banco.Executar("INSERT INTO movto_veiculo_ordem (id_movto_veiculo, id_ordem, tipo) VALUES (@p0, 12, @p1)", id, tipo)
+        For Each colaborador In equipe
+            Banco.Executar("INSERT INTO movto_veiculo_det (id_movto_veiculo, id_colaborador, nome_colaborador) SELECT @p0, id, nome FROM colaborador WHERE id = @p1", id, colaborador)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Viagem_SalvaComEquipeEOrdem_LocalizaEInutiliza()
+        Viagem(900, "2026-12-02", 2, "07:00", "08:00", 500, 510, Nothing)
+        Dim id As Integer = 0
+        Ui.Run(Sub()
+                   Dim localizar = Ui.Abrir(Of frmLocalizarMovtoVeiculo)()
+                   C(localizar, "btNovo").PerformClick()
+                   Dim f = Application.OpenForms.OfType(Of frmMovtoVeiculo)().Last()
+                   f.LocalizarVeiculoID(1)
+                   C(f, "Dtp_Data_Saida").Value = New Date(2026, 12, 5)
+                   C(f, "Dtp_Data_Chegada").Value = New Date(2026, 12, 5)
+                   C(f, "Txt_Hora_Saida").Text = "08:00"
+                   C(f, "Txt_Hora_Chegada").Text = "12:30"
+                   C(f, "Txt_Km_Saida").Text = "1000"
+                   C(f, "Txt_Km_Chegada").Text = "1120"
+                   C(f, "Cmb_Motivo_Saida").SelectedIndex = 0
+                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   id = CInt(C(f, "Txt_Codigo_Principal").Text)
+                   f.LocalizarOrdem(10)
+                   C(f, "Btn_Add_Ordem").PerformClick()
+                   C(f, "Tcl_Dados").SelectedTab = C(f, "Tcl_Dados_Tpg_Info_Complementares")
+                   For Each colaborador In {1, 2}
+                       f.LocalizarColaborador(colaborador)
+                       C(f, "Btn_Add_Colaborador").PerformClick()
+                   Next
+                   f.Close()
+                   C(localizar, "dtpDataInicio").Value = New Date(2026, 12, 1)
+                   C(localizar, "dtpDataFim").Value = New Date(2026, 12, 31)
+                   C(localizar, "btPesquisar").PerformClick()
+                   Dim lista As ListView = C(localizar, "lvMovimentos")
+                   Assert.Equal(2, lista.Items.Count)
+                   lista.Items.Cast(Of ListViewItem)().Single(Function(i) Val(i.Text) = id).Selected = True
+                   C(localizar, "btAbrir").PerformClick()
+               End Sub)
+        Assert.Contains("Registro salvo com sucesso.", Ui.Mensagens)
+        Assert.Equal(1120.0, CDbl(Banco.Valor("SELECT km_chegada FROM movto_veiculo WHERE id = @p0", id)))
+        Assert.Equal("12:30", CDate(Banco.Valor("SELECT hora_chegada FROM movto_veiculo WHERE id = @p0", id)).ToString("HH:mm"))
+        Ui.Run(Sub()
+                   Dim f = Application.OpenForms.OfType(Of frmMovtoVeiculo)().Last()
+                   Assert.Equal(id, CInt(C(f, "Txt_Codigo_Principal").Text))
+                   Assert.Equal("V01", C(f, "Txt_Indicativo").Text)
+                   Assert.Equal({"ANA", "BRUNO"}, CType(C(f, "Lst_Colaboradores"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+                   Assert.Equal("O10", CType(C(f, "Lst_Ordem"), ListView).Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
+                   Assert.Equal("ODI", C(f, "Txt_Tipo_Ordem_Cabec").Text)
+                   Dim dialogo As New Timer With {.Interval = 100, .Enabled = True}
+                   AddHandler dialogo.Tick, Sub()
+                                                Dim d = Application.OpenForms.OfType(Of frmInutilizacao)().FirstOrDefault()
+                                                If d IsNot Nothing AndAlso d.Visible Then
+                                                    dialogo.Stop()
+                                                    C(d, "txtMotivo").Text = "Lançada em duplicidade"
+                                                    C(d, "btConfirmar").PerformClick()
+                                                End If
+                                            End Sub
+                   C(f, "Tsp_Barra_Opcao_Tsb_Inutilizar").PerformClick()
+                   f.Localizar(id)
+                   Assert.Equal("Inutilizado", C(f, "Sts_Barra_Situacao_Tssl_Status").Text)
+                   Assert.Equal({"INCLUSÃO", "INCLUSÃO DE COLABORADOR (ANA)", "INCLUSÃO DE COLABORADOR (BRUNO)", "INCLUSÃO DE ODI (ORDEM: O10 / SUB-ORDEM: 01)", "INUTILIZADO/CANCELADO"},
+                                CType(C(f, "Lst_Historico"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).OrderBy(Function(t) t, StringComparer.Ordinal))
+                   f.Close()
+               End Sub)
+        Assert.NotNull(Banco.Valor("SELECT data_cancelamento FROM movto_veiculo WHERE id = @p0", id))
+    End Sub
+
+    <Fact>
+    Public Sub ConsultaMovimentacao_ListaKmHorasETotaisDoPeriodo()
+        Viagem(101, "2026-11-03", 1, "08:00", "10:00", 2000, 2150, "ODI", munck:="09:30", equipe:={1, 2})
+        Viagem(102, "2026-11-04", 2, "13:00", "14:30", 500, 540, Nothing, equipe:={1})
+        Viagem(103, "2026-11-05", 1, "08:00", "09:00", 2150, 2250, "ODD", cancelada:=True, equipe:={2})
+        Ui.Run(Sub()
+                   Dim f = Ui.Abrir(Of frmConsultaMovimentacao)()
+                   C(f, "dtpDataInicio").Value = New Date(2026, 11, 1)
+                   C(f, "dtpDataFim").Value = New Date(2026, 11, 30)
+                   C(f, "btListar").PerformClick()
+                   Assert.Equal(2, C(f, "lvVeiculos").Items.Count)
+                   Assert.Equal(Format(190, "#,##0.00"), C(f, "txtTotalKm").Text)
+                   Assert.Equal("00101", C(f, "lvVeiculosOdi").Items(0).Text)
+                   Assert.Equal(Format(150, "#,##0.00"), C(f, "txtTotalKmOdi").Text)
+                   Assert.Equal(Format(40, "#,##0.00"), C(f, "txtTotalKmSemOrdem").Text)
+                   Assert.Equal(0, C(f, "lvVeiculosOdd").Items.Count)
+                   Assert.Equal(Format(1.5, "#,##0.00"), C(f, "txtTotalMunckHoraOdi").Text)
+                   Assert.Equal(Format(5.5, "#,##0.00"), C(f, "txtTotalHomemHora").Text)
+                   Assert.Equal(Format(4, "#,##0.00"), C(f, "txtTotalHomemHoraOdi").Text)
+                   Assert.Equal({"ANA", Format(2, "#,##0.00"), Format(0, "#,##0.00"), Format(0, "#,##0.00"), Format(1.5, "#,##0.00"), Format(3.5, "#,##0.00")},
+                                CType(C(f, "lvColaboradores"), ListView).Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Skip(1).Select(Function(i) i.Text))
+                   f.LocalizarOrdem(12)
+                   C(f, "btListar").PerformClick()
+                   Assert.Equal(Format(150, "#,##0.00"), C(f, "txtTotalKm").Text)
+                   C(f, "btLimparOrdem").PerformClick()
+                   C(f, "cbColaborador").SelectedIndex = 2
+                   Assert.Equal(Format(2, "#,##0.00"), C(f, "txtTotalHomemHora").Text)
+                   C(f, "dtpDataInicio").Value = New Date(2026, 10, 1)
+                   C(f, "dtpDataFim").Value = New Date(2026, 10, 31)
+                   C(f, "btListar").PerformClick()
+                   Assert.Equal(0, C(f, "lvVeiculos").Items.Count)
+                   Assert.Equal(0, C(f, "lvColaboradores").Items.Count)
+                   Assert.Equal(Format(0, "#,##0.00"), C(f, "txtTotalKm").Text)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PesquisaOrdem_ListaVeiculosEColaboradoresDaOrdem()
+        Viagem(201, "2026-10-03", 1, "08:00", "09:00", 100, 130, "ODD")
+        Viagem(202, "2026-10-04", 2, "08:00", "09:00", 200, 210, "ODD")
+        Banco.Executar("INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, descricao_evento, quantidade_horas) VALUES (1, 'ANA', '2026-10-03', 12, 'NORMAL', 3), (2, 'BRUNO', '2026-10-04', 12, 'EXTRA', 2)")
+        Ui.Run(Sub()
+                   Dim f = Ui.Abrir(Of frmPesquisaOrdem)()
+                   f.LocalizarOrdem(12)
+                   Assert.Equal("O12", C(f, "txtOrdem").Text)
+                   Assert.Equal({"00201", "00202"}, CType(C(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                   Assert.Equal({"ANA", "BRUNO"}, CType(C(f, "lvColaboradores"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AgendaVeiculo_AdicionaERemoveAgendamentos()
+        Banco.Executar("INSERT INTO tipo_agenda (id, descricao) VALUES (1, 'REVISÃO'), (2, 'VIAGEM')")
+        Ui.Run(Sub()
+                   Dim f = Ui.Abrir(Of frmAgendaVeiculo)()
+                   C(f, "dtpData").Value = New Date(2026, 12, 10)
+                   C(f, "btAdicionar").PerformClick()
+                   Assert.Single(Ui.Mensagens)
+                   For n = 0 To 1
+                       C(f, "cbVeiculo").SelectedIndex = n
+                       C(f, "cbTipoAgenda").SelectedIndex = n
+                       C(f, "txtDescricao").Text = "Agendamento " & n
+                       C(f, "btAdicionar").PerformClick()
+                   Next
+                   Dim lista As ListView = C(f, "lvAgenda")
+                   Assert.Equal({"REVISÃO", "VIAGEM"}, lista.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text))
+                   lista.Items(0).Selected = True
+                   C(f, "btRemover").PerformClick()
+                   Assert.Equal("Agendamento 1", lista.Items.Cast(Of ListViewItem)().Single().SubItems(4).Text)
+                   C(f, "dtpData").Value = New Date(2026, 12, 11)
+                   Assert.Equal(0, lista.Items.Count)
+                   f.Close()
+               End Sub)
+        Assert.Equal(1L, CLng(Banco.Valor("SELECT COUNT(*) FROM agenda_veiculo WHERE data = '2026-12-10' AND id_veiculo = 2 AND id_tipo_agenda = 2")))
+    End Sub
+
+End Class
