@@ -27,9 +27,9 @@ Partial Class frmAgendaVeiculo
         Me.Label1 = New System.Windows.Forms.Label With {.Location = New System.Drawing.Point(10, 22), .AutoSize = True, .Text = "Data:"}
         Me.dtpData = New System.Windows.Forms.DateTimePicker With {.Location = New System.Drawing.Point(80, 18), .Width = 100, .Format = System.Windows.Forms.DateTimePickerFormat.Short}
         Me.Label2 = New System.Windows.Forms.Label With {.Location = New System.Drawing.Point(190, 22), .AutoSize = True, .Text = "Veículo:"}
-        Me.cbVeiculo = New System.Windows.Forms.ComboBox With {.Location = New System.Drawing.Point(245, 18), .Width = 250, .DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList}
+        Me.cbVeiculo = New System.Windows.Forms.ComboBox With {.Location = New System.Drawing.Point(245, 18), .Width = 250, .DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList, .AccessibleDescription = "Veículo"}
         Me.Label3 = New System.Windows.Forms.Label With {.Location = New System.Drawing.Point(10, 50), .AutoSize = True, .Text = "Tipo agenda:"}
-        Me.cbTipoAgenda = New System.Windows.Forms.ComboBox With {.Location = New System.Drawing.Point(80, 46), .Width = 200, .DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList}
+        Me.cbTipoAgenda = New System.Windows.Forms.ComboBox With {.Location = New System.Drawing.Point(80, 46), .Width = 200, .DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList, .AccessibleDescription = "Tipo de agenda"}
         Me.Label4 = New System.Windows.Forms.Label With {.Location = New System.Drawing.Point(290, 50), .AutoSize = True, .Text = "Descrição:"}
         Me.txtDescricao = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(355, 46), .Width = 300, .MaxLength = 255}
         Me.lvAgenda = New System.Windows.Forms.ListView With {.Dock = System.Windows.Forms.DockStyle.Fill, .View = System.Windows.Forms.View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False}

@@ -4,12 +4,14 @@ Imports System.Reflection
 Public Class MovtoVeiculoTests
     Implements IClassFixture(Of Banco)
 
+    Private ReadOnly vida As String
+
     Public Sub New()
-        Dim vida = Banco.Valor("SELECT valor FROM configuracoes WHERE nome = 'bd.integracao.vida'")
+        vida = Banco.Valor("SELECT valor FROM configuracoes WHERE nome = 'bd.integracao.vida'")
         Banco.Executar("INSERT IGNORE INTO veiculo (id, descricao, indicativo, placa, ativo, munck, km) VALUES (1, 'MUNCK', 'V01', 'AAA1111', 1, 1, 1000), (2, 'PICAPE', 'V02', 'BBB2222', 1, 0, 500)")
         Banco.Executar("INSERT IGNORE INTO motivo_saida (id, descricao, ativo) VALUES (1, 'SERVIÇO', 1)")
         Banco.Executar("INSERT IGNORE INTO colaborador (id, nome, ativo) VALUES (1, 'ANA', 1), (2, 'BRUNO', 1)")
-        Banco.Executar("INSERT IGNORE INTO " & vida & ".cad_ordem (id_ordem, cod_ordem, sub_ordem, descricao, modelo_ordem) VALUES (10, 'O10', '01', 'REDE', 'ODI'), (12, 'O12', '02', 'POSTE', 'ODD')")
+        Banco.Executar("INSERT IGNORE INTO " & vida & ".cad_ordem (id_ordem, cod_ordem, sub_ordem, descricao, modelo_ordem) VALUES (10, 'O10', '01', 'REDE', 'ODI'), (12, 'O12', '02', 'POSTE', 'ODD'), (14, 'O14', '01', 'PODA', 'ODD')")
     End Sub
 
     ''' <summary>A control (or any member) of a form, by its name in the form's class.</summary>
@@ -19,12 +21,12 @@ Public Class MovtoVeiculoTests
 
     ''' <summary>A trip of the given date, vehicle, times (hh:mm), km and order type, with its crew.</summary>
     Private Shared Sub Viagem(id As Integer, data As String, veiculo As Integer, saida As String, chegada As String, kmSaida As Integer, kmChegada As Integer,
-                              tipo As String, Optional odd As Integer = 0, Optional munck As String = Nothing, Optional cancelada As Boolean = False, Optional ParamArray equipe() As Integer)
+                              tipo As String, Optional ordem As Integer = 12, Optional munck As String = Nothing, Optional cancelada As Boolean = False, Optional equipe As Integer() = Nothing)
         Banco.Executar("INSERT INTO movto_veiculo (id, data, id_veiculo, descricao_veiculo, hora_saida, hora_chegada, munck_inicio, munck_fim, km_saida, km_chegada, tipo, odd, id_ordem, data_cancelamento) " &
-                       "VALUES (@p0, @p1, @p2, IF(@p2 = 1, 'MUNCK', 'PICAPE'), CONCAT(@p1, ' ', @p3), CONCAT(@p1, ' ', @p4), CONCAT(@p1, ' ', @p3), IF(@p5 IS NULL, NULL, CONCAT(@p1, ' ', @p5)), @p6, @p7, @p8, @p9, IF(@p8 IS NULL, NULL, 12), IF(@p10, NOW(), NULL))",
-                       id, data, veiculo, saida, chegada, munck, kmSaida, kmChegada, tipo, odd, cancelada)
-        If tipo IsNot Nothing Then Banco.Executar("INSERT INTO movto_veiculo_ordem (id_movto_veiculo, id_ordem, tipo) VALUES (@p0, 12, @p1)", id, tipo)
-        For Each colaborador In equipe
+                       "VALUES (@p0, @p1, @p2, IF(@p2 = 1, 'MUNCK', 'PICAPE'), CONCAT(@p1, ' ', @p3), CONCAT(@p1, ' ', @p4), CONCAT(@p1, ' ', @p3), IF(@p5 IS NULL, NULL, CONCAT(@p1, ' ', @p5)), @p6, @p7, @p8, 0, IF(@p8 IS NULL, NULL, @p9), IF(@p10, NOW(), NULL))",
+                       id, data, veiculo, saida, chegada, munck, kmSaida, kmChegada, tipo, ordem, cancelada)
+        If tipo IsNot Nothing Then Banco.Executar("INSERT INTO movto_veiculo_ordem (id_movto_veiculo, id_ordem, tipo) VALUES (@p0, @p1, @p2)", id, ordem, tipo)
+        For Each colaborador In If(equipe, {})
             Banco.Executar("INSERT INTO movto_veiculo_det (id_movto_veiculo, id_colaborador, nome_colaborador) SELECT @p0, id, nome FROM colaborador WHERE id = @p1", id, colaborador)
         Next
     End Sub
@@ -32,6 +34,8 @@ Public Class MovtoVeiculoTests
     <Fact>
     Public Sub Viagem_SalvaComEquipeEOrdem_LocalizaEInutiliza()
         Viagem(900, "2026-12-02", 2, "07:00", "08:00", 500, 510, Nothing)
+        Dim linkcenter = Banco.Valor("SELECT valor FROM configuracoes WHERE nome = 'bd.integracao.linkcenter'")
+        Banco.Executar("INSERT INTO " & linkcenter & ".os (id, id_sub, id_uc, id_consumidor, nome) VALUES (500, 1, 7, 8, 'FALTA DE ENERGIA')")
         Dim id As Integer = 0
         Ui.Run(Sub()
                    Dim localizar = Ui.Abrir(Of frmLocalizarMovtoVeiculo)()
@@ -54,6 +58,9 @@ Public Class MovtoVeiculoTests
                        f.LocalizarColaborador(colaborador)
                        C(f, "Btn_Add_Colaborador").PerformClick()
                    Next
+                   f.LocalizarOSLinkCenter(500, 1)
+                   C(f, "Btn_Add_Os").PerformClick()
+                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
                    f.Close()
                    C(localizar, "dtpDataInicio").Value = New Date(2026, 12, 1)
                    C(localizar, "dtpDataFim").Value = New Date(2026, 12, 31)
@@ -66,6 +73,8 @@ Public Class MovtoVeiculoTests
         Assert.Contains("Registro salvo com sucesso.", Ui.Mensagens)
         Assert.Equal(1120.0, CDbl(Banco.Valor("SELECT km_chegada FROM movto_veiculo WHERE id = @p0", id)))
         Assert.Equal("12:30", CDate(Banco.Valor("SELECT hora_chegada FROM movto_veiculo WHERE id = @p0", id)).ToString("HH:mm"))
+        Assert.Contains("PROTOCOLO: 500 - FALTA DE ENERGIA", Banco.Valor("SELECT descricao FROM movto_veiculo WHERE id = @p0", id))
+        Assert.Equal(7, Banco.Valor("SELECT id_uc FROM " & linkcenter & ".os_historico WHERE id_atendimento = 500 AND id_sub = 1 AND historico = @p0", "MOVTO DE VEÍCULO " & Format(id, "00000") & " ALTERADA/ATUALIZADA"))
         Ui.Run(Sub()
                    Dim f = Application.OpenForms.OfType(Of frmMovtoVeiculo)().Last()
                    Assert.Equal(id, CInt(C(f, "Txt_Codigo_Principal").Text))
@@ -82,14 +91,36 @@ Public Class MovtoVeiculoTests
                                                     C(d, "btConfirmar").PerformClick()
                                                 End If
                                             End Sub
+                   Ui.Respostas.Enqueue(DialogResult.Yes)
                    C(f, "Tsp_Barra_Opcao_Tsb_Inutilizar").PerformClick()
                    f.Localizar(id)
                    Assert.Equal("Inutilizado", C(f, "Sts_Barra_Situacao_Tssl_Status").Text)
-                   Assert.Equal({"INCLUSÃO", "INCLUSÃO DE COLABORADOR (ANA)", "INCLUSÃO DE COLABORADOR (BRUNO)", "INCLUSÃO DE ODI (ORDEM: O10 / SUB-ORDEM: 01)", "INUTILIZADO/CANCELADO"},
+                   Assert.Equal({"ALTERAÇÃO/ATUALIZAÇÃO", "INCLUSÃO", "INCLUSÃO DE COLABORADOR (ANA)", "INCLUSÃO DE COLABORADOR (BRUNO)", "INCLUSÃO DE ODI (ORDEM: O10 / SUB-ORDEM: 01)", "INUTILIZADO/CANCELADO"},
                                 CType(C(f, "Lst_Historico"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).OrderBy(Function(t) t, StringComparer.Ordinal))
                    f.Close()
                End Sub)
         Assert.NotNull(Banco.Valor("SELECT data_cancelamento FROM movto_veiculo WHERE id = @p0", id))
+    End Sub
+
+    <Fact>
+    Public Sub Viagem_RecusaChegadaAntesDaSaidaEOrdemComACOCEmitido()
+        Banco.Executar("INSERT IGNORE INTO " & vida & ".cad_ordem (id_ordem, cod_ordem, sub_ordem, modelo_ordem, acoc_dt_emissao) VALUES (16, 'O16', '01', 'ODI', '2026-10-15')")
+        Ui.Run(Sub()
+                   Dim f = Ui.Abrir(Of frmMovtoVeiculo)()
+                   f.LocalizarVeiculoID(2)
+                   C(f, "Dtp_Data_Saida").Value = New Date(2026, 12, 5)
+                   C(f, "Dtp_Data_Chegada").Value = New Date(2026, 12, 5)
+                   C(f, "Txt_Hora_Saida").Text = "10:00"
+                   C(f, "Txt_Hora_Chegada").Text = "09:00"
+                   C(f, "Cmb_Motivo_Saida").SelectedIndex = 0
+                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   Assert.Equal("", C(f, "Txt_Codigo_Principal").Text)
+                   f.LocalizarOrdem(16)
+                   Assert.Equal("", C(f, "Txt_Codigo_Ordem").Text)
+                   f.Close()
+               End Sub)
+        Assert.Contains("A hora de chegada não pode ser anterior a hora de saída!", Ui.Mensagens)
+        Assert.Contains("Esta ordem não pode ser utilizada pois o ACOC já foi emitido!", Ui.Mensagens)
     End Sub
 
     <Fact>
@@ -113,6 +144,9 @@ Public Class MovtoVeiculoTests
                    Assert.Equal(Format(4, "#,##0.00"), C(f, "txtTotalHomemHoraOdi").Text)
                    Assert.Equal({"ANA", Format(2, "#,##0.00"), Format(0, "#,##0.00"), Format(0, "#,##0.00"), Format(1.5, "#,##0.00"), Format(3.5, "#,##0.00")},
                                 CType(C(f, "lvColaboradores"), ListView).Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Skip(1).Select(Function(i) i.Text))
+                   CType(C(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "00002").Selected = True
+                   Assert.Equal(0, C(f, "lvVeiculosOdi").Items.Count)
+                   Assert.Equal(Format(40, "#,##0.00"), C(f, "txtTotalKmSemOrdem").Text)
                    f.LocalizarOrdem(12)
                    C(f, "btListar").PerformClick()
                    Assert.Equal(Format(150, "#,##0.00"), C(f, "txtTotalKm").Text)
@@ -131,13 +165,13 @@ Public Class MovtoVeiculoTests
 
     <Fact>
     Public Sub PesquisaOrdem_ListaVeiculosEColaboradoresDaOrdem()
-        Viagem(201, "2026-10-03", 1, "08:00", "09:00", 100, 130, "ODD")
-        Viagem(202, "2026-10-04", 2, "08:00", "09:00", 200, 210, "ODD")
-        Banco.Executar("INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, descricao_evento, quantidade_horas) VALUES (1, 'ANA', '2026-10-03', 12, 'NORMAL', 3), (2, 'BRUNO', '2026-10-04', 12, 'EXTRA', 2)")
+        Viagem(201, "2026-10-03", 1, "08:00", "09:00", 100, 130, "ODD", 14)
+        Viagem(202, "2026-10-04", 2, "08:00", "09:00", 200, 210, "ODD", 14)
+        Banco.Executar("INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, descricao_evento, quantidade_horas) VALUES (1, 'ANA', '2026-10-03', 14, 'NORMAL', 3), (2, 'BRUNO', '2026-10-04', 14, 'EXTRA', 2)")
         Ui.Run(Sub()
                    Dim f = Ui.Abrir(Of frmPesquisaOrdem)()
-                   f.LocalizarOrdem(12)
-                   Assert.Equal("O12", C(f, "txtOrdem").Text)
+                   f.LocalizarOrdem(14)
+                   Assert.Equal("O14", C(f, "txtOrdem").Text)
                    Assert.Equal({"00201", "00202"}, CType(C(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
                    Assert.Equal({"ANA", "BRUNO"}, CType(C(f, "lvColaboradores"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
                    f.Close()
@@ -161,6 +195,7 @@ Public Class MovtoVeiculoTests
                    Dim lista As ListView = C(f, "lvAgenda")
                    Assert.Equal({"REVISÃO", "VIAGEM"}, lista.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text))
                    lista.Items(0).Selected = True
+                   Ui.Respostas.Enqueue(DialogResult.Yes)
                    C(f, "btRemover").PerformClick()
                    Assert.Equal("Agendamento 1", lista.Items.Cast(Of ListViewItem)().Single().SubItems(4).Text)
                    C(f, "dtpData").Value = New Date(2026, 12, 11)
