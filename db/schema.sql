@@ -186,3 +186,8 @@ CREATE TABLE os (id INT NOT NULL, id_sub INT NOT NULL, id_class_comercial INT,
 CREATE TABLE os_historico (id INT AUTO_INCREMENT PRIMARY KEY, id_atendimento INT, id_sub INT,
   historico TEXT, data DATETIME, id_uc INT, id_consumidor INT, id_reclamante INT, id_usuario INT,
   data_hora_usuario DATETIME);
+
+-- frmAgendaVeiculo: the vehicles' bookings by date, each with its tipo_agenda
+USE veiculos;
+CREATE TABLE agenda_veiculo (id INT AUTO_INCREMENT PRIMARY KEY, data DATE, id_veiculo INT, id_tipo_agenda INT,
+  descricao VARCHAR(255));
