@@ -143,7 +143,7 @@ Partial Class frmConsultaMovimentacao
         Colocar(Me.GroupBox6, Me.txtCodigoOrdem, 420, 46, 55)
         Colocar(Me.GroupBox6, Me.btPesquisarOrdem, 477, 45, 24)
         Colocar(Me.GroupBox6, Me.btLimparOrdem, 503, 45, 24)
-        Colocar(Me.GroupBox6, Me.Label10, 535, 50, 40, "Ordem:")
+        Colocar(Me.GroupBox6, Me.Label10, 535, 50, 40, "Nº:")
         Colocar(Me.GroupBox6, Me.txtOrdem, 575, 46, 100)
         Colocar(Me.GroupBox6, Me.Label11, 685, 50, 65, "Sub-ordem:")
         Colocar(Me.GroupBox6, Me.txtSubOrdem, 750, 46, 60)
