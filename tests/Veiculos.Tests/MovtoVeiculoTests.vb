@@ -82,6 +82,12 @@ Public Class MovtoVeiculoTests
                    Assert.Equal({"ANA", "BRUNO"}, CType(C(f, "Lst_Colaboradores"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
                    Assert.Equal("O10", CType(C(f, "Lst_Ordem"), ListView).Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
                    Assert.Equal("ODI", C(f, "Txt_Tipo_Ordem_Cabec").Text)
+                   C(f, "Tsp_Barra_Opcao_Tsb_Imprimir").PerformClick()
+                   Dim relatorio = Application.OpenForms.OfType(Of Apoio.UI.frmRelatorio)().Single()
+                   Dim linha = CType(relatorio.Controls.OfType(Of DataGridView)().First().DataSource, DataTable).Rows.Cast(Of DataRow)().Single()
+                   Assert.Equal("ANA, BRUNO", linha("colaboradores"))
+                   Assert.Equal(120.0, CDbl(linha("km_rodado")))
+                   relatorio.Close()
                    Dim dialogo As New Timer With {.Interval = 100, .Enabled = True}
                    AddHandler dialogo.Tick, Sub()
                                                 Dim d = Application.OpenForms.OfType(Of frmInutilizacao)().FirstOrDefault()
