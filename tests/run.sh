@@ -14,5 +14,6 @@ if [ -z "$DISPLAY" ]; then
   export DISPLAY=:97
   pgrep -f "Xvfb $DISPLAY" >/dev/null || { Xvfb $DISPLAY -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
 fi
-export MONO_IOMAP=all
+# The program is written for pt-BR (dates day first, decimal comma).
+export MONO_IOMAP=all LANG=pt_BR.UTF-8 DOTNET_CLI_UI_LANGUAGE=en
 dotnet test tests/Veiculos.Tests "$@"

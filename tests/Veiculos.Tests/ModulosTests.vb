@@ -56,7 +56,7 @@ Public Class ModulosTests
         Assert.Null(Banco.Valor("SELECT maquina FROM rastreamento WHERE id = @p0", id))
         Assert.Equal(#2026-11-30 14:05:09#, Banco.Valor("SELECT data_hora FROM rastreamento WHERE id = @p0", id))
         Assert.Equal("2026-11-30", classPrincipal.SetDateMySql(#2026-11-30 14:05:09#))
-        Assert.Equal("1234.5", classPrincipal.SetDoubleMySql("1234.5"))
+        Assert.Equal("1234.5", classPrincipal.SetDoubleMySql("1234,5"))
         Assert.Equal("'a''b'", classPrincipal.SetStringMySql_Id(3, "a'b"))
     End Sub
 

@@ -54,8 +54,8 @@ Public Module Ui
                 Mensagens.Add(CStr(campo.GetValue(f)))
                 Dim resposta = If(Respostas.Count > 0, Respostas.Dequeue(), DialogResult.None)
                 If resposta = DialogResult.None Then
-                    Dim botoes = f.Controls.OfType(Of Button)().Select(Function(b) b.DialogResult).ToList()
-                    resposta = If(botoes.Contains(DialogResult.Yes), DialogResult.Yes, DialogResult.OK)
+                    Dim botoes = CType(f.GetType().GetField("msgbox_buttons", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), MessageBoxButtons)
+                    resposta = If(botoes = MessageBoxButtons.YesNo OrElse botoes = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
                 End If
                 f.DialogResult = resposta
             End If
