@@ -1,0 +1,113 @@
+Imports Veiculos
+
+''' <summary>
+''' The reports of the Relatórios menu that the first commit lacked, each printed from its form over
+''' two seeded rows of its subject in November 2026, and over an empty period.
+''' </summary>
+Public Class RelatoriosMenuTests
+    Implements IClassFixture(Of Banco)
+
+    Private Shared ReadOnly Nov1 As New Date(2026, 11, 1), Nov30 As New Date(2026, 11, 30), Jan1 As New Date(2025, 1, 1)
+
+    Public Sub New(banco As Banco)
+        If CLng(Banco.Valor("SELECT COUNT(*) FROM veiculo")) > 0 Then Exit Sub
+        For Each sql In {
+            "INSERT INTO veiculo (id, descricao, placa, indicativo) VALUES (1, 'MUNCK', 'AAA1111', 'V1'), (2, 'PICAPE', 'BBB2222', 'V2')",
+            "INSERT INTO colaborador (id, nome, data_validade) VALUES (1, 'ANA', CURRENT_DATE + INTERVAL 5 DAY), (2, 'BRUNO', CURRENT_DATE + INTERVAL 20 DAY), (3, 'CAIO', CURRENT_DATE + INTERVAL 90 DAY)",
+            "INSERT INTO colaborador_salario (id_colaborador, ano_mes, custo_hora) VALUES (1, 202611, 10), (2, 202611, 25)",
+            "INSERT INTO movto_veiculo (id, data, id_veiculo, descricao_veiculo, indicativo, placa, hora_saida, hora_chegada, munck_inicio, munck_fim, id_motivo_saida, descricao_motivo_saida, descricao) VALUES " &
+            "(1, '2026-11-10', 1, 'MUNCK', 'V1', 'AAA1111', '2026-11-10 08:00', '2026-11-10 12:00', '2026-11-10 09:00', '2026-11-10 10:30', 1, 'ENTREGA', 'TROCA DE POSTE'), " &
+            "(2, '2026-11-20', 2, 'PICAPE', 'V2', 'BBB2222', '2026-11-20 13:00', '2026-11-20 15:00', '2026-11-20 14:00', '2026-11-20 14:30', 2, 'SERVICO', 'PODA')",
+            "INSERT INTO movto_veiculo_det (id_movto_veiculo, id_colaborador, nome_colaborador) VALUES (1, 1, 'ANA'), (2, 2, 'BRUNO')",
+            "INSERT INTO movto_veiculo_ordem (id_movto_veiculo, id_ordem, ordem, subordem, descricao) VALUES (1, 11, 'O1', '01', 'REDE A'), (2, 12, 'O2', '01', 'REDE B')",
+            "INSERT INTO movto_veiculo_os (id_movto_veiculo, id_os, protocolo, descricao) VALUES (1, 5, 111, 'OS A'), (2, 6, 222, 'OS B')",
+            "INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, ordem, subordem, descricao_ordem, quantidade_horas) VALUES (1, 'ANA', '2026-11-12', 11, 'O1', '01', 'REDE A', 3)",
+            "INSERT INTO custo_combustivel (data, id_veiculo, km_rodado, quantidade, valor_total) VALUES ('2026-11-05', 1, 300, 30, 180), ('2026-11-06', 2, 200, 25, 150)",
+            "INSERT INTO custo_outros (data, id_veiculo, valor) VALUES ('2026-11-07', 1, 120)"}
+            Banco.Executar(sql)
+        Next
+    End Sub
+
+    ''' <summary>Opens the form, prints the period and returns the columns asked for of the rows that frmRelatorio shows.</summary>
+    Private Shared Function Imprimir(Of T As {Form, New})(de As Date, ate As Date, ParamArray colunas() As String) As List(Of String)
+        Dim linhas As New List(Of String)
+        Ui.Run(Sub()
+                   Dim f As Form = Ui.Abrir(Of T)()
+                   CType(f.Controls.Find("dtpDataInicial", True)(0), DateTimePicker).Value = de
+                   CType(f.Controls.Find("dtpDataFinal", True)(0), DateTimePicker).Value = ate
+                   f.Controls.OfType(Of ToolStrip)().First().Items("btImprimir").PerformClick()
+                   For Each r In Application.OpenForms.OfType(Of Apoio.UI.frmRelatorio)().ToList()
+                       For Each l As DataRow In CType(r.Controls.OfType(Of DataGridView)().First().DataSource, DataTable).Rows
+                           linhas.Add(String.Join(" ", colunas.Select(Function(c) If(TypeOf l(c) Is Decimal OrElse TypeOf l(c) Is Double, CDbl(l(c)).ToString("0.##", Globalization.CultureInfo.InvariantCulture), l(c).ToString()))))
+                       Next
+                       r.Close()
+                   Next
+                   f.Close()
+               End Sub)
+        Return linhas
+    End Function
+
+    ''' <summary>The rows over November, and the message over an empty period.</summary>
+    Private Shared Sub Conferir(Of T As {Form, New})(esperado() As String, ParamArray colunas() As String)
+        Assert.Equal(esperado, Imprimir(Of T)(Nov1, Nov30, colunas))
+        Assert.Empty(Imprimir(Of T)(Jan1, Jan1, colunas))
+        Assert.Equal({"Sem registros para imprimir!"}, Ui.Mensagens)
+    End Sub
+
+    <Fact>
+    Public Sub CnhVencer()
+        Assert.Equal({"ANA", "BRUNO"}, Imprimir(Of frmRelCnhVencer)(Today, Today.AddDays(30), "nome"))
+        Assert.Empty(Imprimir(Of frmRelCnhVencer)(Jan1, Jan1, "nome"))
+        Assert.Equal({"Sem registros para imprimir!"}, Ui.Mensagens)
+    End Sub
+
+    <Fact>
+    Public Sub DescricaoObra()
+        Conferir(Of frmRelDescricaoObra)({"O1 TROCA DE POSTE", "O2 PODA"}, "ordem", "descricao")
+    End Sub
+
+    <Fact>
+    Public Sub VeiculosPorOS()
+        Conferir(Of frmRelVeiculosPorOS)({"111 MUNCK", "222 PICAPE"}, "protocolo", "descricao_veiculo")
+    End Sub
+
+    <Fact>
+    Public Sub CustoVeiculos()
+        Conferir(Of frmRelCustoVeiculos)({"MUNCK 180 120 300", "PICAPE 150 0 150"}, "descricao", "combustivel", "outros", "total")
+    End Sub
+
+    <Fact>
+    Public Sub MediaVeiculos()
+        Conferir(Of frmRelatioMediaVeic)({"MUNCK 300 10 1", "PICAPE 200 8 0.75"}, "descricao", "km_rodado", "media_km_litro", "custo_km")
+    End Sub
+
+    <Fact>
+    Public Sub CustoOrdem()
+        Conferir(Of frmRelCustoOrdem)({"O1 7 70", "O2 2 50"}, "ordem", "horas", "valor")
+    End Sub
+
+    <Fact>
+    Public Sub CustoColaborador()
+        Conferir(Of frmRelCustoColaborador)({"ANA 7 70", "BRUNO 2 50"}, "nome_colaborador", "horas", "valor")
+    End Sub
+
+    <Fact>
+    Public Sub MotivoCustoTotal()
+        Conferir(Of frmRelMotivoCustoTotal)({"SERVICO 50", "ENTREGA 40"}, "descricao_motivo_saida", "valor")
+    End Sub
+
+    <Fact>
+    Public Sub CustoMotivoSaida()
+        Conferir(Of frmRelCustoMotivoSaida)({"ENTREGA 4 40", "SERVICO 2 50"}, "descricao_motivo_saida", "horas", "valor")
+    End Sub
+
+    <Fact>
+    Public Sub TotalHoras()
+        Conferir(Of frmRelTotalHoras)({"O1 7", "O2 2"}, "ordem", "horas")
+    End Sub
+
+    <Fact>
+    Public Sub TotalMunck()
+        Conferir(Of frmRelTotalMunck)({"MUNCK 1.5", "PICAPE 0.5"}, "descricao_veiculo", "horas_munck")
+    End Sub
+End Class
