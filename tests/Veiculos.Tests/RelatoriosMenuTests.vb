@@ -11,7 +11,7 @@ Public Class RelatoriosMenuTests
 
     Public Sub New(banco As Banco)
         If CLng(Banco.Valor("SELECT COUNT(*) FROM veiculo")) > 0 Then Exit Sub
-        For Each sql In {
+        For Each comando In {
             "INSERT INTO veiculo (id, descricao, placa, indicativo) VALUES (1, 'MUNCK', 'AAA1111', 'V1'), (2, 'PICAPE', 'BBB2222', 'V2')",
             "INSERT INTO colaborador (id, nome, data_validade) VALUES (1, 'ANA', CURRENT_DATE + INTERVAL 5 DAY), (2, 'BRUNO', CURRENT_DATE + INTERVAL 20 DAY), (3, 'CAIO', CURRENT_DATE + INTERVAL 90 DAY)",
             "INSERT INTO colaborador_salario (id_colaborador, ano_mes, custo_hora) VALUES (1, 202611, 10), (2, 202611, 25)",
@@ -24,7 +24,7 @@ Public Class RelatoriosMenuTests
             "INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, ordem, subordem, descricao_ordem, quantidade_horas) VALUES (1, 'ANA', '2026-11-12', 11, 'O1', '01', 'REDE A', 3)",
             "INSERT INTO custo_combustivel (data, id_veiculo, km_rodado, quantidade, valor_total) VALUES ('2026-11-05', 1, 300, 30, 180), ('2026-11-06', 2, 200, 25, 150)",
             "INSERT INTO custo_outros (data, id_veiculo, valor) VALUES ('2026-11-07', 1, 120)"}
-            Banco.Executar(sql)
+            Banco.Executar(comando)
         Next
     End Sub
 
