@@ -116,7 +116,7 @@ Partial Class frmRelColabBarra
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmRelColabBarra"
-        Me.Text = "Relatório de Alocação de Custos/Horas"
+        Me.Text = "Relatório de Alocação de Custos/Horas por Colaborador"
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)

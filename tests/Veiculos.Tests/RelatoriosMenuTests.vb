@@ -14,27 +14,28 @@ Public Class RelatoriosMenuTests
         For Each comando In {
             "INSERT INTO veiculo (id, descricao, placa, indicativo) VALUES (1, 'MUNCK', 'AAA1111', 'V1'), (2, 'PICAPE', 'BBB2222', 'V2')",
             "INSERT INTO colaborador (id, nome, data_validade) VALUES (1, 'ANA', CURRENT_DATE + INTERVAL 5 DAY), (2, 'BRUNO', CURRENT_DATE + INTERVAL 20 DAY), (3, 'CAIO', CURRENT_DATE + INTERVAL 90 DAY)",
-            "INSERT INTO colaborador_salario (id_colaborador, ano_mes, custo_hora) VALUES (1, 202611, 10), (2, 202611, 25)",
+            "INSERT INTO colaborador_salario (id_colaborador, ano_mes, custo_hora, salario_vantagens) VALUES (1, 202611, 10, 1000), (2, 202611, 25, 2000)",
             "INSERT INTO movto_veiculo (id, data, id_veiculo, descricao_veiculo, indicativo, placa, hora_saida, hora_chegada, munck_inicio, munck_fim, id_motivo_saida, descricao_motivo_saida, descricao) VALUES " &
             "(1, '2026-11-10', 1, 'MUNCK', 'V1', 'AAA1111', '2026-11-10 08:00', '2026-11-10 12:00', '2026-11-10 09:00', '2026-11-10 10:30', 1, 'ENTREGA', 'TROCA DE POSTE'), " &
             "(2, '2026-11-20', 2, 'PICAPE', 'V2', 'BBB2222', '2026-11-20 13:00', '2026-11-20 15:00', '2026-11-20 14:00', '2026-11-20 14:30', 2, 'SERVICO', 'PODA')",
             "INSERT INTO movto_veiculo_det (id_movto_veiculo, id_colaborador, nome_colaborador) VALUES (1, 1, 'ANA'), (2, 2, 'BRUNO')",
-            "INSERT INTO movto_veiculo_ordem (id_movto_veiculo, id_ordem, ordem, subordem, descricao) VALUES (1, 11, 'O1', '01', 'REDE A'), (2, 12, 'O2', '01', 'REDE B')",
+            "INSERT INTO movto_veiculo_ordem (id_movto_veiculo, id_ordem, ordem, subordem, descricao, tipo) VALUES (1, 11, 'O1', '01', 'REDE A', 'ODI'), (2, 12, 'O2', '01', 'REDE B', 'ODS')",
             "INSERT INTO movto_veiculo_os (id_movto_veiculo, id_os, protocolo, descricao) VALUES (1, 5, 111, 'OS A'), (2, 6, 222, 'OS B')",
             "INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, ordem, subordem, descricao_ordem, quantidade_horas) VALUES (1, 'ANA', '2026-11-12', 11, 'O1', '01', 'REDE A', 3)",
             "INSERT INTO custo_combustivel (data, id_veiculo, km_rodado, quantidade, valor_total) VALUES ('2026-11-05', 1, 300, 30, 180), ('2026-11-06', 2, 200, 25, 150)",
-            "INSERT INTO custo_outros (data, id_veiculo, valor) VALUES ('2026-11-07', 1, 120)"}
+            "INSERT INTO custo_outros (data, id_veiculo, valor) VALUES ('2026-11-07', 1, 120)",
+            "INSERT INTO mensal_colaborador (ano_mes, tipo_ordem, id_ordem, ordem, subordem, descricao_ordem, id_colaborador, nome_colaborador, quantidade_horas, custo_hora, valor_total) VALUES " &
+            "(202611, 'ODI', 11, 'O1', '01', 'REDE A', 1, 'ANA', 4, 10, 40), (202611, 'ODS', 12, 'O2', '01', 'REDE B', 1, 'ANA', 2, 10, 20), (202611, 'ODD', 13, 'O3', '01', 'REDE C', 2, 'BRUNO', 4, 25, 100)"}
             Banco.Executar(comando)
         Next
     End Sub
 
-    ''' <summary>Opens the form, prints the period and returns the columns asked for of the rows that frmRelatorio shows.</summary>
-    Private Shared Function Imprimir(Of T As {Form, New})(de As Date, ate As Date, ParamArray colunas() As String) As List(Of String)
+    ''' <summary>Opens the form, fills it, prints and returns the columns asked for of the rows that frmRelatorio shows.</summary>
+    Private Shared Function Imprimir(Of T As {Form, New})(preencher As Action(Of Form), ParamArray colunas() As String) As List(Of String)
         Dim linhas As New List(Of String)
         Ui.Run(Sub()
                    Dim f As Form = Ui.Abrir(Of T)()
-                   CType(f.Controls.Find("dtpDataInicial", True)(0), DateTimePicker).Value = de
-                   CType(f.Controls.Find("dtpDataFinal", True)(0), DateTimePicker).Value = ate
+                   preencher(f)
                    f.Controls.OfType(Of ToolStrip)().First().Items("btImprimir").PerformClick()
                    For Each r In Application.OpenForms.OfType(Of Apoio.UI.frmRelatorio)().ToList()
                        For Each l As DataRow In CType(r.Controls.OfType(Of DataGridView)().First().DataSource, DataTable).Rows
@@ -45,6 +46,13 @@ Public Class RelatoriosMenuTests
                    f.Close()
                End Sub)
         Return linhas
+    End Function
+
+    Private Shared Function Imprimir(Of T As {Form, New})(de As Date, ate As Date, ParamArray colunas() As String) As List(Of String)
+        Return Imprimir(Of T)(Sub(f)
+                                  CType(f.Controls.Find("dtpDataInicial", True)(0), DateTimePicker).Value = de
+                                  CType(f.Controls.Find("dtpDataFinal", True)(0), DateTimePicker).Value = ate
+                              End Sub, colunas)
     End Function
 
     ''' <summary>The rows over November, and the message over an empty period.</summary>
@@ -109,5 +117,25 @@ Public Class RelatoriosMenuTests
     <Fact>
     Public Sub TotalMunck()
         Conferir(Of frmRelTotalMunck)({"MUNCK 1.5", "PICAPE 0.5"}, "descricao_veiculo", "horas_munck")
+    End Sub
+
+    <Fact>
+    Public Sub ComposicaoHomemHoraMensal()
+        Conferir(Of frmRelComposicaoHomemHoraMensal)({"ANA ODI 4 40", "ANA ODS 2 20", "BRUNO ODD 4 100"}, "nome_colaborador", "tipo_ordem", "quantidade_horas", "valor_total")
+    End Sub
+
+    <Fact>
+    Public Sub DemonstrativoCustos()
+        Assert.Equal({"O1 40", "O2 20", "O3 100"}, Imprimir(Of frmRelDemonstrativoCustos)(Sub(f) Assert.Equal("11/2026", f.Controls.Find("cmbMesAno", True)(0).Text), "ordem", "valor_total"))
+    End Sub
+
+    <Fact>
+    Public Sub ColabBarra()
+        Dim mes = Function(d As Date) Sub(f As Form) CType(f.Controls.Find("dtpMesAno", True)(0), DateTimePicker).Value = d
+        Assert.Equal({"ANA 40 20 940", "BRUNO 100 0 1900"}, Imprimir(Of frmRelColabBarra)(mes(Nov1), "nome", "capex", "ods", "sem_movimentacao"))
+        Assert.Empty(Imprimir(Of frmRelColabBarra)(mes(Jan1), "nome"))
+        Assert.Equal({"Sem registros para imprimir!"}, Ui.Mensagens)
+        Assert.Empty(Imprimir(Of frmRelColabBarra)(mes(New Date(2026, 12, 1)), "nome"))
+        Assert.Equal({"O período selecionado precisa estar encerrado!"}, Ui.Mensagens)
     End Sub
 End Class
