@@ -10,6 +10,6 @@ Public Class frmRelCnhVencer
 
     Protected Overrides Sub Imprimir()
         ImprimirPeriodo("SELECT `id`, `nome`, `data_validade` FROM `colaborador` " &
-                        "WHERE `data_validade` BETWEEN @p0 AND @p1 ORDER BY `data_validade`, `nome`", "repCnhVencer.rpt")
+                        "WHERE `data_validade` BETWEEN @p1 AND @p2 ORDER BY `data_validade`, `nome`", "repCnhVencer.rpt")
     End Sub
 End Class

@@ -16,13 +16,13 @@ Public Class frmRelColabBarra
             Exit Sub
         End If
 
-        ImprimirRelatorio(Me, "SELECT `s`.`id_colaborador`, `c`.`nome`, `s`.`salario_vantagens`, " &
+        modImpressao.Imprimir(Me, "SELECT `s`.`id_colaborador`, `c`.`nome`, `s`.`salario_vantagens`, " &
             "COALESCE(SUM(IF(`m`.`tipo_ordem` IN ('ODI', 'ODD'), `m`.`valor_total`, 0)), 0) AS `capex`, COALESCE(SUM(IF(`m`.`tipo_ordem` = 'ODS', `m`.`valor_total`, 0)), 0) AS `ods`, " &
             "`s`.`salario_vantagens` - COALESCE(SUM(`m`.`valor_total`), 0) AS `sem_movimentacao` " &
             "FROM `colaborador_salario` `s` INNER JOIN `colaborador` `c` ON (`c`.`id` = `s`.`id_colaborador`) " &
             "LEFT JOIN `mensal_colaborador` `m` ON (`m`.`id_colaborador` = `s`.`id_colaborador` AND `m`.`ano_mes` = `s`.`ano_mes`) " &
             "WHERE `s`.`ano_mes` = @p0 GROUP BY `s`.`id_colaborador`, `c`.`nome`, `s`.`salario_vantagens` ORDER BY `c`.`nome`",
-            {nAnoMes}, "repColabBarra.rpt", Text, "Período: " & dtpMesAno.Text)
+            {nAnoMes}, "repColabBarra.rpt", Text, "Período: " & dtpMesAno.Text, False)
     End Sub
 
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click

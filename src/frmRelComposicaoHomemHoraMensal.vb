@@ -11,7 +11,7 @@ Public Class frmRelComposicaoHomemHoraMensal
 
     Protected Overrides Sub Imprimir()
         ImprimirPeriodo("SELECT `ano_mes`, `id_colaborador`, `nome_colaborador`, `tipo_ordem`, SUM(`quantidade_horas`) AS `quantidade_horas`, `custo_hora`, SUM(`valor_total`) AS `valor_total` " &
-                        "FROM `mensal_colaborador` WHERE `ano_mes` BETWEEN DATE_FORMAT(@p0, '%Y%m') AND DATE_FORMAT(@p1, '%Y%m') " &
+                        "FROM `mensal_colaborador` WHERE `ano_mes` BETWEEN DATE_FORMAT(@p1, '%Y%m') AND DATE_FORMAT(@p2, '%Y%m') " &
                         "GROUP BY `ano_mes`, `id_colaborador`, `nome_colaborador`, `tipo_ordem`, `custo_hora` ORDER BY `ano_mes`, `nome_colaborador`, `tipo_ordem`", "repComposicaoHomemHoraMensal.rpt")
     End Sub
 End Class

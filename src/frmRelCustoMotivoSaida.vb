@@ -1,8 +1,8 @@
 ''' <summary>
-''' The hours and cost of the period's vehicle movements per exit reason (modRelatorio.ConsultaHomemHora).
+''' The cost of the period's vehicle movements per exit reason (modRelatorio.ConsultaCusto).
 ''' </summary>
 Public Class frmRelCustoMotivoSaida
     Protected Overrides Sub Imprimir()
-        ImprimirPeriodo(ConsultaHomemHora("`h`.`id_motivo_saida`, `h`.`descricao_motivo_saida`", "`h`.`descricao_motivo_saida`", "`h`.`id_motivo_saida` IS NOT NULL"), "repCustoMotivoSaida.rpt")
+        ImprimirPeriodo(ConsultaCusto("`c`.`id_motivo_saida`, `c`.`descricao_motivo_saida`", "`c`.`id_motivo_saida` IS NOT NULL", "`c`.`descricao_motivo_saida`"), "repCustoMotivoSaida.rpt")
     End Sub
 End Class

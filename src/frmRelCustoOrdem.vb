@@ -1,8 +1,8 @@
 ''' <summary>
-''' The man-hour cost of each order in the period (modRelatorio.ConsultaHomemHora).
+''' The man-hour and transport costs of each order in the period (modRelatorio.ConsultaCusto).
 ''' </summary>
 Public Class frmRelCustoOrdem
     Protected Overrides Sub Imprimir()
-        ImprimirPeriodo(ConsultaHomemHora("`h`.`id_ordem`, `h`.`ordem`, `h`.`subordem`, `h`.`descricao_ordem`", "`h`.`ordem`, `h`.`subordem`"), "repCustoOrdem.rpt")
+        ImprimirPeriodo(ConsultaCusto("`c`.`id_ordem`, `c`.`ordem`, `c`.`subordem`, `c`.`descricao_ordem`", "`c`.`ordem` IS NOT NULL", "`c`.`ordem`, `c`.`subordem`"), "repCustoOrdem.rpt")
     End Sub
 End Class

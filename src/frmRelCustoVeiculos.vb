@@ -9,8 +9,8 @@ Public Class frmRelCustoVeiculos
         "`c`.`km_rodado` / `c`.`litros` AS `media_km_litro`, (COALESCE(`c`.`combustivel`, 0) + COALESCE(`o`.`outros`, 0)) / `c`.`km_rodado` AS `custo_km` " &
         "FROM `veiculo` `v` " &
         "LEFT JOIN (SELECT `id_veiculo`, SUM(`km_rodado`) AS `km_rodado`, SUM(`quantidade`) AS `litros`, SUM(`valor_total`) AS `combustivel` " &
-        "FROM `custo_combustivel` WHERE `data` BETWEEN @p0 AND @p1 GROUP BY `id_veiculo`) `c` ON (`c`.`id_veiculo` = `v`.`id`) " &
-        "LEFT JOIN (SELECT `id_veiculo`, SUM(`valor`) AS `outros` FROM `custo_outros` WHERE `data` BETWEEN @p0 AND @p1 GROUP BY `id_veiculo`) `o` ON (`o`.`id_veiculo` = `v`.`id`) " &
+        "FROM `custo_combustivel` WHERE `data` BETWEEN @p1 AND @p2 GROUP BY `id_veiculo`) `c` ON (`c`.`id_veiculo` = `v`.`id`) " &
+        "LEFT JOIN (SELECT `id_veiculo`, SUM(`valor`) AS `outros` FROM `custo_outros` WHERE `data` BETWEEN @p1 AND @p2 GROUP BY `id_veiculo`) `o` ON (`o`.`id_veiculo` = `v`.`id`) " &
         "WHERE `c`.`id_veiculo` IS NOT NULL OR `o`.`id_veiculo` IS NOT NULL ORDER BY `v`.`descricao`"
 
     Protected Overrides Sub Imprimir()

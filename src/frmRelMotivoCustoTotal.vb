@@ -1,8 +1,8 @@
 ''' <summary>
-''' The exit reasons of the period's vehicle movements, the costliest first (modRelatorio.ConsultaHomemHora).
+''' The exit reasons of the period's vehicle movements, the costliest first (modRelatorio.ConsultaCusto).
 ''' </summary>
 Public Class frmRelMotivoCustoTotal
     Protected Overrides Sub Imprimir()
-        ImprimirPeriodo(ConsultaHomemHora("`h`.`id_motivo_saida`, `h`.`descricao_motivo_saida`", "`valor` DESC", "`h`.`id_motivo_saida` IS NOT NULL"), "repMotivoCustoTotal.rpt")
+        ImprimirPeriodo(ConsultaCusto("`c`.`id_motivo_saida`, `c`.`descricao_motivo_saida`", "`c`.`id_motivo_saida` IS NOT NULL", "`valor_total` DESC"), "repMotivoCustoTotal.rpt")
     End Sub
 End Class

@@ -2,8 +2,8 @@ Imports Modulos
 
 ''' <summary>
 ''' The form that the period reports inherit: Imprimir and Fechar, and the period, which opens on the
-''' configured month (ano_mes). Each report overrides Imprimir with its query, where @p0 and @p1 are
-''' the first and the last day of the period.
+''' configured month (ano_mes). Each report overrides Imprimir with its query, where @p1 and @p2 are
+''' the first and the last day of the period (and @p0 its first month, yyyyMM), as in modImpressao.
 ''' </summary>
 Public Class frmRelPeriodo
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
@@ -18,7 +18,7 @@ Public Class frmRelPeriodo
     End Sub
 
     Protected Sub ImprimirPeriodo(ByVal Consulta As String, ByVal Arquivo As String)
-        ImprimirRelatorio(Me, Consulta, {dtpDataInicial.Value.Date, dtpDataFinal.Value.Date}, Arquivo, Text, "Período de " & dtpDataInicial.Text & " a " & dtpDataFinal.Text)
+        modImpressao.Imprimir(Me, Consulta, {CInt(Format(dtpDataInicial.Value, "yyyyMM")), dtpDataInicial.Value.Date, dtpDataFinal.Value.Date}, Arquivo, Text, "Período de " & dtpDataInicial.Text & " a " & dtpDataFinal.Text, False)
     End Sub
 
     Private Sub frmRelPeriodo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

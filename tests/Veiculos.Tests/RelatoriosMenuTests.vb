@@ -15,13 +15,13 @@ Public Class RelatoriosMenuTests
             "INSERT INTO veiculo (id, descricao, placa, indicativo) VALUES (1, 'MUNCK', 'AAA1111', 'V1'), (2, 'PICAPE', 'BBB2222', 'V2')",
             "INSERT INTO colaborador (id, nome, data_validade) VALUES (1, 'ANA', CURRENT_DATE + INTERVAL 5 DAY), (2, 'BRUNO', CURRENT_DATE + INTERVAL 20 DAY), (3, 'CAIO', CURRENT_DATE + INTERVAL 90 DAY)",
             "INSERT INTO colaborador_salario (id_colaborador, ano_mes, custo_hora, salario_vantagens) VALUES (1, 202611, 10, 1000), (2, 202611, 25, 2000)",
-            "INSERT INTO movto_veiculo (id, data, id_veiculo, descricao_veiculo, indicativo, placa, hora_saida, hora_chegada, munck_inicio, munck_fim, id_motivo_saida, descricao_motivo_saida, descricao) VALUES " &
-            "(1, '2026-11-10', 1, 'MUNCK', 'V1', 'AAA1111', '2026-11-10 08:00', '2026-11-10 12:00', '2026-11-10 09:00', '2026-11-10 10:30', 1, 'ENTREGA', 'TROCA DE POSTE'), " &
-            "(2, '2026-11-20', 2, 'PICAPE', 'V2', 'BBB2222', '2026-11-20 13:00', '2026-11-20 15:00', '2026-11-20 14:00', '2026-11-20 14:30', 2, 'SERVICO', 'PODA')",
+            "INSERT INTO movto_veiculo (id, data, id_veiculo, descricao_veiculo, indicativo, placa, km_saida, km_chegada, munck_inicio, munck_fim, id_motivo_saida, descricao_motivo_saida, descricao) VALUES " &
+            "(1, '2026-11-10', 1, 'MUNCK', 'V1', 'AAA1111', 1000, 1100, '2026-11-10 09:00', '2026-11-10 10:30', 1, 'SERVICO', 'TROCA DE POSTE'), " &
+            "(2, '2026-11-20', 2, 'PICAPE', 'V2', 'BBB2222', 500, 540, '2026-11-20 14:00', '2026-11-20 14:30', 2, 'ENTREGA', 'PODA')",
             "INSERT INTO movto_veiculo_det (id_movto_veiculo, id_colaborador, nome_colaborador) VALUES (1, 1, 'ANA'), (2, 2, 'BRUNO')",
             "INSERT INTO movto_veiculo_ordem (id_movto_veiculo, id_ordem, ordem, subordem, descricao, tipo) VALUES (1, 11, 'O1', '01', 'REDE A', 'ODI'), (2, 12, 'O2', '01', 'REDE B', 'ODS')",
             "INSERT INTO movto_veiculo_os (id_movto_veiculo, id_os, protocolo, descricao) VALUES (1, 5, 111, 'OS A'), (2, 6, 222, 'OS B')",
-            "INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, ordem, subordem, descricao_ordem, quantidade_horas) VALUES (1, 'ANA', '2026-11-12', 11, 'O1', '01', 'REDE A', 3)",
+            "INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, ordem, subordem, descricao_ordem, quantidade_horas) VALUES (1, 'ANA', '2026-11-12', 11, 'O1', '01', 'REDE A', 3), (2, 'BRUNO', '2026-11-13', 12, 'O2', '01', 'REDE B', 2)",
             "INSERT INTO custo_combustivel (data, id_veiculo, km_rodado, quantidade, valor_total) VALUES ('2026-11-05', 1, 300, 30, 180), ('2026-11-06', 2, 200, 25, 150)",
             "INSERT INTO custo_outros (data, id_veiculo, valor) VALUES ('2026-11-07', 1, 120)",
             "INSERT INTO mensal_colaborador (ano_mes, tipo_ordem, id_ordem, ordem, subordem, descricao_ordem, id_colaborador, nome_colaborador, quantidade_horas, custo_hora, valor_total) VALUES " &
@@ -91,27 +91,27 @@ Public Class RelatoriosMenuTests
 
     <Fact>
     Public Sub CustoOrdem()
-        Conferir(Of frmRelCustoOrdem)({"O1 7 70", "O2 2 50"}, "ordem", "horas", "valor")
+        Conferir(Of frmRelCustoOrdem)({"O1 30 300 330", "O2 50 150 200"}, "ordem", "valor_homem_hora", "valor_transporte", "valor_total")
     End Sub
 
     <Fact>
     Public Sub CustoColaborador()
-        Conferir(Of frmRelCustoColaborador)({"ANA 7 70", "BRUNO 2 50"}, "nome_colaborador", "horas", "valor")
+        Conferir(Of frmRelCustoColaborador)({"ANA 3 30", "BRUNO 2 50"}, "nome_colaborador", "horas", "valor_total")
     End Sub
 
     <Fact>
     Public Sub MotivoCustoTotal()
-        Conferir(Of frmRelMotivoCustoTotal)({"SERVICO 50", "ENTREGA 40"}, "descricao_motivo_saida", "valor")
+        Conferir(Of frmRelMotivoCustoTotal)({"SERVICO 300", "ENTREGA 150"}, "descricao_motivo_saida", "valor_total")
     End Sub
 
     <Fact>
     Public Sub CustoMotivoSaida()
-        Conferir(Of frmRelCustoMotivoSaida)({"ENTREGA 4 40", "SERVICO 2 50"}, "descricao_motivo_saida", "horas", "valor")
+        Conferir(Of frmRelCustoMotivoSaida)({"ENTREGA 150", "SERVICO 300"}, "descricao_motivo_saida", "valor_total")
     End Sub
 
     <Fact>
     Public Sub TotalHoras()
-        Conferir(Of frmRelTotalHoras)({"O1 7", "O2 2"}, "ordem", "horas")
+        Conferir(Of frmRelTotalHoras)({"O1 3", "O2 2"}, "ordem", "horas")
     End Sub
 
     <Fact>
@@ -126,7 +126,7 @@ Public Class RelatoriosMenuTests
 
     <Fact>
     Public Sub DemonstrativoCustos()
-        Assert.Equal({"O1 40", "O2 20", "O3 100"}, Imprimir(Of frmRelDemonstrativoCustos)(Sub(f) Assert.Equal("11/2026", f.Controls.Find("cmbMesAno", True)(0).Text), "ordem", "valor_total"))
+        Assert.Equal({"O1 340", "O2 170", "O3 100"}, Imprimir(Of frmRelDemonstrativoCustos)(Sub(f) Assert.Equal("11/2026", f.Controls.Find("cmbMesAno", True)(0).Text), "ordem", "valor_total"))
     End Sub
 
     <Fact>
