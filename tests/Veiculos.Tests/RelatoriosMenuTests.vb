@@ -18,7 +18,6 @@ Public Class RelatoriosMenuTests
             "INSERT INTO movto_veiculo (id, data, id_veiculo, descricao_veiculo, indicativo, placa, km_saida, km_chegada, munck_inicio, munck_fim, id_motivo_saida, descricao_motivo_saida, descricao) VALUES " &
             "(1, '2026-11-10', 1, 'MUNCK', 'V1', 'AAA1111', 1000, 1100, '2026-11-10 09:00', '2026-11-10 10:30', 1, 'SERVICO', 'TROCA DE POSTE'), " &
             "(2, '2026-11-20', 2, 'PICAPE', 'V2', 'BBB2222', 500, 540, '2026-11-20 14:00', '2026-11-20 14:30', 2, 'ENTREGA', 'PODA')",
-            "INSERT INTO movto_veiculo_det (id_movto_veiculo, id_colaborador, nome_colaborador) VALUES (1, 1, 'ANA'), (2, 2, 'BRUNO')",
             "INSERT INTO movto_veiculo_ordem (id_movto_veiculo, id_ordem, ordem, subordem, descricao, tipo) VALUES (1, 11, 'O1', '01', 'REDE A', 'ODI'), (2, 12, 'O2', '01', 'REDE B', 'ODS')",
             "INSERT INTO movto_veiculo_os (id_movto_veiculo, id_os, protocolo, descricao) VALUES (1, 5, 111, 'OS A'), (2, 6, 222, 'OS B')",
             "INSERT INTO movto_colaborador (id_colaborador, nome_colaborador, data, id_ordem, ordem, subordem, descricao_ordem, quantidade_horas) VALUES (1, 'ANA', '2026-11-12', 11, 'O1', '01', 'REDE A', 3), (2, 'BRUNO', '2026-11-13', 12, 'O2', '01', 'REDE B', 2)",
