@@ -83,7 +83,7 @@ Module modImpressao
     End Sub
 
     ''' <summary>Each vehicle's km run (trips not cancelled), fuel and other costs from @p1 to @p2, and its R$/km.</summary>
-    Private Function ConsultaValorKm() As String
+    Friend Function ConsultaValorKm() As String
         Return "SELECT `t`.*, `t`.`custo_combustivel` + `t`.`custo_outros` AS `custo_total`, (`t`.`custo_combustivel` + `t`.`custo_outros`) / NULLIF(`t`.`km_rodado`, 0) AS `valor_km` " &
             "FROM (SELECT `v`.`id` AS `id_veiculo`, `v`.`descricao`, `v`.`placa`, `v`.`indicativo`, " &
             "(SELECT COALESCE(SUM(`m`.`km_chegada` - `m`.`km_saida`), 0) FROM `movto_veiculo` `m` WHERE `m`.`id_veiculo` = `v`.`id` AND `m`.`data` BETWEEN @p1 AND @p2 AND `m`.`data_cancelamento` IS NULL) AS `km_rodado`, " &
@@ -113,7 +113,7 @@ Module modImpressao
     End Function
 
     ''' <summary>Runs the query and shows its rows in frmRelatorio, as frmRelVeiculo does.</summary>
-    Private Sub Imprimir(ByVal pForm As Form, ByVal sSQL As String, ByVal valores As Object(), ByVal sArquivo As String, ByVal sTitulo As String, ByVal sSubTitulo As String, ByVal pLote As Boolean)
+    Friend Sub Imprimir(ByVal pForm As Form, ByVal sSQL As String, ByVal valores As Object(), ByVal sArquivo As String, ByVal sTitulo As String, ByVal sSubTitulo As String, ByVal pLote As Boolean)
         Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim rs As New ADODB.Recordset
         Dim frmAg As New frmAguarde
