@@ -29,29 +29,12 @@ Public Class RelatoriosMenuTests
         Next
     End Sub
 
-    ''' <summary>Opens the form, fills it, prints and returns the columns asked for of the rows that frmRelatorio shows.</summary>
-    Private Shared Function Imprimir(Of T As {Form, New})(preencher As Action(Of Form), ParamArray colunas() As String) As List(Of String)
-        Dim linhas As New List(Of String)
-        Ui.Run(Sub()
-                   Dim f As Form = Ui.Abrir(Of T)()
-                   preencher(f)
-                   f.Controls.OfType(Of ToolStrip)().First().Items("btImprimir").PerformClick()
-                   For Each r In Application.OpenForms.OfType(Of Apoio.UI.frmRelatorio)().ToList()
-                       For Each l As DataRow In CType(r.Controls.OfType(Of DataGridView)().First().DataSource, DataTable).Rows
-                           linhas.Add(String.Join(" ", colunas.Select(Function(c) If(TypeOf l(c) Is Decimal OrElse TypeOf l(c) Is Double, CDbl(l(c)).ToString("0.##", Globalization.CultureInfo.InvariantCulture), l(c).ToString()))))
-                       Next
-                       r.Close()
-                   Next
-                   f.Close()
-               End Sub)
-        Return linhas
-    End Function
-
+    ''' <summary>Prints the period from the report's form, through the helper of RelatoriosTests.</summary>
     Private Shared Function Imprimir(Of T As {Form, New})(de As Date, ate As Date, ParamArray colunas() As String) As List(Of String)
-        Return Imprimir(Of T)(Sub(f)
-                                  CType(f.Controls.Find("dtpDataInicial", True)(0), DateTimePicker).Value = de
-                                  CType(f.Controls.Find("dtpDataFinal", True)(0), DateTimePicker).Value = ate
-                              End Sub, colunas)
+        Return RelatoriosTests.Imprimir(New T, Sub(f)
+                                                 CType(f.Controls.Find("dtpDataInicial", True)(0), DateTimePicker).Value = de
+                                                 CType(f.Controls.Find("dtpDataFinal", True)(0), DateTimePicker).Value = ate
+                                             End Sub, colunas)
     End Function
 
     ''' <summary>The rows over November, and the message over an empty period.</summary>
@@ -125,16 +108,16 @@ Public Class RelatoriosMenuTests
 
     <Fact>
     Public Sub DemonstrativoCustos()
-        Assert.Equal({"O1 340", "O2 170", "O3 100"}, Imprimir(Of frmRelDemonstrativoCustos)(Sub(f) Assert.Equal("11/2026", f.Controls.Find("cmbMesAno", True)(0).Text), "ordem", "valor_total"))
+        Assert.Equal({"O1 340", "O2 170", "O3 100"}, RelatoriosTests.Imprimir(New frmRelDemonstrativoCustos, Sub(f) Assert.Equal("11/2026", f.Controls.Find("cmbMesAno", True)(0).Text), "ordem", "valor_total"))
     End Sub
 
     <Fact>
     Public Sub ColabBarra()
         Dim mes = Function(d As Date) Sub(f As Form) CType(f.Controls.Find("dtpMesAno", True)(0), DateTimePicker).Value = d
-        Assert.Equal({"ANA 40 20 940", "BRUNO 100 0 1900"}, Imprimir(Of frmRelColabBarra)(mes(Nov1), "nome", "capex", "ods", "sem_movimentacao"))
-        Assert.Empty(Imprimir(Of frmRelColabBarra)(mes(Jan1), "nome"))
+        Assert.Equal({"ANA 40 20 940", "BRUNO 100 0 1900"}, RelatoriosTests.Imprimir(New frmRelColabBarra, mes(Nov1), "nome", "capex", "ods", "sem_movimentacao"))
+        Assert.Empty(RelatoriosTests.Imprimir(New frmRelColabBarra, mes(Jan1), "nome"))
         Assert.Equal({"Sem registros para imprimir!"}, Ui.Mensagens)
-        Assert.Empty(Imprimir(Of frmRelColabBarra)(mes(New Date(2026, 12, 1)), "nome"))
+        Assert.Empty(RelatoriosTests.Imprimir(New frmRelColabBarra, mes(New Date(2026, 12, 1)), "nome"))
         Assert.Equal({"O período selecionado precisa estar encerrado!"}, Ui.Mensagens)
     End Sub
 End Class

@@ -34,7 +34,7 @@ Public Class RelatoriosTests
     End Function
 
     ''' <summary>Shows the form, lets preparar fill it, presses Imprimir and returns the columns asked for of the rows that frmRelatorio shows.</summary>
-    Private Shared Function Imprimir(f As Form, preparar As Action(Of Form), ParamArray colunas() As String) As List(Of String)
+    Friend Shared Function Imprimir(f As Form, preparar As Action(Of Form), ParamArray colunas() As String) As List(Of String)
         Dim linhas As New List(Of String)
         Ui.Run(Sub()
                    Dim dono As New Form
