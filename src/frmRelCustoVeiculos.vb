@@ -1,19 +1,16 @@
 ''' <summary>
-''' Each vehicle's costs in the period: fuel (custo_combustivel) and other costs (custo_outros), with
-''' the km run, litres, km per litre and cost per km that frmRelatioMediaVeic prints from the same query.
+''' Each vehicle's costs in the period, fuel and other costs, with its km run and R$/km
+''' (modImpressao.ConsultaValorKm), and the litres and km per litre that frmRelatioMediaVeic prints
+''' from the same query.
 ''' </summary>
 Public Class frmRelCustoVeiculos
-    Friend Const ConsultaCustoVeiculos As String =
-        "SELECT `v`.`id`, `v`.`descricao`, `v`.`indicativo`, `v`.`placa`, COALESCE(`c`.`km_rodado`, 0) AS `km_rodado`, COALESCE(`c`.`litros`, 0) AS `litros`, " &
-        "COALESCE(`c`.`combustivel`, 0) AS `combustivel`, COALESCE(`o`.`outros`, 0) AS `outros`, COALESCE(`c`.`combustivel`, 0) + COALESCE(`o`.`outros`, 0) AS `total`, " &
-        "`c`.`km_rodado` / `c`.`litros` AS `media_km_litro`, (COALESCE(`c`.`combustivel`, 0) + COALESCE(`o`.`outros`, 0)) / `c`.`km_rodado` AS `custo_km` " &
-        "FROM `veiculo` `v` " &
-        "LEFT JOIN (SELECT `id_veiculo`, SUM(`km_rodado`) AS `km_rodado`, SUM(`quantidade`) AS `litros`, SUM(`valor_total`) AS `combustivel` " &
-        "FROM `custo_combustivel` WHERE `data` BETWEEN @p1 AND @p2 GROUP BY `id_veiculo`) `c` ON (`c`.`id_veiculo` = `v`.`id`) " &
-        "LEFT JOIN (SELECT `id_veiculo`, SUM(`valor`) AS `outros` FROM `custo_outros` WHERE `data` BETWEEN @p1 AND @p2 GROUP BY `id_veiculo`) `o` ON (`o`.`id_veiculo` = `v`.`id`) " &
-        "WHERE `c`.`id_veiculo` IS NOT NULL OR `o`.`id_veiculo` IS NOT NULL ORDER BY `v`.`descricao`"
+    Friend Shared Function ConsultaCustoVeiculos() As String
+        Return "SELECT `v`.*, COALESCE(`l`.`litros`, 0) AS `litros`, `v`.`km_rodado` / NULLIF(`l`.`litros`, 0) AS `media_km_litro` FROM (" & ConsultaValorKm() & ") `v` " &
+            "LEFT JOIN (SELECT `id_veiculo`, SUM(`quantidade`) AS `litros` FROM `custo_combustivel` WHERE `data` BETWEEN @p1 AND @p2 GROUP BY `id_veiculo`) `l` ON (`l`.`id_veiculo` = `v`.`id_veiculo`) " &
+            "WHERE `v`.`km_rodado` > 0 OR `v`.`custo_total` > 0 ORDER BY `v`.`descricao`"
+    End Function
 
     Protected Overrides Sub Imprimir()
-        ImprimirPeriodo(ConsultaCustoVeiculos, "repCustoVeiculos.rpt")
+        ImprimirPeriodo(ConsultaCustoVeiculos(), "repCustoVeiculos.rpt")
     End Sub
 End Class

@@ -3,6 +3,6 @@
 ''' </summary>
 Public Class frmRelatioMediaVeic
     Protected Overrides Sub Imprimir()
-        ImprimirPeriodo(frmRelCustoVeiculos.ConsultaCustoVeiculos, "repMediaVeiculos.rpt")
+        ImprimirPeriodo(frmRelCustoVeiculos.ConsultaCustoVeiculos(), "repMediaVeiculos.rpt")
     End Sub
 End Class

@@ -63,12 +63,12 @@ Public Class RelatoriosMenuTests
 
     <Fact>
     Public Sub CustoVeiculos()
-        Conferir(Of frmRelCustoVeiculos)({"MUNCK 180 120 300", "PICAPE 150 0 150"}, "descricao", "combustivel", "outros", "total")
+        Conferir(Of frmRelCustoVeiculos)({"MUNCK 180 120 300", "PICAPE 150 0 150"}, "descricao", "custo_combustivel", "custo_outros", "custo_total")
     End Sub
 
     <Fact>
     Public Sub MediaVeiculos()
-        Conferir(Of frmRelatioMediaVeic)({"MUNCK 300 10 1", "PICAPE 200 8 0.75"}, "descricao", "km_rodado", "media_km_litro", "custo_km")
+        Conferir(Of frmRelatioMediaVeic)({"MUNCK 100 3.33 3", "PICAPE 40 1.6 3.75"}, "descricao", "km_rodado", "media_km_litro", "valor_km")
     End Sub
 
     <Fact>
