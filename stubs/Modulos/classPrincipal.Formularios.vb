@@ -86,13 +86,17 @@ Namespace Modulos
             Return CType(combo.SelectedItem, DataRowView)(intColuna)
         End Function
 
-        ''' <summary>The row of a report's header subreport: company, title, subtitle, note, user, date.</summary>
+        ''' <summary>The row of a report's header subreport: the chosen company (Apoio.UI.modLocal.intIdEmpresa),
+        ''' title, subtitle, note, user, date.</summary>
         Public Shared Function GetCabecalhoRelatorio(ByVal strTitulo As String, ByVal strSubtitulo As String, Optional ByVal strObservacao As String = "") As DataTable
+            Dim rs As New ADODB.Recordset
+            Dim strEmpresa = ""
+            If classMySQL.Consultar("SELECT `nome` FROM `empresa` WHERE `id` = @p0", rs, {Apoio.UI.modLocal.intIdEmpresa}) AndAlso Not rs.EOF Then strEmpresa = rs("nome").Value.ToString()
             Dim dt As New DataTable("cabecalho")
             For Each coluna In {"empresa", "titulo", "subtitulo", "observacao", "usuario", "data"}
                 dt.Columns.Add(coluna, GetType(String))
             Next
-            dt.Rows.Add(nomeEmpresa, strTitulo, strSubtitulo, strObservacao, usuario.nome, Format(GetDataHoraMySQL(), "dd/MM/yyyy HH:mm"))
+            dt.Rows.Add(strEmpresa, strTitulo, strSubtitulo, strObservacao, usuario.nome, Format(GetDataHoraMySQL(), "dd/MM/yyyy HH:mm"))
             Return dt
         End Function
 

@@ -21,8 +21,6 @@ Namespace Modulos
         Public Shared usuario As New classUsuario
         Public Shared nomeSistema As String = "Veículos"
         Public Shared strTituloMensagem As String = nomeSistema
-        ''' <summary>The name of the company chosen at login (frmSelecionarRegional), for report headers.</summary>
-        Public Shared nomeEmpresa As String = ""
 
         ''' <summary>The administrator's password, from the settings file's senha_admin key.</summary>
         Public Shared ReadOnly Property senha_admin As String
