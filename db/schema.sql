@@ -122,7 +122,9 @@ CREATE TABLE colaborador_salario (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT
 CREATE TABLE mensal (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT, tipo VARCHAR(50),
   modelo_ordem VARCHAR(10), valor_total DECIMAL(15,4));
 
-CREATE TABLE mensal_colaborador (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT);
+CREATE TABLE mensal_colaborador (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT, id_colaborador INT,
+  nome_colaborador VARCHAR(255), id_ordem INT, tipo_ordem VARCHAR(10), ordem VARCHAR(50), subordem VARCHAR(50),
+  descricao_ordem VARCHAR(255), quantidade_horas DOUBLE, custo_hora DECIMAL(15,4), valor_total DECIMAL(15,4));
 
 CREATE TABLE rel_colaborador_sintetico (id INT AUTO_INCREMENT PRIMARY KEY, nr_pizza INT, ano_mes INT,
   tipo VARCHAR(50), valor DECIMAL(15,4), id_usuario INT);
@@ -187,13 +189,10 @@ CREATE TABLE os_historico (id INT AUTO_INCREMENT PRIMARY KEY, id_atendimento INT
   historico TEXT, data DATETIME, id_uc INT, id_consumidor INT, id_reclamante INT, id_usuario INT,
   data_hora_usuario DATETIME);
 
+-- frmAgendaVeiculo: the vehicles' bookings by date, each with its tipo_agenda
 USE veiculos;
-
--- frmEncerramentoMensal: the hours of each collaborator on each order in a closed month, with the
--- month's hourly cost from colaborador_salario
-ALTER TABLE mensal_colaborador ADD id_colaborador INT, ADD nome_colaborador VARCHAR(255), ADD id_ordem INT,
-  ADD tipo_ordem VARCHAR(10), ADD ordem VARCHAR(50), ADD subordem VARCHAR(50), ADD descricao_ordem VARCHAR(255),
-  ADD quantidade_horas DOUBLE, ADD custo_hora DECIMAL(15,4), ADD valor_total DECIMAL(15,4);
+CREATE TABLE agenda_veiculo (id INT AUTO_INCREMENT PRIMARY KEY, data DATE, id_veiculo INT, id_tipo_agenda INT,
+  descricao VARCHAR(255));
 
 -- frmLancamentoCusto: custo_outros keeps its periodic maintenance's next date and km (LocalizarCusto
 -- reads them through `t1`.* before the manutencao_periodica columns of the same names, and the main
