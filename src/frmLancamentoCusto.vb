@@ -73,7 +73,7 @@ Partial Public Class frmLancamentoCusto
     Private Sub Tsp_Barra_Opcao_Tsb_Novo_Click(sender As Object, e As EventArgs) Handles Tsp_Barra_Opcao_Tsb_Novo.Click
         classPrincipal.LimparForm(Me)
 
-        ' The emission date is unchecked here explicitly, after the general clear.
+        ' The emission and maintenance dates are unchecked here explicitly, after the general clear.
         Dtp_Data_Emissao_Nf.Checked = False
         Dtp_Data_Instalacao_MP.Checked = False
         Dtp_Data_Proxima_Instalacao_MP.Checked = False

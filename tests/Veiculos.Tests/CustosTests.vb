@@ -296,6 +296,18 @@ Public Class CustosTests
                    C(f, "txtArquivo").Text = arquivo
                    C(f, "btImportar").PerformClick()
                    Assert.Equal(2, C(f, "lvSalarios").Items.Count)
+                   ' A double click opens the row's Movimentação Salarial as a dialog; a timer reads and closes it.
+                   Dim nome As String = ""
+                   Dim t As New Timer With {.Interval = 100, .Enabled = True}
+                   AddHandler t.Tick, Sub()
+                                          t.Stop()
+                                          Dim m = Application.OpenForms.OfType(Of frmMovimentoSalario)().Single()
+                                          nome = C(m, "txtNomeColaborador").Text & " " & C(m, "txtHorasMes").Text
+                                          m.Close()
+                                      End Sub
+                   C(f, "lvSalarios").Items(1).Selected = True
+                   f.GetType().GetMethod("lvSalarios_DoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Nothing, EventArgs.Empty})
+                   Assert.Equal("Bruno " & Format(220, "Standard"), nome)
                End Sub)
         Assert.Equal({"2 salários importados."}, Ui.Mensagens)
         Assert.Equal(2.0, N("SELECT COUNT(*) FROM colaborador_salario WHERE ano_mes = @p0 AND importado = 1 AND custo_hora = 10", MesAtual))
