@@ -400,7 +400,7 @@ Public Class frmCadastroEquipe
         sSQL &= "motorista=" & IIf(chkMotorista.Checked, 1, 0)
 
         If txtCodigoEquipeDET.Text.Length > 0 Then
-            sSQL = " where id=" + txtCodigoEquipeDET.Text
+            sSQL += " where id=" + txtCodigoEquipeDET.Text
         End If
 
         classMySQL.Executar(sSQL, True, True, 0)

@@ -97,6 +97,10 @@ Public Class frmCadastroHPTrabExecutado
 
         Executar(sSQL, True, True, 0)
 
+        If txtCodigoPrincipal.Text = "" Then
+            txtCodigoPrincipal.Text = Format(GetLastInsertID("hp_trabalho_executado"), "00000")
+        End If
+
         MsgBox("Registro salvo com sucesso.", MsgBoxStyle.Information)
 
         txtCodigo.Select()
