@@ -132,6 +132,9 @@ CREATE TABLE rel_colaborador_sintetico (id INT AUTO_INCREMENT PRIMARY KEY, nr_pi
 CREATE TABLE vida_justificativa (id INT AUTO_INCREMENT PRIMARY KEY, ano_mes INT, justificativa TEXT,
   id_usuario INT, nome_usuario VARCHAR(100), data_hora_usuario DATETIME);
 
+-- frmCadastroClassContabil: the Vida accounting classifications
+CREATE TABLE class_contabil (id INT AUTO_INCREMENT PRIMARY KEY, classificacao VARCHAR(50), descricao VARCHAR(255));
+
 -- users and access profiles
 DROP DATABASE IF EXISTS nss;
 CREATE DATABASE nss CHARACTER SET utf8mb4;

@@ -38,7 +38,8 @@ Public Class frmCadastroBase
     Private Function Valor(ByVal c As Control) As Object
         If TypeOf c Is CheckBox Then Return IIf(CType(c, CheckBox).Checked, 1, 0)
         If TypeOf c Is DateTimePicker Then Return CType(c, DateTimePicker).Value.Date
-        If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).ValueMember <> "" Then Return CType(c, ComboBox).SelectedValue
+        ' A list with nothing chosen gives 0.
+        If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).ValueMember <> "" Then Return If(CType(c, ComboBox).SelectedValue, 0)
         ' An empty field is stored as NULL.
         Return IIf(c.Text = "", DBNull.Value, c.Text)
     End Function
