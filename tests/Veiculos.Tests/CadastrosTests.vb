@@ -65,7 +65,6 @@ Public Class CadastrosTests
                End Sub)
         Assert.Equal("Alterado", Banco.Valor(sql, ids(0)))
         Assert.Equal("Registro 2", Banco.Valor(sql, ids(1)))
-        Ui.Respostas.Enqueue(DialogResult.Yes)
         Ui.Run(Sub()
                    Clicar(f, "btExcluir")
                    Campo(f, "txtCodigo").Text = "99999"
@@ -107,7 +106,6 @@ Public Class CadastrosTests
         Cadastro(New frmCadastroEquipe, "txtDescricao", "equipe", "descricao", Nothing)
         Banco.Executar("INSERT INTO veiculo (id, descricao, indicativo, capacidade, ativo) VALUES (7, 'Caminhão', 'C-07', 2, 1)")
         Banco.Executar("INSERT INTO colaborador (id, nome, ativo) VALUES (31, 'José', 1)")
-        Ui.Respostas.Enqueue(DialogResult.Yes)
         Ui.Run(Sub()
                    Dim f = Ui.Abrir(Of frmCadastroEquipe)()
                    CType(Campo(f, "cmbVeiculo"), ComboBox).SelectedIndex = 0
