@@ -86,7 +86,10 @@ Public Class InicioTests
     Public Sub AdminEntraComEmpresaMenusDeAdminAlertaERastreamento()
         File.AppendAllText(classMySQL.ArquivoConfiguracao, vbNewLine & "senha_admin=admin" & vbNewLine)
         Banco.Executar("DELETE FROM rastreamento")
-        Banco.Executar("UPDATE empresa SET nome = 'Regional Norte'")
+        Banco.Executar("UPDATE empresa SET nome = 'Regional Norte', logo = 'logo_norte.png'")
+        Using logo As New Drawing.Bitmap(40, 20)
+            logo.Save(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "logo_norte.png"))
+        End Using
         Banco.Executar("INSERT INTO colaborador (nome, data_validade) VALUES ('João Motorista', CURRENT_DATE() + INTERVAL 10 DAY), ('Ana Vencida', CURRENT_DATE() - INTERVAL 1 DAY)")
         classPrincipal.usuario = New classUsuario
         Ui.Run(Sub()
@@ -102,6 +105,8 @@ Public Class InicioTests
                    Assert.Equal(anoMes.Substring(4) & "/" & anoMes.Substring(0, 4), status.Items("labelMesAbertoValor").Text)
                    Assert.True(Menu(p, "MenuManutencao").Available)
                    Assert.True(Menu(p, "MenuRastreamentoDeOperacoes").Available)
+                   Assert.Equal(40, Apoio.UI.modLocal.logoEmpresa.Width)
+                   p.DrawToBitmap(New Drawing.Bitmap(p.Width, p.Height), New Drawing.Rectangle(0, 0, p.Width, p.Height))
                    Dim alerta = Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Name = "frmVencimentoHabilitacao")
                    Dim linhas = CType(Campo(alerta, "lvVencimentos"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).ToList()
                    Assert.Equal({"João Motorista"}, linhas)
