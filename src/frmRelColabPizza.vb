@@ -8,6 +8,9 @@ Imports Apoio.UI
 
 Public Class frmRelColabPizza
 
+    ''' <summary>The layout under \Rpt\; frmRelColabBarra prints the same rows with its bar layout.</summary>
+    Protected strRelatorio As String = "repColabPizza.rpt"
+
     Private Sub Imprimir()
         Dim rptDocument As New ReportDocument
         Dim sSql As String = ""
@@ -73,10 +76,10 @@ Public Class frmRelColabPizza
             If rsReg.RecordCount > 0 Then
                 'Carrega o modelo do relatório
                 Try
-                    rptDocument.Load(My.Application.Info.DirectoryPath & "\Rpt\repColabPizza.rpt")
+                    rptDocument.Load(My.Application.Info.DirectoryPath & "\Rpt\" & strRelatorio)
 
                 Catch ex As Exception
-                    MsgBox("Não foi possível localizar o arquivo `\Rpt\repColabPizza.rpt`!", MsgBoxStyle.Critical)
+                    MsgBox("Não foi possível localizar o arquivo `\Rpt\" & strRelatorio & "`!", MsgBoxStyle.Critical)
                     Me.Enabled = True
                     frm.Close()
                     Exit Sub

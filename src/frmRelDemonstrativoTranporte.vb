@@ -42,7 +42,12 @@ Public Class frmRelDemonstrativoTranporte
         Else
             ' Parses the "MM/YYYY" text built in CarregaMesAno back into the first day of that
             ' month, so both places must keep the same format.
-            Call ImprimirDemonstrativoCustosTransporte(Me, DateSerial(CInt(Microsoft.VisualBasic.Right(cmbMesAno.SelectedItem.ToString, 4)), CInt(Microsoft.VisualBasic.Left(cmbMesAno.SelectedItem.ToString, 2)), 1), txtOrdem.Text, txtSubOrdem.Text, False)
+            Call Imprimir(DateSerial(CInt(Microsoft.VisualBasic.Right(cmbMesAno.SelectedItem.ToString, 4)), CInt(Microsoft.VisualBasic.Left(cmbMesAno.SelectedItem.ToString, 2)), 1))
         End If
+    End Sub
+
+    ''' <summary>Prints the month chosen; frmRelDemonstrativoCustos prints its cost statement instead.</summary>
+    Protected Overridable Sub Imprimir(ByVal dtMesAno As Date)
+        Call ImprimirDemonstrativoCustosTransporte(Me, dtMesAno, txtOrdem.Text, txtSubOrdem.Text, False)
     End Sub
 End Class

@@ -110,14 +110,4 @@ Public Class RelatoriosMenuTests
     Public Sub DemonstrativoCustos()
         Assert.Equal({"O1 340", "O2 170", "O3 100"}, RelatoriosTests.Imprimir(New frmRelDemonstrativoCustos, Sub(f) Assert.Equal("11/2026", f.Controls.Find("cmbMesAno", True)(0).Text), "ordem", "valor_total"))
     End Sub
-
-    <Fact>
-    Public Sub ColabBarra()
-        Dim mes = Function(d As Date) Sub(f As Form) CType(f.Controls.Find("dtpMesAno", True)(0), DateTimePicker).Value = d
-        Assert.Equal({"ANA 40 20 940", "BRUNO 100 0 1900"}, RelatoriosTests.Imprimir(New frmRelColabBarra, mes(Nov1), "nome", "capex", "ods", "sem_movimentacao"))
-        Assert.Empty(RelatoriosTests.Imprimir(New frmRelColabBarra, mes(Jan1), "nome"))
-        Assert.Equal({"Sem registros para imprimir!"}, Ui.Mensagens)
-        Assert.Empty(RelatoriosTests.Imprimir(New frmRelColabBarra, mes(New Date(2026, 12, 1)), "nome"))
-        Assert.Equal({"O período selecionado precisa estar encerrado!"}, Ui.Mensagens)
-    End Sub
 End Class

@@ -93,6 +93,14 @@ Public Class RelatoriosTests
     End Sub
 
     <Fact>
+    Public Sub GraficoBarra()
+        ' Issue 7: the pie's allocation, from the bar form's own button.
+        Assert.Equal({"CAPEX 200", "ODS 150", "Sem Movimentação 4650"}, Imprimir(New frmRelColabBarra, Sub(f) Mes(f, Nov), "tipo", "valor"))
+        Assert.Empty(Imprimir(New frmRelColabBarra, Sub(f) Mes(f, New Date(2026, 12, 1)), "tipo"))
+        Assert.Equal({"O período selecionado precisa estar encerrado!"}, Ui.Mensagens)
+    End Sub
+
+    <Fact>
     Public Sub EspelhoMovimentoVeiculos()
         Dim periodo = Sub(f As Form, ordem As String)
                           CType(Campo(f, "txtData1"), DateTimePicker).Value = Nov
