@@ -32,6 +32,11 @@ Public Class frmEncerramentoMensal
         If MsgBox("Confirma o encerramento do mês " & lblMes.Text & "?" & vbNewLine & "Depois dele o mês não poderá receber lançamentos.",
                   MsgBoxStyle.YesNo + MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
 
+        ' O encerramento é justificado em vida_justificativa; a janela só fecha depois de gravar.
+        Dim frmJust As New frmJustificativa With {.varAnoMes = anoMes}
+        frmJust.ShowDialog(Me)
+        If frmJust.frmDesabilitado <> 1 Then Exit Sub
+
         ' Refeito por inteiro, para que um mês reaberto e encerrado de novo não conte duas vezes.
         If classMySQL.Executar("DELETE FROM `mensal_colaborador` WHERE `ano_mes` = @p0", {anoMes}) AndAlso
            classMySQL.Executar("INSERT INTO `mensal_colaborador` (`ano_mes`, `id_colaborador`, `nome_colaborador`, `id_ordem`, `tipo_ordem`, `ordem`, `subordem`, " &

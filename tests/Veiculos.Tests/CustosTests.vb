@@ -263,12 +263,18 @@ Public Class CustosTests
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmEncerramentoMensal)()
                    Assert.Equal("11/2026", C(f, "lblMes").Text)
+                   Ui.AoAbrir("frmJustificativa") = Sub(j)
+                                                        C(j, "txtJustificativa").Text = "Fechamento de novembro"
+                                                        C(j, "btSalvar").PerformClick()
+                                                        C(j, "btFechar").PerformClick()
+                                                    End Sub
                    C(f, "btEncerrar").PerformClick()
                    Assert.Equal("12/2026", C(f, "lblMes").Text)
                    Dim r = Abrir(Of frmRelatorioMemoriaCalculoHH)()
                    Assert.Equal({"TODOS", "11/2026"}, CType(C(r, "cmbMesAno"), ComboBox).Items.Cast(Of String)().ToArray())
                End Sub)
         Assert.Equal("202612", Banco.Valor("SELECT valor FROM configuracoes WHERE nome = 'ano_mes'"))
+        Assert.Equal("Fechamento de novembro", Banco.Valor("SELECT justificativa FROM vida_justificativa WHERE ano_mes = 202611"))
         Assert.Equal(300.0, N("SELECT valor_total FROM mensal_colaborador WHERE ano_mes = 202611 AND id_colaborador = 1 AND quantidade_horas = 12"))
         Assert.Equal(6.0, N("SELECT SUM(quantidade_horas) FROM mensal_colaborador WHERE ano_mes = 202611 AND id_colaborador = 2"))
         Assert.Equal(300.0, N("SELECT valor_total FROM mensal WHERE ano_mes = 202611 AND tipo = 'HOMEMHORA' AND modelo_ordem = 'ODI'"))

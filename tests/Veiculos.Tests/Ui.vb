@@ -17,6 +17,9 @@ Public Module Ui
     ''' <summary>The answers given to the next message boxes, in order; OK or Yes once they run out.</summary>
     Public ReadOnly Respostas As New Queue(Of DialogResult)
 
+    ''' <summary>What the user does in a modal window of the program, by the window's name, once it shows.</summary>
+    Public ReadOnly AoAbrir As New Dictionary(Of String, Action(Of Form))
+
     Private WithEvents vigia As System.Windows.Forms.Timer
 
     Public Sub Run(acao As Action)
@@ -49,6 +52,11 @@ Public Module Ui
     ''' <summary>Answers each open message box and keeps its text.</summary>
     Private Sub vigia_Tick(sender As Object, e As EventArgs) Handles vigia.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.Visible AndAlso AoAbrir.ContainsKey(f.Name) Then
+                Dim acao = AoAbrir(f.Name)
+                AoAbrir.Remove(f.Name)
+                f.BeginInvoke(acao, f)
+            End If
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                 Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Mensagens.Add(CStr(campo.GetValue(f)))
