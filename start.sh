@@ -10,4 +10,5 @@ mysql -e "CREATE USER IF NOT EXISTS 'veiculos'@'127.0.0.1' IDENTIFIED BY 'veicul
           GRANT ALL ON *.* TO 'veiculos'@'127.0.0.1'; GRANT ALL ON *.* TO 'veiculos'@'localhost';"
 mysql -e "USE veiculos" 2>/dev/null || cat db/schema.sql db/seed.sql | mysql
 dotnet build src -v q -nologo
-MONO_IOMAP=all exec mono src/bin/Debug/net48/Veiculos.exe
+# The program is written for pt-BR (dates day first, decimal comma).
+MONO_IOMAP=all LANG=pt_BR.UTF-8 exec mono src/bin/Debug/net48/Veiculos.exe
