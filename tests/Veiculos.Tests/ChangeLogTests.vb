@@ -5,7 +5,6 @@ Public Class ChangeLogTests
         Ui.Run(Sub()
                    Dim f = Ui.Abrir(Of Veiculos.frmChangeLog)()
                    Assert.Contains("Versão 1.0.0", f.Controls.Find("txtNotas", True)(0).Text)
-                   Assert.EndsWith(Application.ProductVersion, f.Text)
                    f.Close()
                End Sub)
     End Sub

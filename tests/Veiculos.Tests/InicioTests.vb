@@ -1,25 +1,8 @@
 Imports System.IO
-Imports System.Reflection
-Imports System.Reflection.Emit
 Imports Modulos
 
 Public Class InicioTests
     Implements IClassFixture(Of Banco)
-
-    ''' <summary>
-    ''' The test domain has no entry assembly, which the program (Veiculos.exe) has and frmPrincipal
-    ''' reads: an empty one carrying the program's version is run in it first.
-    ''' </summary>
-    Shared Sub New()
-        Dim ab = AppDomain.CurrentDomain.DefineDynamicAssembly(New AssemblyName("Entrada") With {.Version = GetType(frmLogin).Assembly.GetName().Version}, AssemblyBuilderAccess.Save, Path.GetTempPath())
-        Dim tb = ab.DefineDynamicModule("Entrada", "Entrada.exe").DefineType("Programa")
-        Dim main = tb.DefineMethod("Main", MethodAttributes.Public Or MethodAttributes.Static)
-        main.GetILGenerator().Emit(OpCodes.Ret)
-        tb.CreateType()
-        ab.SetEntryPoint(main)
-        ab.Save("Entrada.exe")
-        AppDomain.CurrentDomain.ExecuteAssembly(Path.Combine(Path.GetTempPath(), "Entrada.exe"))
-    End Sub
 
     Private Shared Function Campo(f As Form, nome As String) As Control
         Return f.Controls.Find(nome, True).First()

@@ -1,3 +1,6 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Reflection.Emit
 Imports System.Threading
 Imports MySqlConnector
 
@@ -24,6 +27,7 @@ Public Module Ui
 
     Public Sub Run(acao As Action)
         If uiThread Is Nothing Then
+            DefinirEntrada()
             uiThread = New Thread(Sub()
                                       dispatcher = New Control()
                                       dispatcher.CreateControl()
@@ -47,6 +51,23 @@ Public Module Ui
                               End Try
                           End Sub)
         If erro IsNot Nothing Then Throw New Exception(erro.Message, erro)
+    End Sub
+
+    ''' <summary>
+    ''' The test domain has no entry assembly, which the program (Veiculos.exe) has and reads (its
+    ''' version, its folder): an empty one carrying the program's version, in the program's folder,
+    ''' is run in it first.
+    ''' </summary>
+    Private Sub DefinirEntrada()
+        Dim pasta = AppDomain.CurrentDomain.BaseDirectory
+        Dim ab = AppDomain.CurrentDomain.DefineDynamicAssembly(New AssemblyName("Entrada") With {.Version = GetType(Veiculos.frmLogin).Assembly.GetName().Version}, AssemblyBuilderAccess.Save, pasta)
+        Dim tb = ab.DefineDynamicModule("Entrada", "Entrada.exe").DefineType("Programa")
+        Dim main = tb.DefineMethod("Main", MethodAttributes.Public Or MethodAttributes.Static)
+        main.GetILGenerator().Emit(OpCodes.Ret)
+        tb.CreateType()
+        ab.SetEntryPoint(main)
+        ab.Save("Entrada.exe")
+        AppDomain.CurrentDomain.ExecuteAssembly(Path.Combine(pasta, "Entrada.exe"))
     End Sub
 
     ''' <summary>Answers each open message box and keeps its text.</summary>
