@@ -196,3 +196,15 @@ CREATE TABLE os_historico (id INT AUTO_INCREMENT PRIMARY KEY, id_atendimento INT
 USE veiculos;
 CREATE TABLE agenda_veiculo (id INT AUTO_INCREMENT PRIMARY KEY, data DATE, id_veiculo INT, id_tipo_agenda INT,
   descricao VARCHAR(255));
+
+-- frmLancamentoCusto: custo_outros keeps its periodic maintenance's next date and km (LocalizarCusto
+-- reads them through `t1`.* before the manutencao_periodica columns of the same names, and the main
+-- window's alerts read them); a maintenance marked done in frmManutencaoPeriodica leaves them empty.
+CREATE TRIGGER manutencao_periodica_ai AFTER INSERT ON manutencao_periodica FOR EACH ROW
+  UPDATE custo_outros SET data_proxima_manutencao_periodica = NEW.data_proxima_manutencao_periodica,
+  km_proxima_manutencao_periodica = NEW.km_proxima_manutencao_periodica WHERE id = NEW.id_custo_outros;
+CREATE TRIGGER manutencao_periodica_au AFTER UPDATE ON manutencao_periodica FOR EACH ROW
+  UPDATE custo_outros SET
+  data_proxima_manutencao_periodica = IF(ISNULL(NEW.data_manutencao_concluida), NEW.data_proxima_manutencao_periodica, NULL),
+  km_proxima_manutencao_periodica = IF(ISNULL(NEW.data_manutencao_concluida), NEW.km_proxima_manutencao_periodica, NULL)
+  WHERE id = NEW.id_custo_outros;
