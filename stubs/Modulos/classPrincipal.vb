@@ -21,6 +21,8 @@ Namespace Modulos
         Public Shared usuario As New classUsuario
         Public Shared nomeSistema As String = "Veículos"
         Public Shared strTituloMensagem As String = nomeSistema
+        ''' <summary>The id of the company chosen at login (frmSelecionarRegional); Apoio.UI.modLocal keeps its own copy.</summary>
+        Public Shared intIdEmpresa As Integer
 
         ''' <summary>The administrator's password, from the settings file's senha_admin key.</summary>
         Public Shared ReadOnly Property senha_admin As String
