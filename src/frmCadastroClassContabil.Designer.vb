@@ -53,6 +53,7 @@ Partial Class frmCadastroClassContabil
         Me.GroupBox1.Controls.Add(Me.txtClassificacao)
         Me.GroupBox1.Controls.Add(Me.Label3)
         Me.GroupBox1.Controls.Add(Me.txtDescricao)
+        Me.GroupBox1.Size = New System.Drawing.Size(410, 142)
         '
         'frmCadastroClassContabil
         '

@@ -164,6 +164,7 @@ Partial Class frmCadastroColaborador
         Me.GroupBox1.Controls.Add(Me.Label8)
         Me.GroupBox1.Controls.Add(Me.dtpValidade)
         Me.GroupBox1.Controls.Add(Me.chkAtivo)
+        Me.GroupBox1.Size = New System.Drawing.Size(410, 316)
         '
         'frmCadastroColaborador
         '

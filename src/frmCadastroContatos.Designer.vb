@@ -153,6 +153,7 @@ Partial Class frmCadastroContatos
         Me.GroupBox1.Controls.Add(Me.txtTelefone)
         Me.GroupBox1.Controls.Add(Me.Label8)
         Me.GroupBox1.Controls.Add(Me.txtCelular)
+        Me.GroupBox1.Size = New System.Drawing.Size(410, 287)
         '
         'frmCadastroContatos
         '

@@ -144,6 +144,7 @@ Partial Class frmCadastroFornecedor
         Me.GroupBox1.Controls.Add(Me.Label7)
         Me.GroupBox1.Controls.Add(Me.txtTelefone)
         Me.GroupBox1.Controls.Add(Me.chkAtivo)
+        Me.GroupBox1.Size = New System.Drawing.Size(410, 287)
         '
         'frmCadastroFornecedor
         '

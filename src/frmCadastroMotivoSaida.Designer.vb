@@ -44,6 +44,7 @@ Partial Class frmCadastroMotivoSaida
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.txtDescricao)
         Me.GroupBox1.Controls.Add(Me.chkAtivo)
+        Me.GroupBox1.Size = New System.Drawing.Size(410, 142)
         '
         'frmCadastroMotivoSaida
         '

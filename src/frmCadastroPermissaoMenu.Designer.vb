@@ -53,6 +53,7 @@ Partial Class frmCadastroPermissaoMenu
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.txtDescricao)
         Me.GroupBox1.Controls.Add(Me.lvMenus)
+        Me.GroupBox1.Size = New System.Drawing.Size(410, 431)
         '
         'frmCadastroPermissaoMenu
         '

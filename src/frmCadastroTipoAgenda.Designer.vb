@@ -33,6 +33,7 @@ Partial Class frmCadastroTipoAgenda
         '
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.txtDescricao)
+        Me.GroupBox1.Size = New System.Drawing.Size(410, 113)
         '
         'frmCadastroTipoAgenda
         '

@@ -94,6 +94,7 @@ Partial Class frmCadastroUsuarios
         Me.GroupBox1.Controls.Add(Me.txtSenha)
         Me.GroupBox1.Controls.Add(Me.Label5)
         Me.GroupBox1.Controls.Add(Me.cmbPerfil)
+        Me.GroupBox1.Size = New System.Drawing.Size(410, 200)
         '
         'frmCadastroUsuarios
         '

@@ -194,6 +194,7 @@ Partial Class frmCadastroVeiculo
         Me.GroupBox1.Controls.Add(Me.txtCapacidade)
         Me.GroupBox1.Controls.Add(Me.chkMunck)
         Me.GroupBox1.Controls.Add(Me.chkAtivo)
+        Me.GroupBox1.Size = New System.Drawing.Size(410, 374)
         '
         'frmCadastroVeiculo
         '
