@@ -4,9 +4,6 @@ Imports System.Reflection
 Public Class CadastrosTests
     Implements IClassFixture(Of Banco)
 
-    Private Shared Function Campo(f As Form, nome As String) As Control
-        Return f.Controls.Find(nome, True).First()
-    End Function
 
     Private Shared Sub Clicar(f As Form, nome As String)
         f.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)()).First(Function(b) b.Name = nome).PerformClick()

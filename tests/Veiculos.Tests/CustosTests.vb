@@ -27,20 +27,7 @@ Public Class CustosTests
         Modulos.classPrincipal.usuario.nome = "Administrador"
     End Sub
 
-    ''' <summary>A control or member of a form, by its name.</summary>
-    Private Shared Function C(f As Object, nome As String) As Object
-        Return f.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
-    End Function
 
-    ''' <summary>Opens a form of the program over an owner, as the main window does.</summary>
-    Private Shared Function Abrir(Of T As {Form, New})() As T
-        Dim dono As New Form
-        dono.Show()
-        Dim f As New T
-        f.Show(dono)
-        Application.DoEvents()
-        Return f
-    End Function
 
     Private Shared Function N(sql As String, ParamArray valores() As Object) As Double
         Return CDbl(If(Banco.Valor(sql, valores), 0))
@@ -51,28 +38,28 @@ Public Class CustosTests
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmLancamentoCusto)()
                    f.LocalizarVeiculo(1)
-                   C(f, "Cmb_Tipo_Custo").SelectedIndex = 0
-                   C(f, "Txt_Valor_Custo").Text = "150"
+                   Campo(f, "Cmb_Tipo_Custo").SelectedIndex = 0
+                   Campo(f, "Txt_Valor_Custo").Text = "150"
                    f.LocalizarFornecedor(1)
-                   C(f, "Dtp_Data_Instalacao_MP").Value = Today
-                   C(f, "Dtp_Data_Instalacao_MP").Checked = True
-                   C(f, "Dtp_Data_Proxima_Instalacao_MP").Value = Today.AddDays(90)
-                   C(f, "Dtp_Data_Proxima_Instalacao_MP").Checked = True
-                   C(f, "Txt_Km_Instalacao_MP").Text = "1000"
-                   C(f, "Txt_Km_Proxima_Instalacao_MP").Text = "6000"
-                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
-                   C(f, "Tcl_Dados").SelectedIndex = 1
-                   C(f, "Txt_Codigo_Produto").Focus()
+                   Campo(f, "Dtp_Data_Instalacao_MP").Value = Today
+                   Campo(f, "Dtp_Data_Instalacao_MP").Checked = True
+                   Campo(f, "Dtp_Data_Proxima_Instalacao_MP").Value = Today.AddDays(90)
+                   Campo(f, "Dtp_Data_Proxima_Instalacao_MP").Checked = True
+                   Campo(f, "Txt_Km_Instalacao_MP").Text = "1000"
+                   Campo(f, "Txt_Km_Proxima_Instalacao_MP").Text = "6000"
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   Campo(f, "Tcl_Dados").SelectedIndex = 1
+                   Campo(f, "Txt_Codigo_Produto").Focus()
                    f.LocalizarProduto(1)
-                   C(f, "Txt_Quantidade_Produto").Text = "2"
-                   C(f, "Txt_Valor_Total_Produto").Text = "100"
-                   C(f, "Btn_Adicionar_Produto").PerformClick()
+                   Campo(f, "Txt_Quantidade_Produto").Text = "2"
+                   Campo(f, "Txt_Valor_Total_Produto").Text = "100"
+                   Campo(f, "Btn_Adicionar_Produto").PerformClick()
 
-                   C(f, "Tsp_Barra_Opcao_Tsb_Novo").PerformClick()
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Novo").PerformClick()
                    f.LocalizarVeiculo(2)
-                   C(f, "Cmb_Tipo_Custo").SelectedIndex = 1
-                   C(f, "Txt_Valor_Custo").Text = "80"
-                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   Campo(f, "Cmb_Tipo_Custo").SelectedIndex = 1
+                   Campo(f, "Txt_Valor_Custo").Text = "80"
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
                End Sub)
         Assert.Equal({"Custo gravado com sucesso!" & vbNewLine & "Manutenção Periódica gravada com sucesso!", "Custo gravado com sucesso!"}, Ui.Mensagens)
         Dim id = N("SELECT MIN(id) FROM custo_outros")
@@ -84,10 +71,10 @@ Public Class CustosTests
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmLancamentoCusto)()
                    f.LocalizarCusto(id)
-                   Assert.Equal(Format(150, "Standard"), C(f, "Txt_Valor_Custo").Text)
-                   Assert.Equal("6000", C(f, "Txt_Km_Proxima_Instalacao_MP").Text)
-                   Assert.Equal(1, C(f, "Lst_Produtos").Items.Count)
-                   C(f, "Tsp_Barra_Opcao_Tsb_Excluir").PerformClick()
+                   Assert.Equal(Format(150, "Standard"), Campo(f, "Txt_Valor_Custo").Text)
+                   Assert.Equal("6000", Campo(f, "Txt_Km_Proxima_Instalacao_MP").Text)
+                   Assert.Equal(1, Campo(f, "Lst_Produtos").Items.Count)
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Excluir").PerformClick()
                End Sub)
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_outros"))
         Assert.Contains("Custo excluído com sucesso!", Ui.Mensagens)
@@ -101,21 +88,21 @@ Public Class CustosTests
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmLancamentoCusto)()
                    f.LocalizarCusto(90)
-                   Assert.False(C(f, "Tsp_Barra_Opcao_Tsb_Salvar").Enabled)
-                   C(f, "Tsp_Barra_Opcao_Tsb_Novo").PerformClick()
+                   Assert.False(Campo(f, "Tsp_Barra_Opcao_Tsb_Salvar").Enabled)
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Novo").PerformClick()
                    f.LocalizarVeiculo(1)
-                   C(f, "Txt_Valor_Custo").Text = "10"
-                   C(f, "Dtp_Data_Lancamento").Value = anterior
-                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   Campo(f, "Txt_Valor_Custo").Text = "10"
+                   Campo(f, "Dtp_Data_Lancamento").Value = anterior
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
 
                    Dim g = Abrir(Of frmCustoCombustivel)()
                    g.LocalizarVeiculo(1)
-                   C(g, "Txt_Data").Value = anterior
-                   C(g, "Btn_Add_Lancto").PerformClick()
+                   Campo(g, "Txt_Data").Value = anterior
+                   Campo(g, "Btn_Add_Lancto").PerformClick()
 
                    Dim h = Abrir(Of frmMovtoColaborador)()
-                   C(h, "dtpDataLancamento").Value = anterior
-                   C(h, "btSalvar").PerformClick()
+                   Campo(h, "dtpDataLancamento").Value = anterior
+                   Campo(h, "btSalvar").PerformClick()
                End Sub)
         Assert.Contains("Este custo não pode sofrer alterações, pois o mês " & Format(anterior, "MM/yyyy") & " está fechado!", Ui.Mensagens)
         Assert.Equal(3, Ui.Mensagens.Where(Function(m) m = recusa).Count())
@@ -129,11 +116,11 @@ Public Class CustosTests
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmCustoCombustivel)()
                    f.LocalizarRequisicao(7)
-                   Assert.Equal("1000", C(f, "Txt_KmAtual").Text)
+                   Assert.Equal("1000", Campo(f, "Txt_KmAtual").Text)
                    Lancar(f, "1300", "40", "5")
-                   Assert.Equal("", C(f, "Txt_Codigo_Requisicao").Text)
+                   Assert.Equal("", Campo(f, "Txt_Codigo_Requisicao").Text)
                    Lancar(f, "1500", "20", "5")
-                   Assert.Equal(2, C(f, "Lst_Lancto").Items.Count)
+                   Assert.Equal(2, Campo(f, "Lst_Lancto").Items.Count)
                End Sub)
         Assert.Equal(7.5, N("SELECT media_km_litro FROM custo_combustivel WHERE id_requisicao = 7 AND km_rodado = 300 AND valor_total = 200"))
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_combustivel WHERE id_requisicao IS NULL AND km_rodado = 200"))
@@ -145,11 +132,11 @@ Public Class CustosTests
         Dim valores = {km, litros, preco}
         Dim caixas = {"Txt_KmOdometro", "Txt_Quantidade", "Txt_Valor_Unitario"}
         For i = 0 To 2
-            C(f, caixas(i)).Focus()
-            C(f, caixas(i)).Text = valores(i)
-            C(f, "Txt_Codigo_Veiculo").Focus()
+            Campo(f, caixas(i)).Focus()
+            Campo(f, caixas(i)).Text = valores(i)
+            Campo(f, "Txt_Codigo_Veiculo").Focus()
         Next
-        C(f, "Btn_Add_Lancto").PerformClick()
+        Campo(f, "Btn_Add_Lancto").PerformClick()
     End Sub
 
     <Fact>
@@ -157,15 +144,15 @@ Public Class CustosTests
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmRequisicaoCombustivel)()
                    For Each veiculo In {1, 2}
-                       C(f, "btNovo").PerformClick()
+                       Campo(f, "btNovo").PerformClick()
                        f.LocalizarVeiculo(veiculo)
-                       C(f, "cmbRequisitante").Text = "Ana"
-                       C(f, "cmbMotorista").Text = "Bruno"
-                       C(f, "btSalvar").PerformClick()
+                       Campo(f, "cmbRequisitante").Text = "Ana"
+                       Campo(f, "cmbMotorista").Text = "Bruno"
+                       Campo(f, "btSalvar").PerformClick()
                    Next
-                   C(f, "btCancelar").PerformClick()
-                   Assert.StartsWith("Cancelada em", C(f, "lblSituacao").Text)
-                   Assert.False(C(f, "btSalvar").Enabled)
+                   Campo(f, "btCancelar").PerformClick()
+                   Assert.StartsWith("Cancelada em", Campo(f, "lblSituacao").Text)
+                   Assert.False(Campo(f, "btSalvar").Enabled)
                End Sub)
         Assert.Equal(2.0, N("SELECT COUNT(*) FROM requisicao WHERE descricao_motorista = 'Bruno'"))
         Assert.Equal("XYZ9876", Banco.Valor("SELECT placa FROM requisicao WHERE data_cancelamento IS NOT NULL"))
@@ -177,15 +164,15 @@ Public Class CustosTests
                        "(31, CURRENT_DATE(), 1, 'Troca de óleo', 10, 1, 'Caminhão Munck'), (32, CURRENT_DATE(), 2, 'Pneus', 20, 2, 'Picape')")
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmPesquisaCusto)()
-                   C(f, "btPesquisar").PerformClick()
-                   Assert.Equal(2, C(f, "lvCustos").Items.Count)
-                   C(f, "txtVeiculo").Text = "Picape"
-                   C(f, "btPesquisar").PerformClick()
-                   C(f, "lvCustos").Items(0).Selected = True
-                   C(f, "btAbrir").PerformClick()
+                   Campo(f, "btPesquisar").PerformClick()
+                   Assert.Equal(2, Campo(f, "lvCustos").Items.Count)
+                   Campo(f, "txtVeiculo").Text = "Picape"
+                   Campo(f, "btPesquisar").PerformClick()
+                   Campo(f, "lvCustos").Items(0).Selected = True
+                   Campo(f, "btAbrir").PerformClick()
                    Dim custo = Application.OpenForms.OfType(Of frmLancamentoCusto)().Last()
-                   Assert.Equal("00032", C(custo, "Txt_Codigo_Custo").Text)
-                   Assert.Equal("Picape", C(custo, "Txt_Descricao_Veiculo").Text)
+                   Assert.Equal("00032", Campo(custo, "Txt_Codigo_Custo").Text)
+                   Assert.Equal("Picape", Campo(custo, "Txt_Descricao_Veiculo").Text)
                End Sub)
     End Sub
 
@@ -196,10 +183,10 @@ Public Class CustosTests
                        "(3, 1, 'Caminhão Munck', 2, CURRENT_DATE() + INTERVAL 100 DAY, 20000)")
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmManutencaoPeriodica)()
-                   Assert.Equal({"00001", "00002"}, CType(C(f, "lvManutencao"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(s) s).ToArray())
+                   Assert.Equal({"00001", "00002"}, CType(Campo(f, "lvManutencao"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(s) s).ToArray())
                    f.Localizar(2)
-                   C(f, "btConcluir").PerformClick()
-                   Assert.Equal(1, C(f, "lvManutencao").Items.Count)
+                   Campo(f, "btConcluir").PerformClick()
+                   Assert.Equal(1, Campo(f, "lvManutencao").Items.Count)
                End Sub)
         Assert.NotNull(Banco.Valor("SELECT data_manutencao_concluida FROM manutencao_periodica WHERE id = 2"))
     End Sub
@@ -213,20 +200,20 @@ Public Class CustosTests
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmMovtoColaborador)()
                    For Each colaborador In {1, 2}
-                       C(f, "btNovo").PerformClick()
-                       C(f, "cmbTipoOrdem").SelectedItem = "ODI"
-                       C(f, "cmbTipoMovto").SelectedIndex = 0
+                       Campo(f, "btNovo").PerformClick()
+                       Campo(f, "cmbTipoOrdem").SelectedItem = "ODI"
+                       Campo(f, "cmbTipoMovto").SelectedIndex = 0
                        f.LocalizarOrdem(1)
                        f.LocalizarColaborador(colaborador)
-                       C(f, "txtQuantidadeHoras").Text = "8"
-                       C(f, "btSalvar").PerformClick()
+                       Campo(f, "txtQuantidadeHoras").Text = "8"
+                       Campo(f, "btSalvar").PerformClick()
                    Next
                    f.LocalizarMovimento(N("SELECT MIN(id) FROM movto_colaborador"))
-                   Assert.Equal("Ana", C(f, "txtDescricaoColaborador").Text)
-                   C(f, "btExcluir").PerformClick()
-                   C(f, "cmbTipoOrdem").SelectedItem = "ODI"
+                   Assert.Equal("Ana", Campo(f, "txtDescricaoColaborador").Text)
+                   Campo(f, "btExcluir").PerformClick()
+                   Campo(f, "cmbTipoOrdem").SelectedItem = "ODI"
                    f.LocalizarOrdem(2)
-                   Assert.Equal("", C(f, "txtCodigoOrdemPrincipal").Text)
+                   Assert.Equal("", Campo(f, "txtCodigoOrdemPrincipal").Text)
                End Sub)
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM movto_colaborador WHERE quantidade_horas = 8 AND ordem = 'O1'"))
         Assert.Equal("Bruno", Banco.Valor("SELECT nome_colaborador FROM movto_colaborador"))
@@ -238,16 +225,16 @@ Public Class CustosTests
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmMovimentoSalario)()
                    For Each colaborador In {1, 2}
-                       C(f, "btNovo").PerformClick()
+                       Campo(f, "btNovo").PerformClick()
                        f.LocalizarColaborador(colaborador)
-                       C(f, "txtSalarioVantagens").Text = "2000"
-                       C(f, "txtInss").Text = "200"
-                       C(f, "txtHorasMes").Text = "220"
-                       C(f, "btSalvar").PerformClick()
+                       Campo(f, "txtSalarioVantagens").Text = "2000"
+                       Campo(f, "txtInss").Text = "200"
+                       Campo(f, "txtHorasMes").Text = "220"
+                       Campo(f, "btSalvar").PerformClick()
                    Next
                    f.Localizar(N("SELECT id FROM colaborador_salario WHERE id_colaborador = 1"))
-                   Assert.Equal("Ana", C(f, "txtNomeColaborador").Text)
-                   C(f, "btExcluir").PerformClick()
+                   Assert.Equal("Ana", Campo(f, "txtNomeColaborador").Text)
+                   Campo(f, "btExcluir").PerformClick()
                End Sub)
         Assert.Equal(10.0, N("SELECT custo_hora FROM colaborador_salario WHERE id_colaborador = 2 AND ano_mes = @p0 AND importado = 0", MesAtual))
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM colaborador_salario"))
@@ -262,16 +249,16 @@ Public Class CustosTests
                        "(2, 'Bruno', '2026-12-01', 1, 'ODI', 'O1', 6)")
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmEncerramentoMensal)()
-                   Assert.Equal("11/2026", C(f, "lblMes").Text)
+                   Assert.Equal("11/2026", Campo(f, "lblMes").Text)
                    Ui.AoAbrir("frmJustificativa") = Sub(j)
-                                                        C(j, "txtJustificativa").Text = "Fechamento de novembro"
-                                                        C(j, "btSalvar").PerformClick()
-                                                        C(j, "btFechar").PerformClick()
+                                                        Campo(j, "txtJustificativa").Text = "Fechamento de novembro"
+                                                        Campo(j, "btSalvar").PerformClick()
+                                                        Campo(j, "btFechar").PerformClick()
                                                     End Sub
-                   C(f, "btEncerrar").PerformClick()
-                   Assert.Equal("12/2026", C(f, "lblMes").Text)
+                   Campo(f, "btEncerrar").PerformClick()
+                   Assert.Equal("12/2026", Campo(f, "lblMes").Text)
                    Dim r = Abrir(Of frmRelatorioMemoriaCalculoHH)()
-                   Assert.Equal({"TODOS", "11/2026"}, CType(C(r, "cmbMesAno"), ComboBox).Items.Cast(Of String)().ToArray())
+                   Assert.Equal({"TODOS", "11/2026"}, CType(Campo(r, "cmbMesAno"), ComboBox).Items.Cast(Of String)().ToArray())
                End Sub)
         Assert.Equal("202612", Banco.Valor("SELECT valor FROM configuracoes WHERE nome = 'ano_mes'"))
         Assert.Equal("Fechamento de novembro", Banco.Valor("SELECT justificativa FROM vida_justificativa WHERE ano_mes = 202611"))
@@ -285,8 +272,8 @@ Public Class CustosTests
         Dim arquivo = Path.Combine(Path.GetTempPath(), "salarios_teste.csv")
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmGeracaoPlanilhaSalarios)()
-                   C(f, "txtArquivo").Text = arquivo
-                   C(f, "btGerar").PerformClick()
+                   Campo(f, "txtArquivo").Text = arquivo
+                   Campo(f, "btGerar").PerformClick()
                End Sub)
         Dim linhas = File.ReadAllLines(arquivo)
         Assert.Equal(3, linhas.Length)
@@ -299,19 +286,19 @@ Public Class CustosTests
         File.WriteAllLines(arquivo, linhas)
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmImportacaoSalario)()
-                   C(f, "txtArquivo").Text = arquivo
-                   C(f, "btImportar").PerformClick()
-                   Assert.Equal(2, C(f, "lvSalarios").Items.Count)
+                   Campo(f, "txtArquivo").Text = arquivo
+                   Campo(f, "btImportar").PerformClick()
+                   Assert.Equal(2, Campo(f, "lvSalarios").Items.Count)
                    ' A double click opens the row's Movimentação Salarial as a dialog; a timer reads and closes it.
                    Dim nome As String = ""
                    Dim t As New Timer With {.Interval = 100, .Enabled = True}
                    AddHandler t.Tick, Sub()
                                           t.Stop()
                                           Dim m = Application.OpenForms.OfType(Of frmMovimentoSalario)().Single()
-                                          nome = C(m, "txtNomeColaborador").Text & " " & C(m, "txtHorasMes").Text
+                                          nome = Campo(m, "txtNomeColaborador").Text & " " & Campo(m, "txtHorasMes").Text
                                           m.Close()
                                       End Sub
-                   C(f, "lvSalarios").Items(1).Selected = True
+                   Campo(f, "lvSalarios").Items(1).Selected = True
                    f.GetType().GetMethod("lvSalarios_DoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Nothing, EventArgs.Empty})
                    Assert.Equal("Bruno " & Format(220, "Standard"), nome)
                End Sub)

@@ -5,9 +5,6 @@ Imports Modulos
 Public Class FerramentasTests
     Implements IClassFixture(Of Banco)
 
-    Private Shared Function Campo(f As Form, nome As String) As Control
-        Return f.Controls.Find(nome, True).First()
-    End Function
 
     Private Shared Sub Clicar(f As Form, nome As String)
         f.Controls.OfType(Of ToolStrip)().Select(Function(t) t.Items(nome)).First(Function(b) b IsNot Nothing).PerformClick()

@@ -4,9 +4,6 @@ Imports Modulos
 Public Class InicioTests
     Implements IClassFixture(Of Banco)
 
-    Private Shared Function Campo(f As Form, nome As String) As Control
-        Return f.Controls.Find(nome, True).First()
-    End Function
 
     Private Shared Function Menu(f As Form, nome As String) As ToolStripItem
         Dim itens = CType(Campo(f, "MenuPrincipal"), MenuStrip).Items.Cast(Of ToolStripItem)().ToList()

@@ -3,9 +3,6 @@ Imports Modulos
 Public Class ModulosTests
     Implements IClassFixture(Of Banco)
 
-    Private Shared Function Campo(f As Form, nome As String) As Control
-        Return f.Controls.Find(nome, True).First()
-    End Function
 
     Private Shared Function Botao(f As Form, nome As String) As ToolStripItem
         Return f.Controls.OfType(Of ToolStrip)().Select(Function(t) t.Items(nome)).First(Function(b) b IsNot Nothing)
@@ -36,7 +33,7 @@ Public Class ModulosTests
         Ui.Run(Sub()
                    Dim f As New frmJustificativa
                    f.Show()
-                   Dim campos = {Campo(f, "txtJustificativa")}
+                   Dim campos As Control() = {Campo(f, "txtJustificativa")}
                    Assert.Equal("Os seguintes campos devem ser preenchidos:" & vbNewLine & vbNewLine & "- Justificativa", classPrincipal.TestarCampos(campos))
                    campos(0).Text = " x "
                    Assert.Equal("", classPrincipal.TestarCampos(campos))

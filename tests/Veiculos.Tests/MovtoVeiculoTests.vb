@@ -14,10 +14,6 @@ Public Class MovtoVeiculoTests
         Banco.Executar("INSERT IGNORE INTO " & vida & ".cad_ordem (id_ordem, cod_ordem, sub_ordem, descricao, modelo_ordem) VALUES (10, 'O10', '01', 'REDE', 'ODI'), (12, 'O12', '02', 'POSTE', 'ODD'), (14, 'O14', '01', 'PODA', 'ODD')")
     End Sub
 
-    ''' <summary>A control (or any member) of a form, by its name in the form's class.</summary>
-    Private Shared Function C(f As Object, nome As String) As Object
-        Return f.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
-    End Function
 
     ''' <summary>A trip of the given date, vehicle, times (hh:mm), km and order type, with its crew.</summary>
     Private Shared Sub Viagem(id As Integer, data As String, veiculo As Integer, saida As String, chegada As String, kmSaida As Integer, kmChegada As Integer,
@@ -39,36 +35,36 @@ Public Class MovtoVeiculoTests
         Dim id As Integer = 0
         Ui.Run(Sub()
                    Dim localizar = Ui.Abrir(Of frmLocalizarMovtoVeiculo)()
-                   C(localizar, "btNovo").PerformClick()
+                   Campo(localizar, "btNovo").PerformClick()
                    Dim f = Application.OpenForms.OfType(Of frmMovtoVeiculo)().Last()
                    f.LocalizarVeiculoID(1)
-                   C(f, "Dtp_Data_Saida").Value = New Date(2026, 12, 5)
-                   C(f, "Dtp_Data_Chegada").Value = New Date(2026, 12, 5)
-                   C(f, "Txt_Hora_Saida").Text = "08:00"
-                   C(f, "Txt_Hora_Chegada").Text = "12:30"
-                   C(f, "Txt_Km_Saida").Text = "1000"
-                   C(f, "Txt_Km_Chegada").Text = "1120"
-                   C(f, "Cmb_Motivo_Saida").SelectedIndex = 0
-                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
-                   id = CInt(C(f, "Txt_Codigo_Principal").Text)
+                   Campo(f, "Dtp_Data_Saida").Value = New Date(2026, 12, 5)
+                   Campo(f, "Dtp_Data_Chegada").Value = New Date(2026, 12, 5)
+                   Campo(f, "Txt_Hora_Saida").Text = "08:00"
+                   Campo(f, "Txt_Hora_Chegada").Text = "12:30"
+                   Campo(f, "Txt_Km_Saida").Text = "1000"
+                   Campo(f, "Txt_Km_Chegada").Text = "1120"
+                   Campo(f, "Cmb_Motivo_Saida").SelectedIndex = 0
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   id = CInt(Campo(f, "Txt_Codigo_Principal").Text)
                    f.LocalizarOrdem(10)
-                   C(f, "Btn_Add_Ordem").PerformClick()
-                   C(f, "Tcl_Dados").SelectedTab = C(f, "Tcl_Dados_Tpg_Info_Complementares")
+                   Campo(f, "Btn_Add_Ordem").PerformClick()
+                   Campo(f, "Tcl_Dados").SelectedTab = Campo(f, "Tcl_Dados_Tpg_Info_Complementares")
                    For Each colaborador In {1, 2}
                        f.LocalizarColaborador(colaborador)
-                       C(f, "Btn_Add_Colaborador").PerformClick()
+                       Campo(f, "Btn_Add_Colaborador").PerformClick()
                    Next
                    f.LocalizarOSLinkCenter(500, 1)
-                   C(f, "Btn_Add_Os").PerformClick()
-                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   Campo(f, "Btn_Add_Os").PerformClick()
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
                    f.Close()
-                   C(localizar, "dtpDataInicio").Value = New Date(2026, 12, 1)
-                   C(localizar, "dtpDataFim").Value = New Date(2026, 12, 31)
-                   C(localizar, "btPesquisar").PerformClick()
-                   Dim lista As ListView = C(localizar, "lvMovimentos")
+                   Campo(localizar, "dtpDataInicio").Value = New Date(2026, 12, 1)
+                   Campo(localizar, "dtpDataFim").Value = New Date(2026, 12, 31)
+                   Campo(localizar, "btPesquisar").PerformClick()
+                   Dim lista As ListView = Campo(localizar, "lvMovimentos")
                    Assert.Equal(2, lista.Items.Count)
                    lista.Items.Cast(Of ListViewItem)().Single(Function(i) Val(i.Text) = id).Selected = True
-                   C(localizar, "btAbrir").PerformClick()
+                   Campo(localizar, "btAbrir").PerformClick()
                End Sub)
         Assert.Contains("Registro salvo com sucesso.", Ui.Mensagens)
         Assert.Equal(1120.0, CDbl(Banco.Valor("SELECT km_chegada FROM movto_veiculo WHERE id = @p0", id)))
@@ -77,12 +73,12 @@ Public Class MovtoVeiculoTests
         Assert.Equal(7, Banco.Valor("SELECT id_uc FROM " & linkcenter & ".os_historico WHERE id_atendimento = 500 AND id_sub = 1 AND historico = @p0", "MOVTO DE VEÍCULO " & Format(id, "00000") & " ALTERADA/ATUALIZADA"))
         Ui.Run(Sub()
                    Dim f = Application.OpenForms.OfType(Of frmMovtoVeiculo)().Last()
-                   Assert.Equal(id, CInt(C(f, "Txt_Codigo_Principal").Text))
-                   Assert.Equal("V01", C(f, "Txt_Indicativo").Text)
-                   Assert.Equal({"ANA", "BRUNO"}, CType(C(f, "Lst_Colaboradores"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
-                   Assert.Equal("O10", CType(C(f, "Lst_Ordem"), ListView).Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
-                   Assert.Equal("ODI", C(f, "Txt_Tipo_Ordem_Cabec").Text)
-                   C(f, "Tsp_Barra_Opcao_Tsb_Imprimir").PerformClick()
+                   Assert.Equal(id, CInt(Campo(f, "Txt_Codigo_Principal").Text))
+                   Assert.Equal("V01", Campo(f, "Txt_Indicativo").Text)
+                   Assert.Equal({"ANA", "BRUNO"}, CType(Campo(f, "Lst_Colaboradores"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+                   Assert.Equal("O10", CType(Campo(f, "Lst_Ordem"), ListView).Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
+                   Assert.Equal("ODI", Campo(f, "Txt_Tipo_Ordem_Cabec").Text)
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Imprimir").PerformClick()
                    Dim relatorio = Application.OpenForms.OfType(Of Apoio.UI.frmRelatorio)().Single()
                    Dim linha = CType(relatorio.Controls.OfType(Of DataGridView)().First().DataSource, DataTable).Rows.Cast(Of DataRow)().Single()
                    Assert.Equal("ANA, BRUNO", linha("colaboradores"))
@@ -93,16 +89,16 @@ Public Class MovtoVeiculoTests
                                                 Dim d = Application.OpenForms.OfType(Of frmInutilizacao)().FirstOrDefault()
                                                 If d IsNot Nothing AndAlso d.Visible Then
                                                     dialogo.Stop()
-                                                    C(d, "txtMotivo").Text = "Lançada em duplicidade"
-                                                    C(d, "btConfirmar").PerformClick()
+                                                    Campo(d, "txtMotivo").Text = "Lançada em duplicidade"
+                                                    Campo(d, "btConfirmar").PerformClick()
                                                 End If
                                             End Sub
                    Ui.Respostas.Enqueue(DialogResult.Yes)
-                   C(f, "Tsp_Barra_Opcao_Tsb_Inutilizar").PerformClick()
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Inutilizar").PerformClick()
                    f.Localizar(id)
-                   Assert.Equal("Inutilizado", C(f, "Sts_Barra_Situacao_Tssl_Status").Text)
+                   Assert.Equal("Inutilizado", Campo(f, "Sts_Barra_Situacao_Tssl_Status").Text)
                    Assert.Equal({"ALTERAÇÃO/ATUALIZAÇÃO", "INCLUSÃO", "INCLUSÃO DE COLABORADOR (ANA)", "INCLUSÃO DE COLABORADOR (BRUNO)", "INCLUSÃO DE ODI (ORDEM: O10 / SUB-ORDEM: 01)", "INUTILIZADO/CANCELADO"},
-                                CType(C(f, "Lst_Historico"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).OrderBy(Function(t) t, StringComparer.Ordinal))
+                                CType(Campo(f, "Lst_Historico"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).OrderBy(Function(t) t, StringComparer.Ordinal))
                    f.Close()
                End Sub)
         Assert.NotNull(Banco.Valor("SELECT data_cancelamento FROM movto_veiculo WHERE id = @p0", id))
@@ -114,15 +110,15 @@ Public Class MovtoVeiculoTests
         Ui.Run(Sub()
                    Dim f = Ui.Abrir(Of frmMovtoVeiculo)()
                    f.LocalizarVeiculoID(2)
-                   C(f, "Dtp_Data_Saida").Value = New Date(2026, 12, 5)
-                   C(f, "Dtp_Data_Chegada").Value = New Date(2026, 12, 5)
-                   C(f, "Txt_Hora_Saida").Text = "10:00"
-                   C(f, "Txt_Hora_Chegada").Text = "09:00"
-                   C(f, "Cmb_Motivo_Saida").SelectedIndex = 0
-                   C(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
-                   Assert.Equal("", C(f, "Txt_Codigo_Principal").Text)
+                   Campo(f, "Dtp_Data_Saida").Value = New Date(2026, 12, 5)
+                   Campo(f, "Dtp_Data_Chegada").Value = New Date(2026, 12, 5)
+                   Campo(f, "Txt_Hora_Saida").Text = "10:00"
+                   Campo(f, "Txt_Hora_Chegada").Text = "09:00"
+                   Campo(f, "Cmb_Motivo_Saida").SelectedIndex = 0
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   Assert.Equal("", Campo(f, "Txt_Codigo_Principal").Text)
                    f.LocalizarOrdem(16)
-                   Assert.Equal("", C(f, "Txt_Codigo_Ordem").Text)
+                   Assert.Equal("", Campo(f, "Txt_Codigo_Ordem").Text)
                    f.Close()
                End Sub)
         Assert.Contains("A hora de chegada não pode ser anterior a hora de saída!", Ui.Mensagens)
@@ -136,35 +132,35 @@ Public Class MovtoVeiculoTests
         Viagem(103, "2026-11-05", 1, "08:00", "09:00", 2150, 2250, "ODD", cancelada:=True, equipe:={2})
         Ui.Run(Sub()
                    Dim f = Ui.Abrir(Of frmConsultaMovimentacao)()
-                   C(f, "dtpDataInicio").Value = New Date(2026, 11, 1)
-                   C(f, "dtpDataFim").Value = New Date(2026, 11, 30)
-                   C(f, "btListar").PerformClick()
-                   Assert.Equal(2, C(f, "lvVeiculos").Items.Count)
-                   Assert.Equal(Format(190, "#,##0.00"), C(f, "txtTotalKm").Text)
-                   Assert.Equal("00101", C(f, "lvVeiculosOdi").Items(0).Text)
-                   Assert.Equal(Format(150, "#,##0.00"), C(f, "txtTotalKmOdi").Text)
-                   Assert.Equal(Format(40, "#,##0.00"), C(f, "txtTotalKmSemOrdem").Text)
-                   Assert.Equal(0, C(f, "lvVeiculosOdd").Items.Count)
-                   Assert.Equal(Format(1.5, "#,##0.00"), C(f, "txtTotalMunckHoraOdi").Text)
-                   Assert.Equal(Format(5.5, "#,##0.00"), C(f, "txtTotalHomemHora").Text)
-                   Assert.Equal(Format(4, "#,##0.00"), C(f, "txtTotalHomemHoraOdi").Text)
+                   Campo(f, "dtpDataInicio").Value = New Date(2026, 11, 1)
+                   Campo(f, "dtpDataFim").Value = New Date(2026, 11, 30)
+                   Campo(f, "btListar").PerformClick()
+                   Assert.Equal(2, Campo(f, "lvVeiculos").Items.Count)
+                   Assert.Equal(Format(190, "#,##0.00"), Campo(f, "txtTotalKm").Text)
+                   Assert.Equal("00101", Campo(f, "lvVeiculosOdi").Items(0).Text)
+                   Assert.Equal(Format(150, "#,##0.00"), Campo(f, "txtTotalKmOdi").Text)
+                   Assert.Equal(Format(40, "#,##0.00"), Campo(f, "txtTotalKmSemOrdem").Text)
+                   Assert.Equal(0, Campo(f, "lvVeiculosOdd").Items.Count)
+                   Assert.Equal(Format(1.5, "#,##0.00"), Campo(f, "txtTotalMunckHoraOdi").Text)
+                   Assert.Equal(Format(5.5, "#,##0.00"), Campo(f, "txtTotalHomemHora").Text)
+                   Assert.Equal(Format(4, "#,##0.00"), Campo(f, "txtTotalHomemHoraOdi").Text)
                    Assert.Equal({"ANA", Format(2, "#,##0.00"), Format(0, "#,##0.00"), Format(0, "#,##0.00"), Format(1.5, "#,##0.00"), Format(3.5, "#,##0.00")},
-                                CType(C(f, "lvColaboradores"), ListView).Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Skip(1).Select(Function(i) i.Text))
-                   CType(C(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "00002").Selected = True
-                   Assert.Equal(0, C(f, "lvVeiculosOdi").Items.Count)
-                   Assert.Equal(Format(40, "#,##0.00"), C(f, "txtTotalKmSemOrdem").Text)
+                                CType(Campo(f, "lvColaboradores"), ListView).Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Skip(1).Select(Function(i) i.Text))
+                   CType(Campo(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "00002").Selected = True
+                   Assert.Equal(0, Campo(f, "lvVeiculosOdi").Items.Count)
+                   Assert.Equal(Format(40, "#,##0.00"), Campo(f, "txtTotalKmSemOrdem").Text)
                    f.LocalizarOrdem(12)
-                   C(f, "btListar").PerformClick()
-                   Assert.Equal(Format(150, "#,##0.00"), C(f, "txtTotalKm").Text)
-                   C(f, "btLimparOrdem").PerformClick()
-                   C(f, "cbColaborador").SelectedIndex = 2
-                   Assert.Equal(Format(2, "#,##0.00"), C(f, "txtTotalHomemHora").Text)
-                   C(f, "dtpDataInicio").Value = New Date(2026, 10, 1)
-                   C(f, "dtpDataFim").Value = New Date(2026, 10, 31)
-                   C(f, "btListar").PerformClick()
-                   Assert.Equal(0, C(f, "lvVeiculos").Items.Count)
-                   Assert.Equal(0, C(f, "lvColaboradores").Items.Count)
-                   Assert.Equal(Format(0, "#,##0.00"), C(f, "txtTotalKm").Text)
+                   Campo(f, "btListar").PerformClick()
+                   Assert.Equal(Format(150, "#,##0.00"), Campo(f, "txtTotalKm").Text)
+                   Campo(f, "btLimparOrdem").PerformClick()
+                   Campo(f, "cbColaborador").SelectedIndex = 2
+                   Assert.Equal(Format(2, "#,##0.00"), Campo(f, "txtTotalHomemHora").Text)
+                   Campo(f, "dtpDataInicio").Value = New Date(2026, 10, 1)
+                   Campo(f, "dtpDataFim").Value = New Date(2026, 10, 31)
+                   Campo(f, "btListar").PerformClick()
+                   Assert.Equal(0, Campo(f, "lvVeiculos").Items.Count)
+                   Assert.Equal(0, Campo(f, "lvColaboradores").Items.Count)
+                   Assert.Equal(Format(0, "#,##0.00"), Campo(f, "txtTotalKm").Text)
                    f.Close()
                End Sub)
     End Sub
@@ -177,9 +173,9 @@ Public Class MovtoVeiculoTests
         Ui.Run(Sub()
                    Dim f = Ui.Abrir(Of frmPesquisaOrdem)()
                    f.LocalizarOrdem(14)
-                   Assert.Equal("O14", C(f, "txtOrdem").Text)
-                   Assert.Equal({"00201", "00202"}, CType(C(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
-                   Assert.Equal({"ANA", "BRUNO"}, CType(C(f, "lvColaboradores"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+                   Assert.Equal("O14", Campo(f, "txtOrdem").Text)
+                   Assert.Equal({"00201", "00202"}, CType(Campo(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                   Assert.Equal({"ANA", "BRUNO"}, CType(Campo(f, "lvColaboradores"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
                    f.Close()
                End Sub)
     End Sub
@@ -189,22 +185,22 @@ Public Class MovtoVeiculoTests
         Banco.Executar("INSERT INTO tipo_agenda (id, descricao) VALUES (1, 'REVISÃO'), (2, 'VIAGEM')")
         Ui.Run(Sub()
                    Dim f = Ui.Abrir(Of frmAgendaVeiculo)()
-                   C(f, "dtpData").Value = New Date(2026, 12, 10)
-                   C(f, "btAdicionar").PerformClick()
+                   Campo(f, "dtpData").Value = New Date(2026, 12, 10)
+                   Campo(f, "btAdicionar").PerformClick()
                    Assert.Single(Ui.Mensagens)
                    For n = 0 To 1
-                       C(f, "cbVeiculo").SelectedIndex = n
-                       C(f, "cbTipoAgenda").SelectedIndex = n
-                       C(f, "txtDescricao").Text = "Agendamento " & n
-                       C(f, "btAdicionar").PerformClick()
+                       Campo(f, "cbVeiculo").SelectedIndex = n
+                       Campo(f, "cbTipoAgenda").SelectedIndex = n
+                       Campo(f, "txtDescricao").Text = "Agendamento " & n
+                       Campo(f, "btAdicionar").PerformClick()
                    Next
-                   Dim lista As ListView = C(f, "lvAgenda")
+                   Dim lista As ListView = Campo(f, "lvAgenda")
                    Assert.Equal({"REVISÃO", "VIAGEM"}, lista.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text))
                    lista.Items(0).Selected = True
                    Ui.Respostas.Enqueue(DialogResult.Yes)
-                   C(f, "btRemover").PerformClick()
+                   Campo(f, "btRemover").PerformClick()
                    Assert.Equal("Agendamento 1", lista.Items.Cast(Of ListViewItem)().Single().SubItems(4).Text)
-                   C(f, "dtpData").Value = New Date(2026, 12, 11)
+                   Campo(f, "dtpData").Value = New Date(2026, 12, 11)
                    Assert.Equal(0, lista.Items.Count)
                    f.Close()
                End Sub)

@@ -29,9 +29,6 @@ Public Class RelatoriosTests
         Next
     End Sub
 
-    Private Shared Function Campo(f As Form, nome As String) As Control
-        Return f.Controls.Find(nome, True)(0)
-    End Function
 
     ''' <summary>Shows the form, lets preparar fill it, presses Imprimir and returns the columns asked for of the rows that frmRelatorio shows.</summary>
     Friend Shared Function Imprimir(f As Form, preparar As Action(Of Form), ParamArray colunas() As String) As List(Of String)

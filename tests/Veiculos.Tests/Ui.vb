@@ -91,11 +91,20 @@ Public Module Ui
         Next
     End Sub
 
-    ''' <summary>Shows a form of the program, as its menu item does.</summary>
+    ''' <summary>Shows a form of the program over an owner window, as the main window's menu items do.</summary>
     Public Function Abrir(Of T As {Form, New})() As T
+        Dim dono As New Form
+        dono.Show()
         Dim f As New T
-        f.Show()
+        f.Show(dono)
         Application.DoEvents()
         Return f
+    End Function
+
+    ''' <summary>A control (or any member) of a form, by its name in the form's class, or found among its controls.</summary>
+    Public Function Campo(f As Object, nome As String) As Object
+        Dim p = f.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        If p IsNot Nothing Then Return p.GetValue(f)
+        Return CType(f, Control).Controls.Find(nome, True).First()
     End Function
 End Module
