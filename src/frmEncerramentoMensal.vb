@@ -53,6 +53,7 @@ Public Class frmEncerramentoMensal
             classPrincipal.GravaRastreamento("Encerrou o mês " & lblMes.Text & ".")
             MsgBox("Mês " & lblMes.Text & " encerrado com sucesso!", MsgBoxStyle.Information)
             MostrarMes()
+            If TypeOf Owner Is frmPrincipal Then CType(Owner, frmPrincipal).labelMesAbertoValor.Text = lblMes.Text
         Else
             MsgBox("Ocorreu um erro ao encerrar o mês!" & vbNewLine & classMySQL.dbConnection.Errors(0).Description, MsgBoxStyle.Critical)
         End If
