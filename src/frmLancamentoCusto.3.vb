@@ -105,9 +105,9 @@ Partial Public Class frmLancamentoCusto
                 ' characters are the zero-padded id. That holds only while ids stay below 1000,
                 ' since Format "000" gives more digits for larger ids.
                 Me.Txt_Codigo_Servico_MP.Text = Microsoft.VisualBasic.Left(Me.Cmb_Tipo_Custo.SelectedItem, 3)
-                ' Position 6 skips the code and part of the " - " separator. Changing the item
+                ' Position 7 skips the code and the " - " separator. Changing the item
                 ' format in CarregaComboTipoCusto means changing this offset too.
-                Me.Txt_Descricao_Servico_MP.Text = Microsoft.VisualBasic.Mid(Me.Cmb_Tipo_Custo.SelectedItem, 6)
+                Me.Txt_Descricao_Servico_MP.Text = Microsoft.VisualBasic.Mid(Me.Cmb_Tipo_Custo.SelectedItem, 7)
             End If
         Catch ex As Exception
 

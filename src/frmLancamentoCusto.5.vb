@@ -60,10 +60,10 @@ Partial Public Class frmLancamentoCusto
 
             If bContinua Then
                 ' Combo items are read by position: the first three characters are the type id,
-                ' and the description starts at character 6. A non-numeric prefix fails the
+                ' and the description starts at character 7. A non-numeric prefix fails the
                 ' conversion and ends up in the outer Catch.
                 iIdTipo = Strings.Left(Me.Cmb_Tipo_Custo.SelectedItem, 3)
-                sDescricaoTipo = Mid(Me.Cmb_Tipo_Custo.SelectedItem, 6)
+                sDescricaoTipo = Mid(Me.Cmb_Tipo_Custo.SelectedItem, 7)
                 ' Non-numeric text becomes 0 here. A 0 id or cfop is later written as NULL instead
                 ' of as a zero key.
                 intIdCustoVeiculo = IIf(IsNumeric(Txt_Codigo_Veiculo_Principal.Text), Txt_Codigo_Veiculo_Principal.Text, 0)

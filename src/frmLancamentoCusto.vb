@@ -19,10 +19,10 @@ Partial Public Class frmLancamentoCusto
 
         ' Load depends on CarregaComboTipoCusto leaving an item selected whose first three
         ' characters are digits. With no selection, or a non-numeric prefix, CDbl throws. For "012
-        ' - Oil", the code becomes 12 (leading zeros are dropped) and Mid from position 6 gives
+        ' - Oil", the code becomes 12 (leading zeros are dropped) and Mid from position 7 gives
         ' "Oil".
         Txt_Codigo_Servico_MP.Text = CDbl(Microsoft.VisualBasic.Left(CStr(Cmb_Tipo_Custo.SelectedItem), 3))
-        Txt_Descricao_Servico_MP.Text = Mid(CStr(Cmb_Tipo_Custo.SelectedItem), 6)
+        Txt_Descricao_Servico_MP.Text = Mid(CStr(Cmb_Tipo_Custo.SelectedItem), 7)
 
         ' Unchecked means no date is set for these fields.
         Dtp_Data_Emissao_Nf.Checked = False

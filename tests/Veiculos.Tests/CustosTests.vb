@@ -65,6 +65,7 @@ Public Class CustosTests
         Dim id = N("SELECT MIN(id) FROM custo_outros")
         Assert.Equal(2.0, N("SELECT COUNT(*) FROM custo_outros"))
         Assert.Equal("Posto Azul", Banco.Valor("SELECT descricao_fornecedor FROM custo_outros WHERE id = @p0", id))
+        Assert.Equal(Banco.Valor("SELECT descricao FROM tipo_custo ORDER BY id LIMIT 1"), Banco.Valor("SELECT descricao_tipo_custo FROM custo_outros WHERE id = @p0", id))
         Assert.Equal(6000.0, N("SELECT km_proxima_manutencao_periodica FROM manutencao_periodica WHERE id_custo_outros = @p0 AND id_veiculo = 1", id))
         Assert.Equal(50.0, N("SELECT valor_unitario_produto FROM custo_outros_det WHERE id_custo = @p0 AND id_produto = 1", id))
 
