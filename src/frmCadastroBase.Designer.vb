@@ -151,7 +151,7 @@ Partial Class frmCadastroBase
         'frmCadastroBase
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(434, 153)
         Me.Controls.Add(Me.txtCodigoPrincipal)
         Me.Controls.Add(Me.GroupBox1)

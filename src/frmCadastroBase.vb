@@ -35,11 +35,13 @@ Public Class frmCadastroBase
         Return lista
     End Function
 
-    Private Function Valor(ByVal c As Control) As Object
+    Private Function Valor(ByVal c As Control, ByVal coluna As DataColumn) As Object
         If TypeOf c Is CheckBox Then Return IIf(CType(c, CheckBox).Checked, 1, 0)
         If TypeOf c Is DateTimePicker Then Return CType(c, DateTimePicker).Value.Date
         ' A list with nothing chosen gives 0.
         If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).ValueMember <> "" Then Return If(CType(c, ComboBox).SelectedValue, 0)
+        ' A number in a numeric column goes as a number, read as the user writes it (decimal comma in pt-BR).
+        If coluna IsNot Nothing AndAlso coluna.DataType IsNot GetType(String) AndAlso IsNumeric(c.Text) Then Return CDbl(c.Text)
         ' An empty field is stored as NULL.
         Return IIf(c.Text = "", DBNull.Value, c.Text)
     End Function
@@ -80,8 +82,10 @@ Public Class frmCadastroBase
 
     ''' <summary>Inserts the record, or updates the loaded one; False when the database refuses it.</summary>
     Protected Overridable Function Salvar() As Boolean
+        Dim rs As New Recordset
         Dim lista = Campos()
-        Dim valores = lista.Select(Function(c) Valor(c)).ToList()
+        Consultar("SELECT * FROM " & Tabela & " WHERE 1 = 0", rs, True, True)
+        Dim valores = lista.Select(Function(c) Valor(c, rs.ToDataTable.Columns(c.Tag))).ToList()
         Dim strSQL As String = " SET " & String.Join(", ", lista.Select(Function(c, i) "`" & c.Tag & "` = @p" & i))
 
         If Me.txtCodigoPrincipal.Text <> "" Then

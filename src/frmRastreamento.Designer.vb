@@ -131,7 +131,7 @@ Partial Class frmRastreamento
         Me.lvRastreamento.TabIndex = 4
         Me.lvRastreamento.View = System.Windows.Forms.View.Details
         Me.ColumnHeader1.Text = "Data/Hora"
-        Me.ColumnHeader1.Width = 130
+        Me.ColumnHeader1.Width = 145
         Me.ColumnHeader2.Text = "Usuário"
         Me.ColumnHeader2.Width = 130
         Me.ColumnHeader3.Text = "Máquina"

@@ -36,6 +36,7 @@ Public Class CadastrosTests
         Ui.Run(Sub()
                    dono.Show()
                    f.Show(dono)
+                   Assert.InRange(CType(Campo(f, "txtCodigoPrincipal"), Control).Right, 0, f.ClientSize.Width)
                    For n = 1 To 2
                        Clicar(f, "btNovo")
                        If preencher IsNot Nothing Then preencher(n)
@@ -142,9 +143,11 @@ Public Class CadastrosTests
         Cadastro(f, "txtDescricao", "veiculo", "descricao", "Veículo não cadastrado!",
                  Sub(n)
                      Campo(f, "txtPlaca").Text = "ABC-000" & n
+                     Campo(f, "txtKm").Text = "1234,5"
                      CType(Campo(f, "chkAtivo"), CheckBox).Checked = True
                  End Sub)
         Assert.Equal(1, CInt(Banco.Valor("SELECT ativo FROM veiculo WHERE placa = 'ABC-0002'")))
+        Assert.Equal(1234.5, CDbl(Banco.Valor("SELECT km FROM veiculo WHERE placa = 'ABC-0002'")))
     End Sub
 
     <Fact>
