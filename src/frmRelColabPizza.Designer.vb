@@ -91,7 +91,7 @@ Partial Class frmRelColabPizza
         Me.dtpMesAno.Location = New System.Drawing.Point(83, 22)
         Me.dtpMesAno.Name = "dtpMesAno"
         Me.dtpMesAno.ShowUpDown = True
-        Me.dtpMesAno.Size = New System.Drawing.Size(64, 23)
+        Me.dtpMesAno.Size = New System.Drawing.Size(65, 23)
         Me.dtpMesAno.TabIndex = 1
         '
         'Label1

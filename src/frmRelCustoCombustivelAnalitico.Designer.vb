@@ -41,7 +41,7 @@ Partial Class frmRelCustoCombustivelAnalitico
         Me.dtpMesAno.Location = New System.Drawing.Point(75, 22)
         Me.dtpMesAno.Name = "dtpMesAno"
         Me.dtpMesAno.ShowUpDown = True
-        Me.dtpMesAno.Size = New System.Drawing.Size(63, 23)
+        Me.dtpMesAno.Size = New System.Drawing.Size(65, 23)
         Me.dtpMesAno.TabIndex = 4
         '
         'ToolStrip1

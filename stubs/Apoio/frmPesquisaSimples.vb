@@ -28,7 +28,7 @@ Namespace Apoio.UI
         Public Sub New()
             Text = "Pesquisa"
             ClientSize = New Size(800, 450)
-            StartPosition = FormStartPosition.CenterParent
+            StartPosition = FormStartPosition.CenterScreen
             Controls.Add(grdLista)
             Controls.Add(txtFiltro)
             Controls.Add(btSelecionar)
@@ -36,6 +36,7 @@ Namespace Apoio.UI
 
         Private Sub frmPesquisaSimples_Load(sender As Object, e As EventArgs) Handles Me.Load
             Listar()
+            ActiveControl = txtFiltro
         End Sub
 
         Private Sub txtFiltro_TextChanged(sender As Object, e As EventArgs) Handles txtFiltro.TextChanged

@@ -15,7 +15,7 @@ Namespace Apoio.UI
 
         Public Sub New()
             ClientSize = New Size(900, 550)
-            StartPosition = FormStartPosition.CenterParent
+            StartPosition = FormStartPosition.CenterScreen
             Controls.Add(grdDados)
             Controls.Add(lblTitulo)
         End Sub

@@ -40,6 +40,7 @@ Public Class RelatoriosTests
                    preparar(f)
                    f.Controls.OfType(Of ToolStrip)().First().Items("btImprimir").PerformClick()
                    For Each r In Application.OpenForms.OfType(Of Apoio.UI.frmRelatorio)().ToList()
+                       Assert.True(Screen.PrimaryScreen.Bounds.Contains(r.Bounds), "frmRelatorio fora da tela")
                        For Each l As DataRow In CType(r.Controls.OfType(Of DataGridView)().First().DataSource, DataTable).Rows
                            linhas.Add(String.Join(" ", colunas.Select(Function(c) If(TypeOf l(c) Is String OrElse IsDBNull(l(c)), l(c).ToString(), CDbl(l(c)).ToString("0.##", Globalization.CultureInfo.InvariantCulture)))))
                        Next
@@ -139,6 +140,7 @@ Public Class RelatoriosTests
                                                                                    periodo(f, Nov)
                                                                                    CType(Campo(f, "btLocalizarVeiculo"), Button).PerformClick()
                                                                                    Dim p = Application.OpenForms.OfType(Of Apoio.UI.frmPesquisaSimples)().Single()
+                                                                                   Assert.Same(p.Controls.OfType(Of TextBox)().First(), p.ActiveControl)
                                                                                    p.Controls.OfType(Of TextBox)().First().Text = "PICAPE"
                                                                                    Assert.Equal(1, p.Controls.OfType(Of DataGridView)().First().Rows.Count)
                                                                                    p.Controls.OfType(Of Button)().First().PerformClick()
