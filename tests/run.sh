@@ -16,4 +16,4 @@ if [ -z "$DISPLAY" ]; then
 fi
 # The program is written for pt-BR (dates day first, decimal comma).
 export MONO_IOMAP=all LANG=pt_BR.UTF-8 DOTNET_CLI_UI_LANGUAGE=en
-dotnet test tests/Veiculos.Tests "$@"
+timeout 1800 dotnet test tests/Veiculos.Tests "$@"
