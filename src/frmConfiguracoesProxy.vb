@@ -1,6 +1,6 @@
 ''' <summary>
-''' The proxy that the update check goes through, kept with the other settings: the configuracoes
-''' rows proxy.endereco, proxy.porta, proxy.usuario and proxy.senha (each field holds its row's name
+''' The proxy settings, kept with the other settings (the update stand-in reads a folder and goes
+''' through no proxy): the configuracoes rows proxy.endereco, proxy.porta, proxy.usuario and proxy.senha (each field holds its row's name
 ''' in Tag).
 ''' </summary>
 Public Class frmConfiguracoesProxy

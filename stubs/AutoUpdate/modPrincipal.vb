@@ -37,11 +37,7 @@ Namespace AutoUpdate
         Public Sub IniciaVerificacao(ByVal strVerificar As String, ByVal tipo As TipoUpdate)
             strAtualizacaoDisponivel = ""
             strMensagemErro = ""
-            Dim rs As New ADODB.Recordset
-            strPastaAtualizacao = ""
-            If Modulos.classMySQL.Consultar("SELECT `valor` FROM `configuracoes` WHERE `nome` = @p0", rs, {"autoupdate.pasta"}) AndAlso Not rs.EOF Then
-                strPastaAtualizacao = rs("valor").Value.ToString()
-            End If
+            strPastaAtualizacao = Modulos.classPrincipal.GetConfig("autoupdate.pasta", Nothing, "", "")
             Dim pasta = strPastaAtualizacao
             threadAutoUpdate = New Thread(Sub() strAtualizacaoDisponivel = Verificar(pasta)) With {.IsBackground = True}
             threadAutoUpdate.Start()
