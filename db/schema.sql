@@ -62,14 +62,16 @@ CREATE TABLE custo_outros (id INT AUTO_INCREMENT PRIMARY KEY, data DATE, id_tipo
 
 CREATE TABLE custo_outros_det (id INT AUTO_INCREMENT PRIMARY KEY, id_custo INT, id_produto INT,
   descricao_produto VARCHAR(255), unidade_produto VARCHAR(20), quantidade_produto DECIMAL(15,4),
-  valor_unitario_produto DECIMAL(15,4), valor_total_produto DECIMAL(15,4));
+  valor_unitario_produto DECIMAL(15,4), valor_total_produto DECIMAL(15,4),
+  FOREIGN KEY (id_custo) REFERENCES custo_outros (id) ON DELETE CASCADE);
 
 CREATE TABLE manutencao_periodica (id INT AUTO_INCREMENT PRIMARY KEY, id_custo_outros INT, id_tipo_custo INT,
   id_veiculo INT, descricao_veiculo VARCHAR(255), data_manutencao_periodica DATE,
   km_manutencao_periodica DOUBLE, data_proxima_manutencao_periodica DATE,
   km_proxima_manutencao_periodica DOUBLE, observacao_manutencao_periodica TEXT,
   data_manutencao_concluida DATE, id_usuario_cadastro INT, nome_usuario_cadastro VARCHAR(100),
-  data_usuario_cadastro DATETIME);
+  data_usuario_cadastro DATETIME,
+  FOREIGN KEY (id_custo_outros) REFERENCES custo_outros (id) ON DELETE CASCADE);
 
 CREATE TABLE requisicao (id INT AUTO_INCREMENT PRIMARY KEY, data DATE, id_veiculo INT,
   descricao_veiculo VARCHAR(255), indicativo VARCHAR(50), placa VARCHAR(20),

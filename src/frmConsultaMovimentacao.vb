@@ -83,9 +83,11 @@ Public Class frmConsultaMovimentacao
             MessageBox.Show("A data final não pode ser anterior à data inicial!", classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        txtTotalKm.Text = Format(PreencherLista(lvVeiculos, "SELECT LPAD(m.`id_veiculo`, 5, '0'), m.`descricao_veiculo`, m.`indicativo`, m.`placa`, LPAD(IFNULL(m.`id_ordem`, 0), 5, '0'), " &
-                                                "m.`tipo`, m.`ordem`, m.`subordem`, SUM(" & KM & ")" & MOVTO & FILTRO & " GROUP BY m.`id_veiculo`, m.`descricao_veiculo`, " &
-                                                "m.`indicativo`, m.`placa`, m.`id_ordem`, m.`tipo`, m.`ordem`, m.`subordem`", Valores(IdCombo(cbVeiculos), IdCombo(cbColaborador))), "#,##0.00")
+        ' Each order of a trip gets an even share of its km, as in modImpressao's ConsultaTransporte; a trip without orders is one row.
+        txtTotalKm.Text = Format(PreencherLista(lvVeiculos, "SELECT LPAD(m.`id_veiculo`, 5, '0'), m.`descricao_veiculo`, m.`indicativo`, m.`placa`, LPAD(IFNULL(o.`id_ordem`, 0), 5, '0'), " &
+                                                "o.`tipo`, o.`ordem`, o.`subordem`, SUM((" & KM & ") / GREATEST((SELECT COUNT(*) FROM `movto_veiculo_ordem` x WHERE x.`id_movto_veiculo` = m.`id`), 1))" &
+                                                MOVTO & " LEFT JOIN `movto_veiculo_ordem` o ON o.`id_movto_veiculo` = m.`id`" & FILTRO & " AND (@p4 = 0 OR o.`id_ordem` = @p4) GROUP BY m.`id_veiculo`, m.`descricao_veiculo`, " &
+                                                "m.`indicativo`, m.`placa`, o.`id_ordem`, o.`tipo`, o.`ordem`, o.`subordem`", Valores(IdCombo(cbVeiculos), IdCombo(cbColaborador))), "#,##0.00")
         ListarMovimentos(IdCombo(cbVeiculos))
         txtTotalHomemHora.Text = Format(PreencherLista(lvColaboradores, "SELECT LPAD(c.`id_colaborador`, 5, '0'), c.`nome_colaborador`, " &
                                                        String.Join(", ", tipos.Select(Function(t) "SUM(IF(" & t & ", " & HORAS & ", 0))")) & ", SUM(" & HORAS & ")" &

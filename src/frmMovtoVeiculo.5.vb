@@ -268,9 +268,9 @@ Partial Public Class frmMovtoVeiculo
         istr_Descricao = Txt_Descricao.Text
         dCodVeiculo = CDbl(IIf(IsNumeric(Txt_Codigo_Veiculo.Text), Txt_Codigo_Veiculo.Text, 0))
         ' The selected item is read by position: its first three characters are the reason code,
-        ' and the text from character 6 on is the description. Characters 4 and 5 are skipped.
+        ' and the text from character 7 on is the description, after the " - " separator.
         cCodMotivoSaida = CDbl(Microsoft.VisualBasic.Left(Cmb_Motivo_Saida.SelectedItem, 3))
-        sDescMotivoSaida = Microsoft.VisualBasic.Mid(Cmb_Motivo_Saida.SelectedItem, 6)
+        sDescMotivoSaida = Microsoft.VisualBasic.Mid(Cmb_Motivo_Saida.SelectedItem, 7)
 
         ' Excluding the prompt and literals makes an untouched time box report an empty Text. That
         ' lets the Length checks below tell a blank time from a typed one. Each branch restores

@@ -401,6 +401,18 @@ Partial Public Class frmPrincipal
       Me.Close()
    End Sub
 
+   Private Sub frmPrincipal_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+      ' Fecho as janelas abertas a partir desta, e as abertas a partir delas
+      FecharJanelas(Me)
+   End Sub
+
+   Private Sub FecharJanelas(ByVal dono As Form)
+      For Each f As Form In dono.OwnedForms
+         FecharJanelas(f)
+         f.Close()
+      Next
+   End Sub
+
    Private Sub LançamentoDeCustosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LançamentoDeCustosToolStripMenuItem.Click
       Dim f As New frmLancamentoCusto
       f.Show(Me)

@@ -15,7 +15,7 @@ Public Class CustosTests
         Banco.Executar("UPDATE configuracoes SET valor = @p0 WHERE nome = 'ano_mes'", MesAtual)
         For Each tabela In {"veiculo", "colaborador", "tipo_custo", "almox.fornecedor", "produto", "custo_outros", "custo_outros_det", "manutencao_periodica",
                             "custo_combustivel", "requisicao", "movto_colaborador", "colaborador_salario", "mensal_colaborador", "mensal"}
-            Banco.Executar("TRUNCATE TABLE " & tabela)
+            Banco.Executar("SET FOREIGN_KEY_CHECKS = 0; TRUNCATE TABLE " & tabela)
         Next
         Banco.Executar("INSERT INTO veiculo (id, descricao, placa, indicativo, km, ativo) VALUES (1, 'Caminhão Munck', 'ABC1234', 'V01', 1000, 1), (2, 'Picape', 'XYZ9876', 'V02', 5800, 1)")
         Banco.Executar("INSERT INTO colaborador (id, nome, ativo) VALUES (1, 'Ana', 1), (2, 'Bruno', 1)")
@@ -78,6 +78,7 @@ Public Class CustosTests
                    Campo(f, "Tsp_Barra_Opcao_Tsb_Excluir").PerformClick()
                End Sub)
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_outros"))
+        Assert.Equal(0.0, N("SELECT COUNT(*) FROM custo_outros_det") + N("SELECT COUNT(*) FROM manutencao_periodica"))
         Assert.Contains("Custo excluído com sucesso!", Ui.Mensagens)
     End Sub
 

@@ -68,6 +68,7 @@ Public Class MovtoVeiculoTests
                End Sub)
         Assert.Contains("Registro salvo com sucesso.", Ui.Mensagens)
         Assert.Equal(1120.0, CDbl(Banco.Valor("SELECT km_chegada FROM movto_veiculo WHERE id = @p0", id)))
+        Assert.Equal("SERVIÇO", Banco.Valor("SELECT descricao_motivo_saida FROM movto_veiculo WHERE id = @p0", id))
         Assert.Equal("12:30", CDate(Banco.Valor("SELECT hora_chegada FROM movto_veiculo WHERE id = @p0", id)).ToString("HH:mm"))
         Assert.Contains("PROTOCOLO: 500 - FALTA DE ENERGIA", Banco.Valor("SELECT descricao FROM movto_veiculo WHERE id = @p0", id))
         Assert.Equal(7, Banco.Valor("SELECT id_uc FROM " & linkcenter & ".os_historico WHERE id_atendimento = 500 AND id_sub = 1 AND historico = @p0", "MOVTO DE VEÍCULO " & Format(id, "00000") & " ALTERADA/ATUALIZADA"))
@@ -128,6 +129,7 @@ Public Class MovtoVeiculoTests
     <Fact>
     Public Sub ConsultaMovimentacao_ListaKmHorasETotaisDoPeriodo()
         Viagem(101, "2026-11-03", 1, "08:00", "10:00", 2000, 2150, "ODI", munck:="09:30", equipe:={1, 2})
+        Banco.Executar("INSERT INTO movto_veiculo_ordem (id_movto_veiculo, id_ordem, tipo) VALUES (101, 10, 'ODI')")
         Viagem(102, "2026-11-04", 2, "13:00", "14:30", 500, 540, Nothing, equipe:={1})
         Viagem(103, "2026-11-05", 1, "08:00", "09:00", 2150, 2250, "ODD", cancelada:=True, equipe:={2})
         Ui.Run(Sub()
@@ -135,7 +137,7 @@ Public Class MovtoVeiculoTests
                    Campo(f, "dtpDataInicio").Value = New Date(2026, 11, 1)
                    Campo(f, "dtpDataFim").Value = New Date(2026, 11, 30)
                    Campo(f, "btListar").PerformClick()
-                   Assert.Equal(2, Campo(f, "lvVeiculos").Items.Count)
+                   Assert.Equal({"00000", "00010", "00012"}, CType(Campo(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(4).Text).OrderBy(Function(t) t))
                    Assert.Equal(Format(190, "#,##0.00"), Campo(f, "txtTotalKm").Text)
                    Assert.Equal("00101", Campo(f, "lvVeiculosOdi").Items(0).Text)
                    Assert.Equal(Format(150, "#,##0.00"), Campo(f, "txtTotalKmOdi").Text)
@@ -149,9 +151,10 @@ Public Class MovtoVeiculoTests
                    CType(Campo(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "00002").Selected = True
                    Assert.Equal(0, Campo(f, "lvVeiculosOdi").Items.Count)
                    Assert.Equal(Format(40, "#,##0.00"), Campo(f, "txtTotalKmSemOrdem").Text)
-                   f.LocalizarOrdem(12)
+                   f.LocalizarOrdem(10)
                    Campo(f, "btListar").PerformClick()
-                   Assert.Equal(Format(150, "#,##0.00"), Campo(f, "txtTotalKm").Text)
+                   Assert.Equal("00010", CType(Campo(f, "lvVeiculos"), ListView).Items.Cast(Of ListViewItem)().Single().SubItems(4).Text)
+                   Assert.Equal(Format(75, "#,##0.00"), Campo(f, "txtTotalKm").Text)
                    Campo(f, "btLimparOrdem").PerformClick()
                    Campo(f, "cbColaborador").SelectedIndex = 2
                    Assert.Equal(Format(2, "#,##0.00"), Campo(f, "txtTotalHomemHora").Text)
