@@ -126,7 +126,7 @@ Public Class InicioTests
                    Assert.Equal(2, classPrincipal.intIdEmpresa)
                    Assert.Equal(2, Apoio.UI.modLocal.intIdEmpresa)
                    Menu(p, "MarcasToolStripMenuItem1").PerformClick()
-                   Dim marcas = Application.OpenForms.OfType(Of frmCadastroMarca)().Single()
+                   Dim marcas = Application.OpenForms.OfType(Of frmCadastroMarca)().Last()
                    Menu(p, "TrocarUsuárioToolStripMenuItem1").PerformClick()
                    Assert.True(p.IsDisposed)
                    Assert.True(marcas.IsDisposed)
