@@ -179,11 +179,13 @@ Public Class frmCadastroEquipe
                     txtCodigoPrincipal.Text = txtCodigoPrincipal.Text
 
                     ' Setting SelectedIndex raises cmbVeiculo_SelectedIndexChanged, which reloads
-                    ' txtCapacidade and also writes the vehicle's indicativo into txtDescricao.
+                    ' txtCapacidade and also writes the vehicle's indicativo into txtDescricao, so
+                    ' the crew's own description is put back after it.
                     ' FindString gives -1 when the vehicle is not in the active list, which leaves
                     ' no vehicle selected.
                     If rsEquipe.Fields("id_veiculo").Value > 0 Then
                         cmbVeiculo.SelectedIndex = cmbVeiculo.FindString(Format(rsEquipe.Fields("id_veiculo").Value, "000") + " - ")
+                        txtDescricao.Text = rsEquipe.Fields("descricao").Value & ""
                     End If
 
                     ' A value that cannot be assigned to a picker is ignored, and the picker keeps
@@ -319,8 +321,9 @@ Public Class frmCadastroEquipe
 
         If txtCapacidade.Text.Length > 0 Then
             ' Adding one more member must not exceed the vehicle capacity. With a capacity of 4
-            ' and 4 members listed, 5 > 4 blocks the add.
-            If lvColaborador.Items.Count + 1 > CDbl(txtCapacidade.Text) Then
+            ' and 4 members listed, 5 > 4 blocks the add. A member already listed is replaced
+            ' below, so adding it again does not grow the crew.
+            If lvColaborador.Items.Count + 1 > CDbl(txtCapacidade.Text) And Not lvColaborador.Items.Cast(Of ListViewItem).Any(Function(i) i.SubItems(0).Text = txtCodigoColaborador.Text) Then
                 MsgBox("O Veículo selecionado não tem capacidade para mais colaboradores.", MsgBoxStyle.Exclamation, "Atenção")
                 Exit Sub
             End If
@@ -328,8 +331,8 @@ Public Class frmCadastroEquipe
 
         ' Only one member may be foreman. Answering yes clears the flag on the other member both
         ' in the database and in the list. Answering no unchecks the box, and the new member is
-        ' added without the flag.
-        If chkEncarregado.Checked = True And lvColaborador.Items.Count > 0 Then
+        ' added without the flag. Without a collaborator code nothing is added, so the flag stays.
+        If chkEncarregado.Checked = True And lvColaborador.Items.Count > 0 And txtCodigoColaborador.Text.Length > 0 Then
             For Each item As ListViewItem In Me.lvColaborador.Items
                 If Not item.SubItems(0).Text = txtCodigoColaborador.Text And item.SubItems(3).Text = "S" Then
                     Dim resp As Integer

@@ -143,6 +143,7 @@ Public Class frmCadastroProduto
                 Limpar()
 
             End If
+            Recordset.Close()
 
         Else
 

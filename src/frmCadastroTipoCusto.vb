@@ -35,6 +35,7 @@ Public Class frmCadastroTipoCusto
                 Me.txtCodigoPrincipal.Clear()
                 Me.txtDescricao.Clear()
             End If
+            rs.Close()
         Else
             MsgBox("Ocorreu um erro ao pesquisar o tipo de custo!", MsgBoxStyle.Critical)
             Me.txtCodigo.Clear()
@@ -114,7 +115,7 @@ Public Class frmCadastroTipoCusto
     Private Sub txtCodigo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
         ' Enter on an empty code does nothing.
         If e.KeyCode = Keys.Enter And Me.txtCodigo.Text <> "" Then
-            Localizar(Me.txtCodigo.Text)
+            Localizar(IIf(IsNumeric(Me.txtCodigo.Text), Me.txtCodigo.Text, 0))
         ElseIf e.KeyCode = Keys.F3 Then
             With New Apoio.UI.frmPesquisaSimples
                 .p1FormOrigem = Me

@@ -70,7 +70,10 @@ Public Class frmCadastroTipoMovto
             SQL = SQL & "WHERE `id` = " & txtCodigoPrincipal.Text & " "
         End If
 
-        classMySQL.Executar(SQL, True, True, 0)
+        If Not classMySQL.Executar(SQL, True, True, 0) Then
+            MsgBox("Ocorreu um erro ao gravar o tipo de movimento!", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         ' Still empty here only when the statement above was an INSERT, so the new id is read back
         ' and shown.
@@ -95,7 +98,10 @@ Public Class frmCadastroTipoMovto
         If MsgBox("Deseja excluir o registro atual?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exclusão") = MsgBoxResult.Yes Then
 
             SQL = "DELETE FROM `tipo_movto` WHERE `id` = " & id & " "
-            classMySQL.Executar(SQL, True, True, 0)
+            If Not classMySQL.Executar(SQL, True, True, 0) Then
+                MsgBox("Ocorreu um erro ao excluir o tipo de movimento!", MsgBoxStyle.Critical)
+                Exit Sub
+            End If
 
             classPrincipal.LimparForm(Me)
 

@@ -56,6 +56,11 @@ Public Class frmCustoCombustivel
             If .SelectedItems.Count > 0 Then
                 If MsgBox("Deseja excluir o lançamento selecionado?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exclusão") = MsgBoxResult.Yes Then
                     For Each Item As ListViewItem In Lst_Lancto.SelectedItems
+                        ' Rows from before ano_mes belong to a closed month and are kept.
+                        If CInt(Format(Convert.ToDateTime(Item.SubItems(1).Text), "yyyyMM")) < CInt(GetConfig("ano_mes")) Then
+                            MessageBox.Show("O mês " & Format(Convert.ToDateTime(Item.SubItems(1).Text), "MM/yyyy") & " está fechado e o lançamento não pode ser excluído!", strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            Continue For
+                        End If
                         ' The id comes from the row's first column. Non-numeric text becomes 0.
                         Dim sqlCommand As String = "DELETE FROM `custo_combustivel` WHERE `id` = " & CDbl(IIf(IsNumeric(Item.SubItems(0).Text), Item.SubItems(0).Text, 0))
                         classMySQL.Executar(sqlCommand)
@@ -430,6 +435,7 @@ Public Class frmCustoCombustivel
                         Else
                             MessageBox.Show("Requisição não localizada!", strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
+                        .Close()
                     End If
                 End With
             End If
@@ -522,19 +528,19 @@ Public Class frmCustoCombustivel
             id_requisicao = IIf(IsNumeric(Txt_Codigo_Requisicao.Text), Txt_Codigo_Requisicao.Text, 0)
             id_fornecedor = IIf(IsNumeric(Txt_Codigo_Fornecedor.Text), Txt_Codigo_Fornecedor.Text, 0)
 
-            ' The test is on the text, not the number: only an exact "0" or an empty field is
+            ' The test is on the number, so an empty field, "0" and a formatted "0,00000" are all
             ' rejected here and in the two checks below.
-            If (Txt_KmOdometro.Text = "0") Or (Txt_KmOdometro.Text = "") Then
+            If CDbl(IIf(IsNumeric(Txt_KmOdometro.Text), Txt_KmOdometro.Text, 0)) = 0 Then
                 msgInfo = "Hodômetro (Km) deve ser preenchido!"
                 MessageBox.Show(msgInfo, "Informação requerida", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
-            If (Txt_Quantidade.Text = "0") Or (Txt_Quantidade.Text = "") Then
+            If CDbl(IIf(IsNumeric(Txt_Quantidade.Text), Txt_Quantidade.Text, 0)) = 0 Then
                 msgInfo = "Quantidade (L) deve ser preenchido!"
                 MessageBox.Show(msgInfo, "Informação requerida", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
-            If (Txt_Valor_Unitario.Text = "0") Or (Txt_Valor_Unitario.Text = "") Then
+            If CDbl(IIf(IsNumeric(Txt_Valor_Unitario.Text), Txt_Valor_Unitario.Text, 0)) = 0 Then
                 msgInfo = "Valor unitário (R$) deve ser preenchido!"
                 MessageBox.Show(msgInfo, "Informação requerida", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
@@ -580,8 +586,9 @@ Public Class frmCustoCombustivel
             If classMySQL.Executar(sqlCommand) Then
                 If IIf(IsNumeric(Txt_Codigo_Lcto.Text), Txt_Codigo_Lcto.Text, 0) = 0 Then
                     ' The new id is fetched only after an insert and before Add_ListView, which
-                    ' keys the row by this text. "00000" pads, e.g. 42 to "00042".
-                    Txt_Codigo_Lcto.Text = Format(GetLastInsertID("custo_combustivel"), "00000")
+                    ' keys the row by this text, unpadded as LocalizarDetalhes and LocalizarDadosNF
+                    ' write it.
+                    Txt_Codigo_Lcto.Text = GetLastInsertID("custo_combustivel")
                 End If
                 If (id_requisicao > 0) Then
                     ' Runs only after the entry itself was saved. The settled requisition no

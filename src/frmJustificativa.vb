@@ -90,10 +90,10 @@ Public Class frmJustificativa
 
     Public Function VerificarCampos() As Boolean
 
-        If txtJustificativa.Text = String.Empty Then
+        If txtJustificativa.Text.Trim = String.Empty Then
             MsgBox("A justificativa não foi informada!", MsgBoxStyle.Critical)
             Return False
-        ElseIf Len(txtJustificativa.Text) < 10 Then
+        ElseIf Len(txtJustificativa.Text.Trim) < 10 Then
             MsgBox("A justificativa deve ter pelo menos 10 caracteres!", MsgBoxStyle.Critical)
             Return False
         Else

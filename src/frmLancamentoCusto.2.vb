@@ -66,14 +66,14 @@ Partial Public Class frmLancamentoCusto
                                    "Deseja salvá-lo agora?", strTituloMensagem, MessageBoxButtons.YesNo, MessageBoxIcon.Question,
                                    MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
 
-                    ' After the save, pBooContinuar stays True, so the insert below runs in the
-                    ' same click. The quantity, value and code checks in the Else branch run only
-                    ' when the cost already had a code.
+                    ' After the save, pBooContinuar stays True, so the checks and the insert below
+                    ' run in the same click.
                     Call Salvar()
                 Else
                     pBooContinuar = False
                 End If
-            Else
+            End If
+            If pBooContinuar Then
                 ' Non-numeric text counts as zero, so blank, zero and unparsable entries are all
                 ' refused here.
                 If CDbl(IIf(IsNumeric(Txt_Quantidade_Produto.Text), Txt_Quantidade_Produto.Text, 0)) = 0 Then
@@ -279,7 +279,7 @@ Partial Public Class frmLancamentoCusto
     ''' </summary>
     Private Sub Txt_Codigo_Custo_LostFocus(sender As Object, e As System.EventArgs) Handles Txt_Codigo_Custo.LostFocus
         Txt_Codigo_Principal.Text = Txt_Codigo_Custo.Text
-        If Txt_Codigo_Custo.Text <> "" Then LocalizarCusto(Txt_Codigo_Custo.Text)
+        If Txt_Codigo_Custo.Text <> "" Then LocalizarCusto(IIf(IsNumeric(Txt_Codigo_Custo.Text), Txt_Codigo_Custo.Text, 0))
     End Sub
 
     Private Sub Txt_Indicativo_LostFocus(sender As Object, e As System.EventArgs) Handles Txt_Indicativo.LostFocus
@@ -292,7 +292,7 @@ Partial Public Class frmLancamentoCusto
         ' Txt_Codigo_Veiculo_Principal receives the typed code before the lookup, just as the cost
         ' code does.
         Txt_Codigo_Veiculo_Principal.Text = Txt_Codigo_Veiculo.Text
-        If Txt_Codigo_Veiculo.Text <> "" Then LocalizarVeiculo(Txt_Codigo_Veiculo.Text)
+        If Txt_Codigo_Veiculo.Text <> "" Then LocalizarVeiculo(IIf(IsNumeric(Txt_Codigo_Veiculo.Text), Txt_Codigo_Veiculo.Text, 0))
     End Sub
 
     Private Sub Txt_Double_LostFocus(sender As Object, e As System.EventArgs) _
@@ -301,10 +301,10 @@ Partial Public Class frmLancamentoCusto
             Txt_Valor_Total_Produto.LostFocus,
             Txt_Quantidade_Produto.LostFocus
 
-        ' An empty box shows "0,00". Anything else is reformatted with "Standard", which gives two
-        ' decimals and group separators in the current culture. For example, under a comma-decimal
-        ' culture 1234,5 becomes 1.234,50.
-        If sender.Text().Trim().Length = 0 Then
+        ' An empty or non-numeric box (a lone separator, say) shows "0,00". Anything else is
+        ' reformatted with "Standard", which gives two decimals and group separators in the current
+        ' culture. For example, under a comma-decimal culture 1234,5 becomes 1.234,50.
+        If sender.Text().Trim().Length = 0 Or Not IsNumeric(sender.Text()) Then
             sender.Text = "0,00"
         Else
             sender.Text = Format(Convert.ToDouble(sender.Text()), "Standard")

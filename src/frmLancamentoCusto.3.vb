@@ -116,17 +116,18 @@ Partial Public Class frmLancamentoCusto
 
     Private Sub Txt_Codigo_Produto_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Codigo_Produto.LostFocus
         ' An empty code skips the lookup, so leaving the box blank keeps whatever product data is
-        ' on screen.
+        ' on screen. Non-numeric text is looked up as 0.
         If Me.Txt_Codigo_Produto.Text <> "" Then
-            LocalizarProduto(Me.Txt_Codigo_Produto.Text)
+            LocalizarProduto(IIf(IsNumeric(Me.Txt_Codigo_Produto.Text), Me.Txt_Codigo_Produto.Text, 0))
         End If
     End Sub
 
     'Pesquisar o fornecedor
     Private Sub Txt_Codigo_Fornecedor_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Codigo_Fornecedor.LostFocus
-        ' An empty code skips the lookup. The text is passed on as a Double id.
+        ' An empty code skips the lookup. The text is passed on as a Double id, non-numeric text
+        ' as 0.
         If Me.Txt_Codigo_Fornecedor.Text <> "" Then
-            LocalizarFornecedor(Me.Txt_Codigo_Fornecedor.Text)
+            LocalizarFornecedor(IIf(IsNumeric(Me.Txt_Codigo_Fornecedor.Text), Me.Txt_Codigo_Fornecedor.Text, 0))
         End If
     End Sub
 
@@ -151,8 +152,8 @@ Partial Public Class frmLancamentoCusto
             End While
         End If
         ' Setting the index raises SelectedValueChanged, which copies the first cost type into the
-        ' service code and description boxes.
-        Me.Cmb_Tipo_Custo.SelectedIndex = 0
+        ' service code and description boxes. With no cost types the combo stays empty.
+        If Me.Cmb_Tipo_Custo.Items.Count > 0 Then Me.Cmb_Tipo_Custo.SelectedIndex = 0
     End Sub
 
     'Pesquisa o indicativo

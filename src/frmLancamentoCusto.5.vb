@@ -72,9 +72,9 @@ Partial Public Class frmLancamentoCusto
                 dbKmInstalacao = IIf(IsNumeric(Txt_Km_Instalacao_MP.Text), Txt_Km_Instalacao_MP.Text, 0)
                 dbKmProximaInstalacao = IIf(IsNumeric(Txt_Km_Proxima_Instalacao_MP.Text), Txt_Km_Proxima_Instalacao_MP.Text, 0)
 
-                ' An empty code means a new cost (INSERT); any other text is treated as an
-                ' existing one (UPDATE).
-                If Txt_Codigo_Principal.Text.Trim.Length = 0 Then
+                ' A code that is not a positive number means a new cost (INSERT); a positive one is
+                ' an existing cost (UPDATE), the same test that adds the WHERE below.
+                If CDbl(IIf(IsNumeric(Txt_Codigo_Principal.Text), Txt_Codigo_Principal.Text, 0)) <= 0 Then
                     sSql = "INSERT INTO `custo_outros` SET" & ControlChars.NewLine
                 Else
                     sSql = "UPDATE `custo_outros` SET" & ControlChars.NewLine
@@ -119,7 +119,7 @@ Partial Public Class frmLancamentoCusto
                 If Executar(sSql, True, True, 0) Then
                     ' A new cost's id is written back into the form, so the next save runs an
                     ' UPDATE and the maintenance row below can link to it.
-                    If Txt_Codigo_Principal.Text.Trim.Length = 0 Then
+                    If CDbl(IIf(IsNumeric(Txt_Codigo_Principal.Text), Txt_Codigo_Principal.Text, 0)) <= 0 Then
                         dbIdCustoOutros = GetLastInsertID("custo_outros")
                         Txt_Codigo_Principal.Text = dbIdCustoOutros
                         Txt_Codigo_Custo.Text = Txt_Codigo_Principal.Text

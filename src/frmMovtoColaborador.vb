@@ -122,6 +122,7 @@ Public Class frmMovtoColaborador
           Rst.MoveNext()
         End While
       End If
+      Rst.Close()
     End If
   End Sub
 
@@ -264,6 +265,7 @@ Public Class frmMovtoColaborador
         labelStatus.Text = "Novo registro."
         Call Me.BloquearCampos(False)
       End If
+      Rst.Close()
     Else
       MsgBox("Ocorreu um erro ao pesquisar a movimentação!", MsgBoxStyle.Critical)
     End If
@@ -314,6 +316,7 @@ Public Class frmMovtoColaborador
           If OrdemBloqueada(Rst("acoc_dt_emissao").Value, bdBanco) And classPrincipal.usuario.id <> 0 Then
             MsgBox("Esta ordem não pode ser utilizada pois o ACOC já foi emitido!", MsgBoxStyle.Exclamation)
             ' Leaving here keeps the order fields cleared and skips the refocus at the end.
+            Rst.Close()
             Exit Sub
           End If
         End If
@@ -326,6 +329,7 @@ Public Class frmMovtoColaborador
       Else
         MsgBox("Ordem não cadastrada!", MsgBoxStyle.Exclamation)
       End If
+      Rst.Close()
     Else
       MsgBox("Ocorreu um erro ao pesquisar a ordem!", MsgBoxStyle.Critical)
     End If
@@ -376,7 +380,7 @@ Public Class frmMovtoColaborador
     '-------------------------------------------------------------
     '               VERIFICA A QUANTIDADE DE HORAS 
     '-------------------------------------------------------------
-    If txtQuantidadeHoras.Text = "0" Then
+    If IsNumeric(txtQuantidadeHoras.Text) AndAlso CDbl(txtQuantidadeHoras.Text) = 0 Then
       MsgBox("A quantidade de horas trabalhadas não pode ser zero!", MsgBoxStyle.Exclamation)
       txtQuantidadeHoras.Select()
       Exit Sub
@@ -580,7 +584,7 @@ Public Class frmMovtoColaborador
 
   Private Sub btHoraInicio_Click(sender As Object, e As EventArgs) Handles btHoraInicio.Click
     txtHoraInicio.Text = Format(Now, "HH:mm")
-    ' If the end time is still empty, this reports an invalid time and counts the end as 00:00.
+    ' If the end time is still empty, this reports an invalid time and leaves the hours as they are.
     AtualizaTotalHoras()
   End Sub
 
@@ -615,9 +619,12 @@ Public Class frmMovtoColaborador
     txtHoraInicio.Text = Format(horaInicio, "HH:mm")
     txtHoraFim.Text = Format(horaFinal, "HH:mm")
 
-    ' The difference is taken within one day. An end time earlier than the start gives a negative
-    ' count, e.g. 22:00 to 06:00 gives -16.
+    ' A time that is not valid leaves the hours as they are.
+    If horaInicio = DateTime.MinValue Or horaFinal = DateTime.MinValue Then Exit Sub
+
+    ' An end time earlier than the start is on the next day, e.g. 22:00 to 06:00 gives 8.
     Dim tempo As TimeSpan = horaFinal.Subtract(horaInicio)
+    If tempo.Ticks < 0 Then tempo = tempo.Add(TimeSpan.FromDays(1))
     ' Rounded to two decimals, e.g. 08:00 to 17:20 gives 9.33 hours.
     Dim horas As Double = Math.Round(tempo.TotalHours, 2)
     ' The Double is converted to text with the current culture's decimal separator.

@@ -107,7 +107,10 @@ Partial Public Class frmMovtoVeiculo
 #Region " Btn_Limpa - Sub "
 
     Private Sub Btn_Limpa_Veiculo_Click(sender As Object, e As EventArgs) Handles Btn_Limpa_Veiculo.Click
-        classPrincipal.LimparForm(Me)
+        Txt_Codigo_Veiculo.Clear()
+        Txt_Indicativo.Clear()
+        Txt_Descricao_Veiculo.Clear()
+        Txt_Placa.Clear()
     End Sub
 
     Private Sub Btn_Limpa_Colaborador_Click(sender As Object, e As EventArgs) Handles Btn_Limpa_Colaborador.Click
@@ -271,7 +274,7 @@ Partial Public Class frmMovtoVeiculo
         Dim int_Id As Double = 0
         For Each item As ListViewItem In Lst_Ordem.SelectedItems
             int_Id = IIf(IsNumeric(item.SubItems(0).Text), item.SubItems(0).Text, 0)
-            Dim strSQL As String = "DELETE FROM `movto_veiculo_ordem` WHERE `id_ordem`=" & int_Id & " AND `id_movto_veiculo` = " & Val(Txt_Codigo.Text)
+            Dim strSQL As String = "DELETE FROM `movto_veiculo_ordem` WHERE `id_ordem`=" & int_Id & " AND `id_movto_veiculo` = " & Val(Txt_Codigo_Principal.Text)
             If classMySQL.Executar(strSQL, True, True, 0) Then
                 AddHistorico(Txt_Codigo_Principal.Text, Txt_Tipo_Ordem.Text & " REMOVIDA (ORDEM: " & Txt_Ordem.Text & " / SUB-ORDEM: " & Txt_Sub_Ordem.Text & ")")
                 item.Remove()
@@ -289,7 +292,7 @@ Partial Public Class frmMovtoVeiculo
         If Lst_Ordem.Items.Count < 1 Then
             Txt_Tipo_Ordem_Cabec.Clear()
             Txt_ODD_Cabec.Clear()
-            Dim strSQL As String = "UPDATE `movto_veiculo` SET `tipo` = NULL, `odd` = 0 WHERE `id` = " & CDbl(Txt_Codigo_Principal.Text)
+            Dim strSQL As String = "UPDATE `movto_veiculo` SET `tipo` = NULL, `odd` = 0 WHERE `id` = " & CDbl(IIf(IsNumeric(Txt_Codigo_Principal.Text), Txt_Codigo_Principal.Text, 0))
             classMySQL.Executar(strSQL, True, True, 0)
         End If
     End Sub

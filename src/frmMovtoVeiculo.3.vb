@@ -188,8 +188,11 @@ Partial Public Class frmMovtoVeiculo
                             Dtp_Data_Chegada.Value = IIf(IsDBNull(.Fields("hora_chegada").Value), Now, .Fields("hora_chegada").Value)
                             Txt_Hora_Saida.Text = Format(IIf(IsDBNull(.Fields("hora_saida").Value), "01/01/1900 00:00:00", .Fields("hora_saida").Value), "HH:mm")
                             Txt_Hora_Chegada.Text = Format(IIf(IsDBNull(.Fields("hora_chegada").Value), "01/01/1900 00:00:00", .Fields("hora_chegada").Value), "HH:mm")
-                            Txt_Munck_Inicio.Text = Format(IIf(IsDBNull(.Fields("munck_inicio").Value), "01/01/1900 00:00:00", .Fields("munck_inicio").Value), "HH:mm")
-                            Txt_Munck_Fim.Text = Format(IIf(IsDBNull(.Fields("munck_fim").Value), "01/01/1900 00:00:00", .Fields("munck_fim").Value), "HH:mm")
+                            ' The crane times stay empty for a vehicle without a crane.
+                            If munck = 1 Then
+                                Txt_Munck_Inicio.Text = Format(IIf(IsDBNull(.Fields("munck_inicio").Value), "01/01/1900 00:00:00", .Fields("munck_inicio").Value), "HH:mm")
+                                Txt_Munck_Fim.Text = Format(IIf(IsDBNull(.Fields("munck_fim").Value), "01/01/1900 00:00:00", .Fields("munck_fim").Value), "HH:mm")
+                            End If
                             Txt_Km_Saida.Text = IIf(IsDBNull(.Fields("km_saida").Value), "", .Fields("km_saida").Value)
                             Txt_Km_Chegada.Text = IIf(IsDBNull(.Fields("km_chegada").Value), "", .Fields("km_chegada").Value)
                             ' Combo items are expected to start with a three-digit code and " - ".

@@ -167,10 +167,10 @@ Partial Public Class frmMovtoVeiculo
                          "WHERE `id` = " & iMovto
             If Executar(strComando, True, True, 0) Then
                 Modulos.classPrincipal.LimparForm(Me)
+                ' Runs only when the update succeeded, after the form reset, which is why it uses
+                ' the id captured before the reset.
+                AddHistorico(iMovto, "INUTILIZADO/CANCELADO")
             End If
-            ' Runs whether or not the update succeeded. It also runs after the form reset, which
-            ' is why it uses the id captured before the reset.
-            AddHistorico(iMovto, "INUTILIZADO/CANCELADO")
 
         Catch ex As Exception
             With dbConnection
@@ -319,13 +319,11 @@ Partial Public Class frmMovtoVeiculo
                 Else
                     result = False
                 End If
-            Else
-                ' The sub-order check applies only to a movement that was already saved. When the
-                ' save happens just above, this check is skipped.
-                If Txt_Sub_Ordem.Text.Length = 0 Then
-                    MessageBox.Show("Favor verificar a sub ordem.", strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    result = False
-                End If
+            End If
+            ' The sub-order is checked also when the save happened just above.
+            If result And Txt_Sub_Ordem.Text.Length = 0 Then
+                MessageBox.Show("Favor verificar a sub ordem.", strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                result = False
             End If
 
             If result Then
@@ -377,11 +375,14 @@ Partial Public Class frmMovtoVeiculo
                     Lst_Ordem.Items(Lst_Ordem.Items.Count - 1).SubItems.Add(IIf(Chk_ODD.Checked, "S", "N"))
                     Lst_Ordem.Items(Lst_Ordem.Items.Count - 1).SubItems.Add(Txt_Descricao_Ordem.Text)
                     Lst_Ordem.Items(Lst_Ordem.Items.Count - 1).SubItems.Add(Txt_Codigo_Ordem_Det.Text)
+                Else
+                    ' A failed detail save leaves the header and the order fields as they are.
+                    Exit Sub
                 End If
 
                 ' The movement header always takes the fields of the order handled most recently,
-                ' replacing whatever it held before. This runs whatever the detail save above
-                ' returned.
+                ' replacing whatever it held before. This runs only when the detail save above
+                ' succeeded.
                 strComando = "UPDATE `movto_veiculo` SET `id_ordem` =" & CDbl(Txt_Codigo_Ordem.Text) & _
                              ", `ordem` ='" & SetStringMySql(Txt_Ordem.Text, False) & "'" & _
                              ", `subordem` ='" & SetStringMySql(Txt_Sub_Ordem.Text, False) & "'" & _

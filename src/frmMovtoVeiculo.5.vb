@@ -212,15 +212,17 @@ Partial Public Class frmMovtoVeiculo
           MessageBox.Show("É necessário informar a hora de chegada maior do que a de saída!", classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Warning)
           bRet = False
         End If
-      ElseIf iAnoMes_Saida < iAnoMes Then
+      End If
+      ' The closed-month and km checks run once the checks above have passed.
+      If bRet And iAnoMes_Saida < iAnoMes Then
         ' Right and Left on the yyyyMM number give month/year, so 202403 is shown as "03/2024".
         MessageBox.Show("A data de saída do veículo pertence ao mês " & Microsoft.VisualBasic.Right(iAnoMes_Saida, 2) & "/" & Microsoft.VisualBasic.Left(iAnoMes_Saida, 4) & ", o qual está fechado!", classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         bRet = False
-      ElseIf iAnoMes_Chegada < iAnoMes_Saida Then
+      ElseIf bRet And iAnoMes_Chegada < iAnoMes_Saida Then
         MessageBox.Show("A data de entrada do veículo pertence ao mês " & Microsoft.VisualBasic.Right(iAnoMes_Chegada, 2) & "/" & Microsoft.VisualBasic.Left(iAnoMes_Chegada, 4) & ", o qual está fechado!", classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         bRet = False
-      ElseIf Txt_Km_Chegada.Text.Length > 0 Then
-        ' The km comparison is reached only when the time branch above did not apply.
+      ElseIf bRet And Txt_Km_Chegada.Text.Length > 0 Then
+        ' The km comparison is reached only when every check above has passed.
         If Convert.ToDouble(Txt_Km_Chegada.Text) < Convert.ToDouble(Txt_Km_Saida.Text) Then
           MessageBox.Show("A KM de chegada é menor que a de saída." & vbCrLf & "Por favor verifique antes de continuar.", classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Warning)
           Txt_Km_Chegada.Focus()
@@ -368,6 +370,7 @@ Partial Public Class frmMovtoVeiculo
       ' On the exception path the function ends without Return and yields the default False.
       Return bSuc
     Catch ex As Exception
+      If rsConfig.State = ADODB.ObjectStateEnum.adStateOpen Then rsConfig.Close()
       ' The last error on the ADODB connection is preferred over the .NET exception message.
       With classMySQL.dbConnection
         If .Errors.Count > 0 Then

@@ -185,6 +185,7 @@ Partial Public Class frmMovtoVeiculo
                 'proximo registro
                 rstCombo.MoveNext()
             End While
+            rstCombo.Close()
         End If
     End Sub
 

@@ -203,13 +203,18 @@ Partial Public Class frmPrincipal
    ''' bottom-left. Both have a 10 px margin plus 22 px more from the bottom edge.
    ''' </summary>
    Private Sub frmPrincipal_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
+      ' Each read of a resource makes a new bitmap, so each logo is read once and let go after.
+      Dim logoSistema As Image = My.Resources.drarorix_logo
+      Dim logoVeiculos As Image = My.Resources.logo_veiculos
       ' Escrevo o logo do DraroRix
-      e.Graphics.DrawImage(My.Resources.drarorix_logo, Me.ClientSize.Width - My.Resources.drarorix_logo.Width - 10, Me.ClientSize.Height - My.Resources.drarorix_logo.Height - 10 - 22, My.Resources.drarorix_logo.Width, My.Resources.drarorix_logo.Height)
+      e.Graphics.DrawImage(logoSistema, Me.ClientSize.Width - logoSistema.Width - 10, Me.ClientSize.Height - logoSistema.Height - 10 - 22, logoSistema.Width, logoSistema.Height)
       If logoEmpresa IsNot Nothing Then
          e.Graphics.DrawImage(logoEmpresa, 10, Me.ClientSize.Height - logoEmpresa.Height - 10 - 22, logoEmpresa.Width, logoEmpresa.Height)
       End If
       ' Escrevo o logo Veículos
-      e.Graphics.DrawImage(My.Resources.logo_veiculos, (Me.ClientSize.Width / 2.0F) - (My.Resources.logo_veiculos.Width / 2.0F), (Me.ClientSize.Height / 2.0F) - (My.Resources.logo_veiculos.Height / 2.0F), My.Resources.logo_veiculos.Width, My.Resources.logo_veiculos.Height)
+      e.Graphics.DrawImage(logoVeiculos, (Me.ClientSize.Width / 2.0F) - (logoVeiculos.Width / 2.0F), (Me.ClientSize.Height / 2.0F) - (logoVeiculos.Height / 2.0F), logoVeiculos.Width, logoVeiculos.Height)
+      logoSistema.Dispose()
+      logoVeiculos.Dispose()
    End Sub
 
    ''' <summary>
@@ -285,6 +290,7 @@ Partial Public Class frmPrincipal
 
             rst.MoveNext()
          Loop
+         rst.Close()
       End If
 
    End Sub

@@ -59,6 +59,8 @@ Public Class frmRelCustoCombustivelAnalitico
 
                 Catch ex As Exception
                     MsgBox("Não foi possível localizar o arquivo `repCustoCombustivelAnalitico.rpt`!", MsgBoxStyle.Critical)
+                    objRs.Close()
+                    rpt.Close()
                     Exit Sub
                 End Try
 

@@ -10,7 +10,7 @@ Public Class frmRelDemonstrativoTranporte
         Dim rsTMP As New ADODB.Recordset
         Dim strSQL As String
 
-        strSQL = "select ano_mes from mensal_colaborador group by ano_mes"
+        strSQL = "select ano_mes from mensal_colaborador group by ano_mes order by ano_mes"
 
         cmbMesAno.Items.Clear()
         ' Printing stays disabled unless at least one period loads.
@@ -23,9 +23,10 @@ Public Class frmRelDemonstrativoTranporte
                     rsTMP.MoveNext()
                 End While
                 btImprimir.Enabled = True
-                ' Preselects the last row returned.
+                ' Preselects the last row returned, the latest period.
                 cmbMesAno.SelectedIndex = cmbMesAno.Items.Count - 1
             End If
+            rsTMP.Close()
         End If
 
     End Sub

@@ -68,6 +68,7 @@ Public Class frmRelEspelhoMovtVeic
                 txtOrdem.Text = rss.Fields("cod_ordem").Value
                 txtSubOrdem.Text = rss.Fields("sub_ordem").Value
             End If
+            rss.Close()
         End If
     End Sub
 End Class

@@ -52,6 +52,8 @@ Public Class frmRelOutrosCustosAnalitico
                     rpt.Load(My.Application.Info.DirectoryPath & "\Rpt\repOutrosCustosAnalitico.rpt")
                 Catch ex As Exception
                     MsgBox("Não foi possível localizar o arquivo `repOutrosCustosAnalitico.rpt`!", MsgBoxStyle.Critical)
+                    rs.Close()
+                    rpt.Close()
                     Exit Sub
                 End Try
 

@@ -113,6 +113,7 @@ Partial Class frmRelPlanilhaCalculoHH
         Me.Controls.Add(Me.ToolStrip1)
         Me.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.Name = "frmRelPlanilhaCalculoHH"
         Me.Text = "Plan. Cálc. Homem/Hora"

@@ -51,7 +51,7 @@ Public Class frmRelPlanilhaCalculoHH
         End If
 
         ' The form stays disabled during the query; every path below, including the failed load,
-        ' re-enables it and closes the wait form.
+        ' re-enables it and closes the wait form, and each that shows no report closes rpt.
         Me.Enabled = False
         frmAg.Show(Me)
 
@@ -62,6 +62,8 @@ Public Class frmRelPlanilhaCalculoHH
                     rpt.Load(My.Application.Info.DirectoryPath & "\Rpt\repCalculoHH.rpt")
                 Catch ex As Exception
                     MsgBox("Não foi possível localizar o arquivo `repCalculoHH.rpt`!", MsgBoxStyle.Critical)
+                    rs.Close()
+                    rpt.Close()
                     Me.Enabled = True
                     frmAg.Close()
                     Return
@@ -77,8 +79,11 @@ Public Class frmRelPlanilhaCalculoHH
                 frmRel.Show(Me)
             Else
                 MsgBox("Sem registros para imprimir!", MsgBoxStyle.Exclamation)
+                rpt.Close()
             End If
             rs.Close()
+        Else
+            rpt.Close()
         End If
 
         Me.Enabled = True

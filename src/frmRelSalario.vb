@@ -46,6 +46,7 @@ Public Class frmRelSalario
                     repDocumento.Load(My.Application.Info.DirectoryPath & "\" & "Rpt" & "\" & "repSalario.rpt")
                 Catch ex As Exception
                     MsgBox("Não foi possível localizar o arquivo `repSalario.rpt`!", MsgBoxStyle.Critical)
+                    oRst.Close()
                     Me.Enabled = True
                     frmAguarde.Close()
                     Exit Sub

@@ -100,6 +100,7 @@ Public Class frmRelatorioMemoriaCalculoHH
                             MsgBox("Esta ordem não pode ser utilizada pois o ACOC já foi emitido!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
                             ' Leaving here keeps the fields empty and skips the final focus on the
                             ' code box.
+                            rs.Close()
                             Exit Sub
                         End If
                     End If
@@ -116,6 +117,7 @@ Public Class frmRelatorioMemoriaCalculoHH
             Else
                 MsgBox("Ordem não cadastrada!", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
             End If
+            rs.Close()
 
         Else
             MsgBox("Ocorreu um erro ao pesquisar a ordem!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)

@@ -85,9 +85,10 @@ Module modPesquisa
     ''' </summary>
     Public p7motivo_saida() As String = {"CONVERT(LPAD(`id`, 3, '0') USING utf8) AS `id`", "`descricao`", "IF(`ativo`, 'Ativo', 'Inativo') AS `ativo`"}
     ''' <summary>
-    ''' The filters run on the same kind of computed expressions, written without aliases.
+    ''' The filters run on the same computed expressions, written without aliases, so the status
+    ''' filters on the words shown.
     ''' </summary>
-    Public p8motivo_saida() As String = {"CONVERT(LPAD(`id`, 3, '0') USING utf8)", "`descricao`", "IF(`ativo`, 'Sim', 'Não')"}
+    Public p8motivo_saida() As String = {"CONVERT(LPAD(`id`, 3, '0') USING utf8)", "`descricao`", "IF(`ativo`, 'Ativo', 'Inativo')"}
 
     Public p6Veiculo(,) As String = {{"Código", "D"}, {"Descrição", "E"}, {"Placa", "E"}, {"Marca", "E"},
                                      {"Ano", "E"}, {"Modelo", "E"}, {"Indicativo", "E"}}

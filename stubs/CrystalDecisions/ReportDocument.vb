@@ -29,6 +29,13 @@ Namespace CrystalDecisions.CrystalReports.Engine
                 Dados = CType(dataSet, DataTable)
             End If
         End Sub
+
+        ''' <summary>Lets go of the layout and of the data handed to the document and its subreports.</summary>
+        Public Sub Close()
+            FileName = ""
+            Dados = Nothing
+            Subreports.Lista.Clear()
+        End Sub
     End Class
 
     ''' <summary>The subreports, by index or by name; a blank layout names none, so each is made when first asked for.</summary>

@@ -80,9 +80,27 @@ Public Class CadastrosTests
         Cadastro(New frmCadastroTipoCusto, "txtDescricao", "tipo_custo", "descricao", "Tipo de custo não cadastrado!")
     End Sub
 
+    ''' <summary>The common path, then a save and a delete that the server refuses are reported and change nothing.</summary>
     <Fact>
     Public Sub TipoMovto()
         Cadastro(New frmCadastroTipoMovto, "txtDescricao", "tipo_movto", "descricao", "Tipo de movimento não cadastrado!")
+        Dim id = Banco.Valor("SELECT id FROM tipo_movto")
+        Banco.Executar("CREATE TRIGGER recusa_inclusao BEFORE INSERT ON tipo_movto FOR EACH ROW SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'recusado'")
+        Banco.Executar("CREATE TRIGGER recusa_exclusao BEFORE DELETE ON tipo_movto FOR EACH ROW SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'recusado'")
+        Ui.Run(Sub()
+                   Dim f = Ui.Abrir(Of frmCadastroTipoMovto)()
+                   Campo(f, "txtDescricao").Text = "Extra"
+                   Clicar(f, "btSalvar")
+                   Assert.Equal("", Campo(f, "txtCodigoPrincipal").Text)
+                   Campo(f, "txtCodigo").Text = CStr(id)
+                   Tecla(Campo(f, "txtCodigo"), Keys.Enter)
+                   Clicar(f, "btExcluir")
+                   Assert.Equal("Registro 2", Campo(f, "txtDescricao").Text)
+                   f.Close()
+               End Sub)
+        Banco.Executar("DROP TRIGGER recusa_inclusao; DROP TRIGGER recusa_exclusao")
+        Assert.Equal({"Ocorreu um erro ao gravar o tipo de movimento!", "Deseja excluir o registro atual?", "Ocorreu um erro ao excluir o tipo de movimento!"}, Ui.Mensagens)
+        Assert.Equal(1L, CLng(Banco.Valor("SELECT COUNT(*) FROM tipo_movto")))
     End Sub
 
     <Fact>
@@ -115,6 +133,15 @@ Public Class CadastrosTests
                End Sub)
         Dim equipe = Banco.Valor("SELECT id FROM equipe WHERE id_veiculo = 7 AND descricao = 'C-07'")
         Assert.Equal(1, CInt(Banco.Valor("SELECT motorista FROM equipe_det WHERE id_equipe = @p0 AND id_colaborador = 31 AND nome = 'José'", equipe)))
+        ' A crew found by its code keeps its own description beside its vehicle's.
+        Banco.Executar("UPDATE equipe SET descricao = 'Equipe do caminhão' WHERE id = @p0", equipe)
+        Ui.Run(Sub()
+                   Dim f = Ui.Abrir(Of frmCadastroEquipe)()
+                   Campo(f, "txtCodigo").Text = CStr(equipe)
+                   Tecla(Campo(f, "txtCodigo"), Keys.Enter)
+                   Assert.Equal("Equipe do caminhão", Campo(f, "txtDescricao").Text)
+                   f.Close()
+               End Sub)
     End Sub
 
     <Fact>
@@ -127,9 +154,18 @@ Public Class CadastrosTests
         Cadastro(New frmCadastroTipoAgenda, "txtDescricao", "tipo_agenda", "descricao", "Tipo de agenda não cadastrado!")
     End Sub
 
+    ''' <summary>The common path, then the search filtered by the status that it shows.</summary>
     <Fact>
     Public Sub MotivoSaida()
         Cadastro(New frmCadastroMotivoSaida, "txtDescricao", "motivo_saida", "descricao", "Motivo da saída não cadastrado!")
+        Banco.Executar("INSERT INTO motivo_saida (descricao, ativo) VALUES ('Antigo', 0)")
+        Ui.Run(Sub()
+                   Dim f = Ui.Abrir(Of frmCadastroMotivoSaida)()
+                   Clicar(f, "btPesquisar")
+                   Escolher("Inativo")
+                   Assert.Equal("Antigo", Campo(f, "txtDescricao").Text)
+                   f.Close()
+               End Sub)
     End Sub
 
     <Fact>

@@ -80,6 +80,33 @@ Public Class CustosTests
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_outros"))
         Assert.Equal(0.0, N("SELECT COUNT(*) FROM custo_outros_det") + N("SELECT COUNT(*) FROM manutencao_periodica"))
         Assert.Contains("Custo excluído com sucesso!", Ui.Mensagens)
+
+        ' A product added to a cost not yet saved: the cost is saved first, then the product is
+        ' checked as on a saved cost. Text that is not a number, left in a box, is taken as none.
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmLancamentoCusto)()
+                   f.LocalizarVeiculo(2)
+                   Campo(f, "Cmb_Tipo_Custo").SelectedIndex = 0
+                   Campo(f, "Txt_Valor_Custo").Text = "30"
+                   Campo(f, "Tcl_Dados").SelectedIndex = 1
+                   f.LocalizarProduto(1)
+                   Campo(f, "Txt_Valor_Total_Produto").Text = "100"
+                   Campo(f, "Btn_Adicionar_Produto").PerformClick()
+                   Campo(f, "Txt_Quantidade_Produto").Focus()
+                   Campo(f, "Txt_Quantidade_Produto").Text = ","
+                   Campo(f, "Txt_Codigo_Produto").Focus()
+                   Assert.Equal("0,00", Campo(f, "Txt_Quantidade_Produto").Text)
+                   Campo(f, "Txt_Codigo_Produto").Text = "abc"
+                   Campo(f, "Txt_Quantidade_Produto").Focus()
+                   Campo(f, "Txt_Codigo_Fornecedor").Focus()
+                   Campo(f, "Txt_Codigo_Fornecedor").Text = "abc"
+                   Campo(f, "Txt_Quantidade_Produto").Focus()
+                   Assert.Equal("", Campo(f, "Txt_Descricao_Produto").Text)
+               End Sub)
+        Assert.Equal({"Você precisa salvar o custo antes de adicionar os produtos!" & vbNewLine & vbNewLine & "Deseja salvá-lo agora?", "Custo gravado com sucesso!",
+                      "A quantidade não pode ser zero!", "O produto informado não está cadastrado!", "O fornecedor não cadastrado ou desativado!"}, Ui.Mensagens)
+        Assert.Equal(2.0, N("SELECT COUNT(*) FROM custo_outros"))
+        Assert.Equal(0.0, N("SELECT COUNT(*) FROM custo_outros_det"))
     End Sub
 
     <Fact>
@@ -87,6 +114,7 @@ Public Class CustosTests
         Dim anterior As Date = Today.AddMonths(-1)
         Dim recusa As String = "O mês " & Format(anterior, "MM/yyyy") & " está fechado e não pode receber novos lançamentos!"
         Banco.Executar("INSERT INTO custo_outros (id, data, id_tipo_custo, valor, id_veiculo) VALUES (90, @p0, 1, 10, 1)", anterior)
+        Banco.Executar("INSERT INTO custo_combustivel (id, data, id_veiculo, km, quantidade, valor_unitario, valor_total) VALUES (91, @p0, 1, 900, 10, 5, 50)", anterior)
         Ui.Run(Sub()
                    Dim f = Abrir(Of frmLancamentoCusto)()
                    f.LocalizarCusto(90)
@@ -101,6 +129,8 @@ Public Class CustosTests
                    g.LocalizarVeiculo(1)
                    Campo(g, "Txt_Data").Value = anterior
                    Campo(g, "Btn_Add_Lancto").PerformClick()
+                   Campo(g, "Lst_Lancto").Items(0).Selected = True
+                   Campo(g, "Btn_Del_Lancto").PerformClick()
 
                    Dim h = Abrir(Of frmMovtoColaborador)()
                    Campo(h, "dtpDataLancamento").Value = anterior
@@ -108,8 +138,9 @@ Public Class CustosTests
                End Sub)
         Assert.Contains("Este custo não pode sofrer alterações, pois o mês " & Format(anterior, "MM/yyyy") & " está fechado!", Ui.Mensagens)
         Assert.Equal(3, Ui.Mensagens.Where(Function(m) m = recusa).Count())
+        Assert.Contains("O mês " & Format(anterior, "MM/yyyy") & " está fechado e o lançamento não pode ser excluído!", Ui.Mensagens)
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_outros"))
-        Assert.Equal(0.0, N("SELECT COUNT(*) FROM custo_combustivel") + N("SELECT COUNT(*) FROM movto_colaborador"))
+        Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_combustivel") + N("SELECT COUNT(*) FROM movto_colaborador"))
     End Sub
 
     <Fact>
@@ -123,7 +154,19 @@ Public Class CustosTests
                    Assert.Equal("", Campo(f, "Txt_Codigo_Requisicao").Text)
                    Lancar(f, "1500", "20", "5")
                    Assert.Equal(2, Campo(f, "Lst_Lancto").Items.Count)
+                   ' The entry just added, chosen in the list and changed, keeps its one row.
+                   Campo(f, "Lst_Lancto").Items(1).Selected = True
+                   Campo(f, "Txt_Quantidade").Text = "25"
+                   Campo(f, "Txt_Valor_Unitario").Focus()
+                   Campo(f, "Txt_Codigo_Veiculo").Focus()
+                   Campo(f, "Btn_Add_Lancto").PerformClick()
+                   Assert.Equal(2, Campo(f, "Lst_Lancto").Items.Count)
+                   ' The cleared editor's unit price, left as it is, is refused.
+                   Lancar(f, "1600", "10", Campo(f, "Txt_Valor_Unitario").Text)
                End Sub)
+        Assert.Contains("Valor unitário (R$) deve ser preenchido!", Ui.Mensagens)
+        Assert.Equal(125.0, N("SELECT valor_total FROM custo_combustivel WHERE km = 1500"))
+        Assert.Equal(2.0, N("SELECT COUNT(*) FROM custo_combustivel"))
         Assert.Equal(7.5, N("SELECT media_km_litro FROM custo_combustivel WHERE id_requisicao = 7 AND km_rodado = 300 AND valor_total = 200"))
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM custo_combustivel WHERE id_requisicao IS NULL AND km_rodado = 200"))
         Assert.NotNull(Banco.Valor("SELECT data_baixa FROM requisicao WHERE id = 7"))
@@ -220,6 +263,26 @@ Public Class CustosTests
         Assert.Equal(1.0, N("SELECT COUNT(*) FROM movto_colaborador WHERE quantidade_horas = 8 AND ordem = 'O1'"))
         Assert.Equal("Bruno", Banco.Valor("SELECT nome_colaborador FROM movto_colaborador"))
         Assert.Contains("Esta ordem não pode ser utilizada pois o ACOC já foi emitido!", Ui.Mensagens)
+
+        ' Zero hours, as the box shows them once left, are refused; a shift that ends after
+        ' midnight counts the hours to the next day.
+        Ui.Run(Sub()
+                   Dim f = Abrir(Of frmMovtoColaborador)()
+                   Campo(f, "cmbTipoOrdem").SelectedItem = "ODI"
+                   Campo(f, "cmbTipoMovto").SelectedIndex = 0
+                   f.LocalizarOrdem(1)
+                   f.LocalizarColaborador(1)
+                   Campo(f, "txtQuantidadeHoras").Focus()
+                   Campo(f, "txtQuantidadeHoras").Text = "0"
+                   Campo(f, "txtCodigoColaborador").Focus()
+                   Campo(f, "btSalvar").PerformClick()
+                   Campo(f, "txtHoraInicio").Text = "22:00"
+                   Campo(f, "txtHoraFim").Text = "06:00"
+                   Campo(f, "btAtualizaQtdeHoras").PerformClick()
+                   Campo(f, "btSalvar").PerformClick()
+               End Sub)
+        Assert.Equal({"A quantidade de horas trabalhadas não pode ser zero!", "Movimentação gravada com sucesso!"}, Ui.Mensagens)
+        Assert.Equal(8.0, N("SELECT quantidade_horas FROM movto_colaborador WHERE nome_colaborador = 'Ana'"))
     End Sub
 
     <Fact>

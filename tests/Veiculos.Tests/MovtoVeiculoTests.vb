@@ -103,6 +103,25 @@ Public Class MovtoVeiculoTests
                    f.Close()
                End Sub)
         Assert.NotNull(Banco.Valor("SELECT data_cancelamento FROM movto_veiculo WHERE id = @p0", id))
+
+        ' Clearing the vehicle clears only its fields; an order is removed from the trip shown,
+        ' whatever was typed in the code box.
+        Viagem(950, "2026-12-03", 2, "07:00", "08:00", 510, 520, "ODI", 10)
+        Viagem(951, "2026-12-04", 2, "07:00", "08:00", 520, 530, "ODI", 10)
+        Ui.Run(Sub()
+                   Dim f = Ui.Abrir(Of frmMovtoVeiculo)()
+                   f.Localizar(951)
+                   Campo(f, "Btn_Limpa_Veiculo").PerformClick()
+                   Assert.Equal("", Campo(f, "Txt_Placa").Text)
+                   Assert.Equal("00951", Campo(f, "Txt_Codigo_Principal").Text)
+                   Assert.Equal(1, Campo(f, "Lst_Ordem").Items.Count)
+                   Campo(f, "Txt_Codigo").Text = "950"
+                   Campo(f, "Lst_Ordem").Items(0).Selected = True
+                   Campo(f, "Btn_Del_Ordem").PerformClick()
+                   f.Close()
+               End Sub)
+        Assert.Equal(0L, CLng(Banco.Valor("SELECT COUNT(*) FROM movto_veiculo_ordem WHERE id_movto_veiculo = 951")))
+        Assert.Equal(1L, CLng(Banco.Valor("SELECT COUNT(*) FROM movto_veiculo_ordem WHERE id_movto_veiculo = 950")))
     End Sub
 
     <Fact>
@@ -118,12 +137,20 @@ Public Class MovtoVeiculoTests
                    Campo(f, "Cmb_Motivo_Saida").SelectedIndex = 0
                    Campo(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
                    Assert.Equal("", Campo(f, "Txt_Codigo_Principal").Text)
+                   ' Good times on dates of the closed month 11/2026.
+                   Campo(f, "Dtp_Data_Saida").Value = New Date(2026, 11, 20)
+                   Campo(f, "Dtp_Data_Chegada").Value = New Date(2026, 11, 20)
+                   Campo(f, "Txt_Hora_Chegada").Text = "11:00"
+                   Campo(f, "Tsp_Barra_Opcao_Tsb_Salvar").PerformClick()
+                   Assert.Equal("", Campo(f, "Txt_Codigo_Principal").Text)
                    f.LocalizarOrdem(16)
                    Assert.Equal("", Campo(f, "Txt_Codigo_Ordem").Text)
                    f.Close()
                End Sub)
         Assert.Contains("A hora de chegada não pode ser anterior a hora de saída!", Ui.Mensagens)
+        Assert.Contains("A data de saída do veículo pertence ao mês 11/2026, o qual está fechado!", Ui.Mensagens)
         Assert.Contains("Esta ordem não pode ser utilizada pois o ACOC já foi emitido!", Ui.Mensagens)
+        Assert.Null(Banco.Valor("SELECT id FROM movto_veiculo WHERE data = '2026-11-20'"))
     End Sub
 
     <Fact>
