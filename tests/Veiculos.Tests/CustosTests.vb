@@ -92,15 +92,15 @@ Public Class CustosTests
                    f.LocalizarProduto(1)
                    Campo(f, "Txt_Valor_Total_Produto").Text = "100"
                    Campo(f, "Btn_Adicionar_Produto").PerformClick()
-                   Campo(f, "Txt_Quantidade_Produto").Focus()
-                   Campo(f, "Txt_Quantidade_Produto").Text = ","
-                   Campo(f, "Txt_Codigo_Produto").Focus()
+                   Dim deixar = Sub(caixa As String, texto As String)
+                                    Campo(f, caixa).Focus()
+                                    Campo(f, caixa).Text = texto
+                                    Campo(f, "Txt_Valor_Total_Produto").Focus()
+                                End Sub
+                   deixar("Txt_Quantidade_Produto", ",")
                    Assert.Equal("0,00", Campo(f, "Txt_Quantidade_Produto").Text)
-                   Campo(f, "Txt_Codigo_Produto").Text = "abc"
-                   Campo(f, "Txt_Quantidade_Produto").Focus()
-                   Campo(f, "Txt_Codigo_Fornecedor").Focus()
-                   Campo(f, "Txt_Codigo_Fornecedor").Text = "abc"
-                   Campo(f, "Txt_Quantidade_Produto").Focus()
+                   deixar("Txt_Codigo_Produto", "abc")
+                   deixar("Txt_Codigo_Fornecedor", "abc")
                    Assert.Equal("", Campo(f, "Txt_Descricao_Produto").Text)
                End Sub)
         Assert.Equal({"Você precisa salvar o custo antes de adicionar os produtos!" & vbNewLine & vbNewLine & "Deseja salvá-lo agora?", "Custo gravado com sucesso!",
