@@ -55,10 +55,12 @@ Public Class frmCustoCombustivel
         With Lst_Lancto
             If .SelectedItems.Count > 0 Then
                 If MsgBox("Deseja excluir o lançamento selecionado?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exclusão") = MsgBoxResult.Yes Then
+                    ' Rows from before ano_mes belong to a closed month and are kept.
+                    Dim ano_mes As Integer = GetConfig("ano_mes")
                     For Each Item As ListViewItem In Lst_Lancto.SelectedItems
-                        ' Rows from before ano_mes belong to a closed month and are kept.
-                        If CInt(Format(Convert.ToDateTime(Item.SubItems(1).Text), "yyyyMM")) < CInt(GetConfig("ano_mes")) Then
-                            MessageBox.Show("O mês " & Format(Convert.ToDateTime(Item.SubItems(1).Text), "MM/yyyy") & " está fechado e o lançamento não pode ser excluído!", strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        Dim data As Date = Convert.ToDateTime(Item.SubItems(1).Text)
+                        If CInt(Format(data, "yyyyMM")) < ano_mes Then
+                            MessageBox.Show("O mês " & Format(data, "MM/yyyy") & " está fechado e o lançamento não pode ser excluído!", strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Continue For
                         End If
                         ' The id comes from the row's first column. Non-numeric text becomes 0.
