@@ -1,4 +1,0 @@
-Partial Class frmLancamentoCusto
-    Inherits System.Windows.Forms.Form
-
-End Class
