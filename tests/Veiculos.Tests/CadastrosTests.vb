@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>The registrations of the Cadastros menu (issue 6), each through its form.</summary>
+''' <summary>The registrations of the Cadastros menu, each through its form.</summary>
 Public Class CadastrosTests
     Implements IClassFixture(Of Banco)
 

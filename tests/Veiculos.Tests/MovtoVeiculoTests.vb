@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Vehicle movements (issue 4): frmMovtoVeiculo and the forms around it.</summary>
+''' <summary>Vehicle movements: frmMovtoVeiculo and the forms around it.</summary>
 Public Class MovtoVeiculoTests
     Implements IClassFixture(Of Banco)
 

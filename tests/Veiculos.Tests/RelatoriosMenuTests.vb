@@ -1,7 +1,7 @@
 Imports Veiculos
 
 ''' <summary>
-''' The reports of the Relatórios menu that the first commit lacked, each printed from its form over
+''' The other reports of the Relatórios menu, each printed from its form over
 ''' two seeded rows of its subject in November 2026, and over an empty period.
 ''' </summary>
 Public Class RelatoriosMenuTests

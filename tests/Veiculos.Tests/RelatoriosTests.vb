@@ -1,7 +1,7 @@
 Imports Veiculos
 
 ''' <summary>
-''' The report forms of the first commit and modImpressao (issue 3), each printed from its form over
+''' The report forms and modImpressao, each printed from its form over
 ''' two seeded vehicles or staff members in November 2026 (a closed month), and over an empty period;
 ''' and a search window of modPesquisa handing its row back.
 ''' </summary>
@@ -92,7 +92,7 @@ Public Class RelatoriosTests
 
     <Fact>
     Public Sub GraficoBarra()
-        ' Issue 7: the pie's allocation, from the bar form's own button.
+        ' The pie's allocation, from the bar form's own button.
         Assert.Equal({"CAPEX 200", "ODS 150", "Sem Movimentação 4650"}, Imprimir(New frmRelColabBarra, Sub(f) Mes(f, Nov), "tipo", "valor"))
         Assert.Empty(Imprimir(New frmRelColabBarra, Sub(f) Mes(f, New Date(2026, 12, 1)), "tipo"))
         Assert.Equal({"O período selecionado precisa estar encerrado!"}, Ui.Mensagens)
