@@ -72,10 +72,10 @@ Partial Public Class frmMovtoVeiculo
 
     Private Sub Tsp_Barra_Opcao_Tsb_Inutilizar_Click(sender As Object, e As EventArgs) Handles Tsp_Barra_Opcao_Tsb_Inutilizar.Click
         If Not Txt_Codigo_Principal.Text.Trim() = "" Then
-            ' 6 is `DialogResult.Yes`. The default button is No, because voiding cannot be undone.
+            ' The default button is No, because voiding cannot be undone.
             If MessageBox.Show("Deseja Inutilizar o documento selecionado?" + vbCrLf + vbCrLf +
                      "Atenção: Esse processo é irreversível.", "Inutilizar Documento", MessageBoxButtons.YesNo,
-                     MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = 6 Then
+                     MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                 ' The dialog receives this form and the method name "Inutilizar" so it can call
                 ' back into this form. It is shown modally.
                 Dim formInutilizacao As New frmInutilizacao
@@ -215,7 +215,7 @@ Partial Public Class frmMovtoVeiculo
         ' positive code.
         If CDbl(IIf(IsNumeric(Txt_Codigo_Principal.Text), Txt_Codigo_Principal.Text, 0)) > 0 Then
             If MessageBox.Show("Deseja excluir o registro selecionado?", classPrincipal.strTituloMensagem, MessageBoxButtons.YesNo,
-               MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = 6 Then
+               MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                 ' Each selected row is deleted, logged and confirmed on its own. A failed delete
                 ' leaves that row in the list.
                 For Each item As ListViewItem In Lst_Colaboradores.SelectedItems
@@ -244,7 +244,7 @@ Partial Public Class frmMovtoVeiculo
     Private Sub Btn_Del_Os_Click(sender As Object, e As EventArgs) Handles Btn_Del_Os.Click
         Dim int_Id As Double = 0
         If MessageBox.Show("Deseja excluir o registro selecionado?", classPrincipal.strTituloMensagem, MessageBoxButtons.YesNo,
-           MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = 6 Then
+           MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
             For Each item As ListViewItem In Lst_OS.SelectedItems
                 int_Id = IIf(IsNumeric(item.SubItems(0).Text), item.SubItems(0).Text, 0)
                 ' Unlike staff, OS links are deleted by their own row id. No saved movement is

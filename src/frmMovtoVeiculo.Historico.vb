@@ -33,8 +33,8 @@ Partial Public Class frmMovtoVeiculo
                          "ORDER BY `data` DESC"
             If Consultar(strComando, rsHistorico, True, True) Then
                 With rsHistorico
-                    ' 1 is the ADODB open state. A recordset that did not open is skipped.
-                    If .State = 1 Then
+                    ' A recordset that did not open is skipped.
+                    If .State = ObjectStateEnum.adStateOpen Then
                         If .RecordCount > 0 Then
                             While Not .EOF
                                 ' IIf evaluates both branches, which is harmless here because
@@ -99,7 +99,7 @@ Partial Public Class frmMovtoVeiculo
                          "WHERE `id_movto_veiculo` = " & id_movto_veiculo
             If Consultar(strComando, rsOrdens, True, True) Then
                 With rsOrdens
-                    If .State = 1 Then
+                    If .State = ObjectStateEnum.adStateOpen Then
                         If .RecordCount > 0 Then
                             While Not .EOF
                                 id_ordem_det = IIf(IsDBNull(.Fields("id").Value), 0, .Fields("id").Value)
@@ -251,7 +251,7 @@ Partial Public Class frmMovtoVeiculo
                              "WHERE `id_movto_veiculo` = " & CDbl(Txt_Codigo_Principal.Text)
                 If Consultar(strComando, rsOS, True, True) Then
                     With rsOS
-                        If .State = 1 Then
+                        If .State = ObjectStateEnum.adStateOpen Then
                             If .RecordCount > 0 Then
                                 While Not .EOF
                                     iOS = IIf(IsDBNull(.Fields("id_sub").Value), 0, .Fields("id_sub").Value)
