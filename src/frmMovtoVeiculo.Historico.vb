@@ -58,7 +58,7 @@ Partial Public Class frmMovtoVeiculo
             ' database's own description.
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, _
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, _
                                strTituloMensagem, _
                                MessageBoxButtons.OK, _
                                MessageBoxIcon.Error)
@@ -131,7 +131,7 @@ Partial Public Class frmMovtoVeiculo
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, _
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, _
                                strTituloMensagem, _
                                MessageBoxButtons.OK, _
                                MessageBoxIcon.Error)
@@ -175,7 +175,7 @@ Partial Public Class frmMovtoVeiculo
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, _
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, _
                                strTituloMensagem, _
                                MessageBoxButtons.OK, _
                                MessageBoxIcon.Error)
@@ -216,7 +216,7 @@ Partial Public Class frmMovtoVeiculo
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, _
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, _
                                strTituloMensagem, _
                                MessageBoxButtons.OK, _
                                MessageBoxIcon.Error)
@@ -282,7 +282,7 @@ Partial Public Class frmMovtoVeiculo
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, _
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, _
                                strTituloMensagem, _
                                MessageBoxButtons.OK, _
                                MessageBoxIcon.Error)
@@ -407,7 +407,7 @@ Partial Public Class frmMovtoVeiculo
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, _
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, _
                                strTituloMensagem, _
                                MessageBoxButtons.OK, _
                                MessageBoxIcon.Error)

@@ -71,7 +71,7 @@ Partial Public Class frmMovtoVeiculo
     Catch ex As Exception
       With classMySQL.dbConnection
         If .Errors.Count > 0 Then
-          MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+          MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
           MessageBox.Show("Erro: " & ex.Message, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
@@ -157,7 +157,7 @@ Partial Public Class frmMovtoVeiculo
     Catch ex As Exception
       With classMySQL.dbConnection
         If .Errors.Count > 0 Then
-          MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+          MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
           MessageBox.Show("Erro: " & ex.Message, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
@@ -374,7 +374,7 @@ Partial Public Class frmMovtoVeiculo
       ' The last error on the ADODB connection is preferred over the .NET exception message.
       With classMySQL.dbConnection
         If .Errors.Count > 0 Then
-          MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+          MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
           MessageBox.Show("Erro: " & ex.Message, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If

@@ -205,7 +205,7 @@ Partial Public Class frmMovtoVeiculo
             ' connection recorded one.
             With dbConnection
                 If .Errors.Count > 0 Then
-                    Call MessageBox.Show("Erro: " + .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Call MessageBox.Show("Erro: " + .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     Call MessageBox.Show("Erro: " + ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -281,7 +281,7 @@ Partial Public Class frmMovtoVeiculo
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    Call MessageBox.Show("Erro: " + .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Call MessageBox.Show("Erro: " + .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     Call MessageBox.Show("Erro: " + ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -344,7 +344,7 @@ Partial Public Class frmMovtoVeiculo
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    Call MessageBox.Show("Erro: " + .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Call MessageBox.Show("Erro: " + .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     Call MessageBox.Show("Erro: " + ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -470,7 +470,7 @@ Partial Public Class frmMovtoVeiculo
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    Call MessageBox.Show("Erro: " + .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Call MessageBox.Show("Erro: " + .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     Call MessageBox.Show("Erro: " + ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
