@@ -20,7 +20,6 @@ Partial Public Class frmMovtoVeiculo
         Dim strUsuario As String = String.Empty
         Dim strComando As String = String.Empty
         Dim rsHistorico As New Recordset
-        Dim lstItem As New ListViewItem
 
         Try
 
@@ -89,7 +88,6 @@ Partial Public Class frmMovtoVeiculo
         Dim iODD As Integer = 0
         Dim strComando As String = String.Empty
         Dim rsOrdens As New Recordset
-        Dim lstItem As New ListViewItem
 
         Try
 
@@ -153,7 +151,6 @@ Partial Public Class frmMovtoVeiculo
     Public Sub Inutilizar()
         Dim iMovto As Double = 0
         Dim strComando As String = String.Empty
-        Dim rsInutiliza As New Recordset
 
         Try
 
@@ -186,14 +183,11 @@ Partial Public Class frmMovtoVeiculo
                                     MessageBoxIcon.Error)
                 End If
             End With
-        Finally
-            rsInutiliza = Nothing
         End Try
     End Sub
 
     Private Sub AddHistorico(ByVal id_movto As Double, ByVal historico As String)
         Dim strComando As String = String.Empty
-        Dim lstItem As New ListViewItem
         Dim datehora As Date
 
         Try
@@ -297,7 +291,6 @@ Partial Public Class frmMovtoVeiculo
     End Sub
 
     Private Sub AddListOrdem()
-        Dim lstItem As New ListViewItem
         Dim result As Boolean = True
         Dim strComando As String = String.Empty
 

@@ -290,7 +290,6 @@ Partial Public Class frmMovtoVeiculo
         Dim num_ordem_servico As Double = 0
         Dim strCmdSQL As String = String.Empty
         Dim rs As New ADODB.Recordset
-        Dim lvwItem As New ListViewItem
 
         Try
             Me.Lst_Colaboradores.Items.Clear()

@@ -12,7 +12,6 @@ Partial Public Class frmMovtoVeiculo
     Dim sLista As String = String.Empty
     Dim bRet As Boolean = True
     Dim sSql As String = String.Empty
-    Dim I As Integer = 0
     Try
       sLista = classPrincipal.TestarCampos(arrCampos)
       ' Without a saved trip there is no id to link the worker to, so the user is offered a save
@@ -86,7 +85,6 @@ Partial Public Class frmMovtoVeiculo
   Private Sub SalvarOS()
     Dim arrCampos() As System.Windows.Forms.Control = {Txt_Codigo_Principal, Txt_Protocolo_OS}
     Dim sLista As String = String.Empty
-    Dim newItem As New System.Windows.Forms.ListViewItem
     Dim bRet As Boolean = True
     Dim sSql As String = String.Empty
     Try
