@@ -285,7 +285,7 @@ Partial Public Class frmMovtoVeiculo
         Dim id_colaborador As Double = 0
         Dim nome_colaborador As String = String.Empty
         Dim id_ordem_servico As Double = 0
-        Dim id_linha As Double = 0
+        Dim protocolo As Double = 0
         Dim descricao_os As String = String.Empty
         Dim num_ordem_servico As Double = 0
         Dim strCmdSQL As String = String.Empty
@@ -343,15 +343,14 @@ Partial Public Class frmMovtoVeiculo
 
                             Do While Not .EOF
                                 id_ordem_servico = IIf(IsDBNull(.Fields("id").Value), 0, .Fields("id").Value)
-                                ' The second column holds "protocolo", not a line number.
-                                id_linha = IIf(IsDBNull(.Fields("protocolo").Value), 0, .Fields("protocolo").Value)
+                                protocolo = IIf(IsDBNull(.Fields("protocolo").Value), 0, .Fields("protocolo").Value)
                                 descricao_os = IIf(IsDBNull(.Fields("descricao").Value), "", .Fields("descricao").Value)
                                 num_ordem_servico = IIf(IsDBNull(.Fields("id_os").Value), 0, .Fields("id_os").Value)
 
                                 ' The column order is row id, protocol, description, then OS
                                 ' number.
                                 Me.Lst_OS.Items.Add(id_ordem_servico.ToString)
-                                Me.Lst_OS.Items.Item(Me.Lst_OS.Items.Count - 1).SubItems.Add(id_linha.ToString)
+                                Me.Lst_OS.Items.Item(Me.Lst_OS.Items.Count - 1).SubItems.Add(protocolo.ToString)
                                 Me.Lst_OS.Items.Item(Me.Lst_OS.Items.Count - 1).SubItems.Add(descricao_os)
                                 Me.Lst_OS.Items.Item(Me.Lst_OS.Items.Count - 1).SubItems.Add(num_ordem_servico.ToString)
 

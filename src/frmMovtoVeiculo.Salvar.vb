@@ -186,8 +186,8 @@ Partial Public Class frmMovtoVeiculo
     Dim strSql As String = ""
     Dim rsConfig As New ADODB.Recordset
     Dim IntKM As Integer = 0
-    Dim LT_KM As Long = 0
-    Dim LT_KM2 As Long = 0
+    Dim LT_KM_Chegada As Long = 0
+    Dim LT_KM_Saida As Long = 0
 
     '-----FIM------
     Try
@@ -244,16 +244,16 @@ Partial Public Class frmMovtoVeiculo
       'INICIO CONVERTER PARA LONG
 
       If Txt_Km_Chegada.Text.Length > 0 Then
-        LT_KM = CLng(Txt_Km_Chegada.Text)
+        LT_KM_Chegada = CLng(Txt_Km_Chegada.Text)
       End If
       If Txt_Km_Saida.Text.Length > 0 Then
-        LT_KM2 = CLng(Txt_Km_Saida.Text)
+        LT_KM_Saida = CLng(Txt_Km_Saida.Text)
       End If
 
       ' This runs even after an earlier warning has set bRet to False. Example: with a
       ' km_movimento of 200, a saída of 1000 and a chegada of 1250, the difference of 250 triggers
       ' the prompt. Answering No cancels the save.
-      If LT_KM - LT_KM2 > IntKM Then
+      If LT_KM_Chegada - LT_KM_Saida > IntKM Then
         If MsgBox("A quilometragem total dessa movimentação está superior a " & IntKM & " km rodados." & vbLf & "Deseja continuar?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, classPrincipal.strTituloMensagem) = MsgBoxResult.No Then
           Txt_Km_Chegada.Focus()
           bRet = False
