@@ -226,7 +226,7 @@ Public Class frmCustoCombustivel
             ' exists.
             With classMySQL.dbConnection
                 If (.Errors.Count > 0) Then
-                    MessageBox.Show("Erro: " & .Errors.Item(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors.Item(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -273,7 +273,7 @@ Public Class frmCustoCombustivel
         Catch ex As Exception
             With classMySQL.dbConnection
                 If (.Errors.Count > 0) Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -346,7 +346,7 @@ Public Class frmCustoCombustivel
         Catch ex As Exception
             With classMySQL.dbConnection
                 If (.Errors.Count > 0) Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -393,7 +393,7 @@ Public Class frmCustoCombustivel
         Catch ex As Exception
             With classMySQL.dbConnection
                 If (.Errors.Count > 0) Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -444,7 +444,7 @@ Public Class frmCustoCombustivel
         Catch ex As Exception
             With classMySQL.dbConnection
                 If (.Errors.Count > 0) Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -491,7 +491,7 @@ Public Class frmCustoCombustivel
         Catch ex As Exception
             With classMySQL.dbConnection
                 If (.Errors.Count > 0) Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -615,7 +615,7 @@ Public Class frmCustoCombustivel
         Catch ex As Exception
             With classMySQL.dbConnection
                 If (.Errors.Count > 0) Then
-                    MessageBox.Show("Erro: " & .Errors.Item(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors.Item(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If

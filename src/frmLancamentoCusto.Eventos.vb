@@ -142,7 +142,7 @@ Partial Public Class frmLancamentoCusto
             ' the one shown.
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -175,7 +175,7 @@ Partial Public Class frmLancamentoCusto
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If

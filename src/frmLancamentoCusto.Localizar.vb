@@ -176,7 +176,7 @@ Partial Public Class frmLancamentoCusto
                 ' database message. It falls back to the exception text when the connection has
                 ' none.
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End If
@@ -230,7 +230,7 @@ Partial Public Class frmLancamentoCusto
         Catch ex As Exception
             With Modulos.classMySQL.dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End If
@@ -283,7 +283,7 @@ Partial Public Class frmLancamentoCusto
         Catch ex As Exception
             With Modulos.classMySQL.dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End If
@@ -342,7 +342,7 @@ Partial Public Class frmLancamentoCusto
         Catch ex As Exception
             With Modulos.classMySQL.dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End If

@@ -145,7 +145,7 @@ Partial Public Class frmLancamentoCusto
             ' since it carries the database's own message.
             With classMySQL.dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -204,7 +204,7 @@ Partial Public Class frmLancamentoCusto
         Catch ex As Exception
             With classMySQL.dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If

@@ -248,7 +248,7 @@ Partial Public Class frmLancamentoCusto
             ' .NET exception text, since it carries the database's own message.
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString(), strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -281,7 +281,7 @@ Partial Public Class frmLancamentoCusto
         Catch ex As Exception
             With dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString(), strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
