@@ -146,7 +146,7 @@ Partial Public Class frmLancamentoCusto
                             With rsConsulta
                                 If .State = ADODB.ObjectStateEnum.adStateOpen Then
                                     If .RecordCount > 0 Then
-                                        dbIdManutencao = CDbl(IIf(IsDBNull(.Fields("id").Value), 0, .Fields("id").Value)).ToString.PadLeft(5, "0")
+                                        dbIdManutencao = CDbl(IIf(IsDBNull(.Fields("id").Value), 0, .Fields("id").Value))
                                     Else
                                         dbIdManutencao = 0
                                     End If
