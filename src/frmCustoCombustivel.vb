@@ -632,7 +632,6 @@ Public Class frmCustoCombustivel
                 Item.Remove()
             End If
         Next
-        Lst_Item = New ListViewItem
         Lst_Item = Lst_Lancto.Items.Add(Txt_Codigo_Lcto.Text)
         With Lst_Item
             .SubItems.Add(Format(Txt_Data.Value, "dd/MM/yyyy"))

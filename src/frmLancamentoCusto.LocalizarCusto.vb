@@ -5,7 +5,6 @@ Partial Public Class frmLancamentoCusto
     Inherits System.Windows.Forms.Form
 
     Public Sub LocalizarCusto(ByVal Id_Custo As Double)
-        Dim Id As Double = 0
         ' Read once per lookup and compared below with the cost's yyyyMM value.
         Dim Ano_Mes As Integer = classPrincipal.GetConfig("ano_mes", Nothing, "", "")
         Dim Lancamento As Integer = 0
@@ -29,7 +28,6 @@ Partial Public Class frmLancamentoCusto
                 With rstBusca
                     If .State = ObjectStateEnum.adStateOpen Then
                         If .RecordCount > 0 Then
-                            Id = IIf(IsDBNull(.Fields!id_tipo_custo.Value), 0, .Fields!id_tipo_custo.Value)
                             ' Codes are zero-padded to five digits, e.g. 42 becomes "00042".
                             Txt_Codigo_Principal.Text = Format(Id_Custo, "00000")
                             Txt_Codigo_Custo.Text = Txt_Codigo_Principal.Text

@@ -20,10 +20,8 @@ Partial Public Class frmLancamentoCusto
         Dim sDescricaoTipo As String = String.Empty
         Dim intIdFornecedor As Double = 0.0R
         Dim intCfop As Integer = 0
-        Dim intIdManutencaoPeriodica As Double = 0.0R
         Dim dbKmInstalacao As Double = 0.0R
         Dim dbKmProximaInstalacao As Double = 0.0R
-        Dim dbIdCustoOutros As Double = 0.0R
         ' Both months are yyyyMM integers, so the year dominates and a plain numeric comparison
         ' orders months correctly across year boundaries.
         Dim intAnoMes As Integer = GetConfig("ano_mes", Nothing, "", "")
@@ -120,8 +118,7 @@ Partial Public Class frmLancamentoCusto
                     ' A new cost's id is written back into the form, so the next save runs an
                     ' UPDATE and the maintenance row below can link to it.
                     If CDbl(IIf(IsNumeric(Txt_Codigo_Principal.Text), Txt_Codigo_Principal.Text, 0)) <= 0 Then
-                        dbIdCustoOutros = GetLastInsertID("custo_outros")
-                        Txt_Codigo_Principal.Text = dbIdCustoOutros
+                        Txt_Codigo_Principal.Text = GetLastInsertID("custo_outros")
                         Txt_Codigo_Custo.Text = Txt_Codigo_Principal.Text
                     End If
 
@@ -138,7 +135,6 @@ Partial Public Class frmLancamentoCusto
                     End If
 
                     If iTipo = 2 Then
-                        sSql = ""
                         ' Looks up a maintenance row already tied to this cost, so saving again
                         ' updates that row instead of adding a second one.
                         sSql = "Select `id` From `manutencao_periodica` Where `id_custo_outros` = " & CDbl(Txt_Codigo_Principal.Text)
