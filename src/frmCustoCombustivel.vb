@@ -166,15 +166,15 @@ Public Class frmCustoCombustivel
     Private Sub Lst_Lancto_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Lst_Lancto.SelectedIndexChanged
         ' ano_mes is the first open month as a yyyyMM integer. Entries dated before it are locked.
         Dim ano_mes As Integer = GetConfig("ano_mes")
-        Dim data_store As Integer = 0
+        Dim ano_mes_data As Integer = 0
         With Lst_Lancto
             If .SelectedItems.Count > 0 Then
                 For Each Item As ListViewItem In .SelectedItems
-                    data_store = Format(Convert.ToDateTime(Item.SubItems(1).Text), "yyyyMM")
+                    ano_mes_data = Format(Convert.ToDateTime(Item.SubItems(1).Text), "yyyyMM")
                     ' Rows from before ano_mes are not loaded into the editor, so a locked entry
                     ' cannot be picked up and saved again. The editor is cleared instead.
                     ' MultiSelect is off, so this loop sees at most one row.
-                    If data_store < ano_mes Then
+                    If ano_mes_data < ano_mes Then
                         LimparDadosNF()
                     Else
                         LocalizarDadosNF(IIf(IsNumeric(Item.SubItems(0).Text), Item.SubItems(0).Text, 0))
@@ -295,7 +295,7 @@ Public Class frmCustoCombustivel
         Dim valor_unitario As Double = 0
         Dim valor_total As Double = 0
         Dim ano_mes As Integer = GetConfig("ano_mes")
-        Dim data_store As Integer = 0
+        Dim ano_mes_data As Integer = 0
         Dim sqlCommand As String = String.Empty
         Dim Recordeset As New ADODB.Recordset
         Try
@@ -317,11 +317,11 @@ Public Class frmCustoCombustivel
                                 valor_unitario = IIf(IsDBNull(.Fields("valor_unitario").Value), 0, .Fields("valor_unitario").Value)
                                 valor_total = IIf(IsDBNull(.Fields("valor_total").Value), 0, .Fields("valor_total").Value)
 
-                                data_store = Format(data, "yyyyMM")
+                                ano_mes_data = Format(data, "yyyyMM")
                                 With Lst_Lancto.Items
                                     ' Rows from a closed month get image 0 of ImageList1,
                                     ' "lock.png". Open rows get no image.
-                                    If data_store < ano_mes Then
+                                    If ano_mes_data < ano_mes Then
                                         .Add(id.ToString, 0)
                                     Else
                                         .Add(id.ToString)
@@ -511,14 +511,14 @@ Public Class frmCustoCombustivel
         Dim ano_mes As Integer = GetConfig("ano_mes")
         ' yyyyMM turns the date into year*100+month, so months compare as integers and any month
         ' of an earlier year is smaller.
-        Dim data_store As Integer = Format(CDate(IIf(IsDate(Txt_Data.Value), Txt_Data.Value, "01/01/1900")), "yyyyMM")
+        Dim ano_mes_data As Integer = Format(CDate(IIf(IsDate(Txt_Data.Value), Txt_Data.Value, "01/01/1900")), "yyyyMM")
         Dim id_veiculo As Double = 0
         Dim id_requisicao As Double = 0
         Dim id_fornecedor As Double = 0
         Try
             ' Closed-month rule: a date whose yyyyMM is below ano_mes is refused before any other
             ' check, so the required-field message never shows for a closed month.
-            If data_store < ano_mes Then
+            If ano_mes_data < ano_mes Then
                 MessageBox.Show("O mês " & Format(Txt_Data.Value, "MM/yyyy") & " está fechado e não pode receber novos lançamentos!", strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If

@@ -158,15 +158,15 @@ Partial Public Class frmLancamentoCusto
 
     'Pesquisa o indicativo
     Public Sub LocalizarVeiculoIndicativo(ByVal indicativo As String)
-        Dim strIdVeiculo As Double = 0
+        Dim dblIdVeiculo As Double = 0
 
         Try
             'Carrega o código do veículo na variável
-            strIdVeiculo = Modulos.classPrincipal.GetValorCampoTabela("`id`", "`veiculo`", "`ativo` = 1 AND `indicativo`= '" & Modulos.classPrincipal.SetStringMySql(indicativo, False) & "'", 0, True, "")
+            dblIdVeiculo = Modulos.classPrincipal.GetValorCampoTabela("`id`", "`veiculo`", "`ativo` = 1 AND `indicativo`= '" & Modulos.classPrincipal.SetStringMySql(indicativo, False) & "'", 0, True, "")
 
             'Valida o id do veículo
-            If strIdVeiculo > 0 Then
-                LocalizarVeiculo(strIdVeiculo)
+            If dblIdVeiculo > 0 Then
+                LocalizarVeiculo(dblIdVeiculo)
             Else
                 MessageBox.Show("Veículo não cadastrado ou desativado!", Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
