@@ -158,15 +158,15 @@ Partial Public Class frmLancamentoCusto
 
     'Pesquisa o indicativo
     Public Sub LocalizarVeiculoIndicativo(ByVal indicativo As String)
-        Dim strIdVeiculo As Double = 0
+        Dim dblIdVeiculo As Double = 0
 
         Try
             'Carrega o código do veículo na variável
-            strIdVeiculo = Modulos.classPrincipal.GetValorCampoTabela("`id`", "`veiculo`", "`ativo` = 1 AND `indicativo`= '" & Modulos.classPrincipal.SetStringMySql(indicativo, False) & "'", 0, True, "")
+            dblIdVeiculo = Modulos.classPrincipal.GetValorCampoTabela("`id`", "`veiculo`", "`ativo` = 1 AND `indicativo`= '" & Modulos.classPrincipal.SetStringMySql(indicativo, False) & "'", 0, True, "")
 
             'Valida o id do veículo
-            If strIdVeiculo > 0 Then
-                LocalizarVeiculo(strIdVeiculo)
+            If dblIdVeiculo > 0 Then
+                LocalizarVeiculo(dblIdVeiculo)
             Else
                 MessageBox.Show("Veículo não cadastrado ou desativado!", Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
@@ -176,7 +176,7 @@ Partial Public Class frmLancamentoCusto
                 ' database message. It falls back to the exception text when the connection has
                 ' none.
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End If
@@ -230,7 +230,7 @@ Partial Public Class frmLancamentoCusto
         Catch ex As Exception
             With Modulos.classMySQL.dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End If
@@ -283,7 +283,7 @@ Partial Public Class frmLancamentoCusto
         Catch ex As Exception
             With Modulos.classMySQL.dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End If
@@ -342,7 +342,7 @@ Partial Public Class frmLancamentoCusto
         Catch ex As Exception
             With Modulos.classMySQL.dbConnection
                 If .Errors.Count > 0 Then
-                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description.ToString, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show("Erro: " & .Errors(.Errors.Count - 1).Description, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Else
                     MessageBox.Show("Erro: " & ex.Message, Modulos.classPrincipal.strTituloMensagem, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End If
