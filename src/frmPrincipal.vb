@@ -105,8 +105,8 @@ Partial Public Class frmPrincipal
       strSQL &= "WHERE DATEDIFF(`data_validade`, CURRENT_DATE()) BETWEEN 0 AND 30 "
       If Consultar(strSQL, rst, True, True) Then
          If rst.Fields("qtde").Value > 0 Then
-            Dim f3 As New frmVencimentoHabilitacao
-            f3.Show(Me)
+            Dim fVencimento As New frmVencimentoHabilitacao
+            fVencimento.Show(Me)
             intFoundSomething = 1
          End If
          ' The same Recordset is used by every query, so it is closed here before the next
@@ -124,8 +124,8 @@ Partial Public Class frmPrincipal
             ' Checked before reading qtde because the grouped query may return no rows at all.
             If rst.RecordCount > 0 Then
                If rst.Fields("qtde").Value > 0 Then
-                  Dim f3 As New frmVencimentoHabilitacao
-                  f3.Show(Me)
+                  Dim fVencimento As New frmVencimentoHabilitacao
+                  fVencimento.Show(Me)
                   intFoundSomething = 1
                End If
             End If
@@ -155,8 +155,8 @@ Partial Public Class frmPrincipal
          If Consultar(strSQL, rst, True, True) Then
             If rst.RecordCount > 0 Then
                If rst.Fields("qtde").Value > 0 Then
-                  Dim f3 As New frmVencimentoHabilitacao
-                  f3.Show(Me)
+                  Dim fVencimento As New frmVencimentoHabilitacao
+                  fVencimento.Show(Me)
                   intFoundSomething = 1
                End If
             End If
@@ -301,14 +301,14 @@ Partial Public Class frmPrincipal
    ''' first.
    ''' </summary>
    Public Sub setMenuEnabled(ByRef pMenu As MenuStripEx, ByVal pMenuOptionName As String, ByVal pEnabled As Boolean)
-      For Each obj As ToolStripMenuItem In pMenu.Items
-         If obj.Name = pMenuOptionName Then
-            obj.Enabled = pEnabled
-            obj.Visible = pEnabled
+      For Each item As ToolStripMenuItem In pMenu.Items
+         If item.Name = pMenuOptionName Then
+            item.Enabled = pEnabled
+            item.Visible = pEnabled
          End If
 
          ' Descends even after a match, so items below a matched parent keep their own settings.
-         Call Me.setChildNodes(obj, pMenuOptionName, pEnabled)
+         Call Me.setChildNodes(item, pMenuOptionName, pEnabled)
       Next
    End Sub
 
@@ -317,18 +317,18 @@ Partial Public Class frmPrincipal
    ''' DropDownItems and searched recursively.
    ''' </summary>
    Private Sub setChildNodes(ByVal pDropDownItem As ToolStripDropDownItem, ByVal pMenuOptionName As String, ByVal pEnabled As Boolean)
-      For Each obj As Object In pDropDownItem.DropDownItems
-         If TypeOf obj Is ToolStripSeparator Then
-            If obj.Name = pMenuOptionName Then
-               obj.Enabled = pEnabled
-               obj.Visible = pEnabled
+      For Each item As Object In pDropDownItem.DropDownItems
+         If TypeOf item Is ToolStripSeparator Then
+            If item.Name = pMenuOptionName Then
+               item.Enabled = pEnabled
+               item.Visible = pEnabled
             End If
          Else
-            If obj.Name = pMenuOptionName Then
-               obj.Enabled = pEnabled
-               obj.Visible = pEnabled
+            If item.Name = pMenuOptionName Then
+               item.Enabled = pEnabled
+               item.Visible = pEnabled
             End If
-            Call Me.setChildNodes(obj, pMenuOptionName, pEnabled)
+            Call Me.setChildNodes(item, pMenuOptionName, pEnabled)
          End If
       Next
    End Sub
