@@ -11,11 +11,11 @@ Partial Public Class frmPrincipal
     Private Sub MenuRelatoriosCustoDeCombustívelAnalitico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuRelatoriosCustoDeCombustívelAnalitico.Click
         ' A new instance is created on every click, so repeated clicks open separate copies rather
         ' than bringing an existing one forward.
-        Dim s As New frmRelCustoCombustivelAnalitico
+        Dim r As New frmRelCustoCombustivelAnalitico
         ' Passing Me makes this window the owner. The report stays above the main window,
         ' minimizes with it and is closed when it closes. Show is modeless, so the menu stays
         ' usable while the report is open.
-        s.Show(Me)
+        r.Show(Me)
     End Sub
 
     ''' <summary>
@@ -36,8 +36,8 @@ Partial Public Class frmPrincipal
     ''' <param name="sender">Object</param>
     ''' <param name="e">EventArgs</param>
     Private Sub MenuRelatoriosOutrosCustosAnalitico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuRelatoriosOutrosCustosAnalitico.Click
-        Dim s As New frmRelOutrosCustosAnalitico
-        s.Show(Me)
+        Dim r As New frmRelOutrosCustosAnalitico
+        r.Show(Me)
     End Sub
 
 
@@ -68,10 +68,10 @@ Partial Public Class frmPrincipal
     ''' <param name="sender">Object</param>
     ''' <param name="e">EventArgs</param>
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        Dim t As New frmLocalizarMovtoVeiculo
+        Dim f As New frmLocalizarMovtoVeiculo
 
         ' Owned by the main window, so the search window cannot fall behind it.
-        t.Show(Me)
+        f.Show(Me)
     End Sub
 
     ''' <summary>
