@@ -406,7 +406,7 @@ Module modPesquisa
         pesquisa.p2MetodoOrigem = pMetodoOrigem
         ' The database name comes from the "bd.integracao.imob" setting. Both that name and the
         ' table name are wrapped in backticks as MySQL identifiers.
-        pesquisa.p3Tabela = CStr("`" & Modulos.classPrincipal.GetConfig("bd.integracao.imob", Nothing, "", "") & "`.`imob`")
+        pesquisa.p3Tabela = "`" & Modulos.classPrincipal.GetConfig("bd.integracao.imob", Nothing, "", "") & "`.`imob`"
         pesquisa.p4CriterioOpcional = pCriterioOpcional
         pesquisa.p5OrdemListagem = "`id`"
         pesquisa.p6Colunas = p6Imob
