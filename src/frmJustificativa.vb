@@ -47,7 +47,6 @@ Public Class frmJustificativa
 
         'Objetos
         Dim strSQL As String = ""
-        Dim rst As New ADODB.Recordset
         Try
             ' Every return path resets the cursor, including failed validation and exceptions.
             Me.Cursor = Cursors.WaitCursor
