@@ -48,11 +48,11 @@ Public Class frmCadastroHPTrabExecutado
     ''' <summary>
     ''' Looks up by the user-facing code instead of the id, so the id is taken from the row found.
     ''' </summary>
-    Public Sub LocalizarCodigo(ByVal id As Double)
+    Public Sub LocalizarCodigo(ByVal codigo As Double)
         Dim sSQL As String = ""
         Dim rs As New Recordset
 
-        sSQL = "SELECT id, codigo, `descricao` FROM `hp_trabalho_executado` WHERE `codigo` = " & id & " "
+        sSQL = "SELECT id, codigo, `descricao` FROM `hp_trabalho_executado` WHERE `codigo` = " & codigo & " "
 
         If Consultar(sSQL, rs, True, True) Then
             If rs.RecordCount > 0 Then
