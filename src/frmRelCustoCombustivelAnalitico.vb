@@ -22,7 +22,7 @@ Public Class frmRelCustoCombustivelAnalitico
     End Sub
     '-----------------------------------------------------
     Private Sub frmRelCustoCombustivelAnalitico_Load(ByVal sender As System.Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim AnoMes As String = CStr(classPrincipal.GetConfig("ano_mes", Nothing, "", ""))
+        Dim AnoMes As String = classPrincipal.GetConfig("ano_mes", Nothing, "", "")
         ' The ano_mes setting is expected as YYYYMM, so "202403" selects March 2024. Any other
         ' length leaves the picker at its default date.
         If AnoMes.Length = 6 Then dtpMesAno.Value = DateSerial(CInt(Strings.Left(AnoMes, 4)), CInt(Strings.Right(AnoMes, 2)), 1)

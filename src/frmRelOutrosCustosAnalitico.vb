@@ -18,7 +18,7 @@ Public Class frmRelOutrosCustosAnalitico
 
     Private Sub frmRelOutrosCustosAnalitico_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim ano_mes As String
-        ano_mes = CStr(classPrincipal.GetConfig("ano_mes", Nothing, "", ""))
+        ano_mes = classPrincipal.GetConfig("ano_mes", Nothing, "", "")
         If ano_mes.Length = 6 Then
             ' The stored setting is read as six digits, year then month; for example "202403"
             ' becomes 1 March 2024. Any other length leaves the picker's default date.

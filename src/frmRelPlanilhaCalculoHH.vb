@@ -91,7 +91,7 @@ Public Class frmRelPlanilhaCalculoHH
     End Sub
 
     Private Sub frmRelSalario_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim strAnoMes As String = CStr(classPrincipal.GetConfig("ano_mes", Nothing, "", ""))
+        Dim strAnoMes As String = classPrincipal.GetConfig("ano_mes", Nothing, "", "")
         ' The stored ano_mes is read as yyyyMM; any other length leaves the picker's value
         ' unchanged.
         If strAnoMes.Length = 6 Then dtpMesAno.Value = DateSerial(CInt(Strings.Left(strAnoMes, 4)), CInt(Strings.Right(strAnoMes, 2)), 1)
