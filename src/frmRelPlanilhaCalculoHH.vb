@@ -12,7 +12,7 @@ Public Class frmRelPlanilhaCalculoHH
         Close()
     End Sub
 
-    Private Sub frmRelSalario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmRelPlanilhaCalculoHH_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             Close()
         ElseIf e.Control And e.KeyCode = Keys.P Then
@@ -90,7 +90,7 @@ Public Class frmRelPlanilhaCalculoHH
         frmAg.Close()
     End Sub
 
-    Private Sub frmRelSalario_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmRelPlanilhaCalculoHH_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim strAnoMes As String = classPrincipal.GetConfig("ano_mes", Nothing, "", "")
         ' The stored ano_mes is read as yyyyMM; any other length leaves the picker's value
         ' unchanged.

@@ -3,7 +3,7 @@ Imports Modulos.classPrincipal
 
 Public Class frmRelatorioMemoriaCalculoHH
 
-    Private Sub frmRelCustoFinalColaborador_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frmRelatorioMemoriaCalculoHH_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         'carrega o combo com os meses disponíveis para impressão
         Call CarregaMesAno()
 
