@@ -12,7 +12,7 @@ Public Class frmRelPlanilhaCalculoHH
         Close()
     End Sub
 
-    Private Sub frmRelSalario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmRelPlanilhaCalculoHH_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             Close()
         ElseIf e.Control And e.KeyCode = Keys.P Then
@@ -90,8 +90,8 @@ Public Class frmRelPlanilhaCalculoHH
         frmAg.Close()
     End Sub
 
-    Private Sub frmRelSalario_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim strAnoMes As String = CStr(classPrincipal.GetConfig("ano_mes", Nothing, "", ""))
+    Private Sub frmRelPlanilhaCalculoHH_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim strAnoMes As String = classPrincipal.GetConfig("ano_mes", Nothing, "", "")
         ' The stored ano_mes is read as yyyyMM; any other length leaves the picker's value
         ' unchanged.
         If strAnoMes.Length = 6 Then dtpMesAno.Value = DateSerial(CInt(Strings.Left(strAnoMes, 4)), CInt(Strings.Right(strAnoMes, 2)), 1)
