@@ -22,7 +22,7 @@ Public Class frmRelPeriodo
     End Sub
 
     Private Sub frmRelPeriodo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim AnoMes As String = CStr(classPrincipal.GetConfig("ano_mes", Nothing, "", ""))
+        Dim AnoMes As String = classPrincipal.GetConfig("ano_mes", Nothing, "", "")
         ' ano_mes is yyyyMM; the period runs from the first to the last day of that month.
         If AnoMes.Length = 6 Then
             dtpDataInicial.Value = DateSerial(CInt(Strings.Left(AnoMes, 4)), CInt(Strings.Right(AnoMes, 2)), 1)
